@@ -366,32 +366,32 @@ Partial Public Class fmMainController
 
     End Sub
 
-    Private Sub ContactsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ContactsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContactsToolStripMenuItem.Click
 
         fmContacts.Show()
 
     End Sub
 
-    Private Sub btnContactList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnContactList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnContactList.Click
         Dim frm As fmContactList
         frm = New fmContactList("1")
         frm.Show()
 
     End Sub
 
-    Private Sub btnGroupList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnGroupList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGroupList.Click
 
         fmGroupList.Show()
 
     End Sub
 
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
 
         Me.Close()
 
     End Sub
 
-    Private Sub btnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click
 
         Try
             '======== Here is the the connection
@@ -445,7 +445,7 @@ Partial Public Class fmMainController
                 btnConnect.Enabled = False
                 btnDisconnect.Enabled = True
 
-                Call ReadInbox()
+                Call ReadInboxOlder()
                 objSMS.NewMessageIndication = False
                 objSMS.AutoDeleteNewMessage = False
                 objSMS.DeliveryReport = True
@@ -466,7 +466,7 @@ Partial Public Class fmMainController
 
     End Sub
 
-    Private Sub btnDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisconnect.Click
 
         Dim ocmd As New OleDbCommand
 

@@ -4,7 +4,7 @@ Partial Public Class fmMainController
     Inherits System.Windows.Forms.Form
 
     Private stSQL As String
-    Private blOutbox, blSent, blOutboxSCD, blFailed As Boolean
+    Private blOutbox, blSent, blOutboxSCD, blFailed, blInbox As Boolean
 
     Friend WithEvents txtContents As System.Windows.Forms.RichTextBox
     Friend WithEvents DsSMSbox As TeldaRel.dsSMSbox
@@ -241,7 +241,7 @@ Partial Public Class fmMainController
     ''' <summary>
     ''' Does nothing but warn when the final list is empty.
     ''' </summary>
-    Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
         If Me.lstBoxFinal.Items.Count > 0 Then
             If Me.chkSchedule.Checked = True Then
 

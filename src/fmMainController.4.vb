@@ -55,6 +55,43 @@ Partial Public Class fmMainController
         rd = Nothing
     End Sub
 
+    Private Sub ExportContact2CSV()
+        Dim ocmd As New OleDbCommand
+        Dim rd As OleDbDataReader
+        Dim sw As StreamWriter
+        Dim dt As String = ""
+        Dim stLine As String
+        stLine = ""
+        If ocn.State = ConnectionState.Closed Then ocn.Open()
+        ocmd.Connection = ocn
+        Try
+            ocmd.CommandText = "SELECT * FROM tbContacts ORDER BY fstGroupCode,fstContactName"
+            rd = ocmd.ExecuteReader
+            sw = File.CreateText(txtCSVFolder.Text)
+            While rd.Read
+                If Not String.IsNullOrEmpty(rd!fdtBirthdate.ToString) Then
+                    dt = Format(rd!fdtBirthdate, "dd/MM/yyyy")
+                Else
+                    dt = ""
+                End If
+                ' Same ten fields as the unsubscribed export, without the unsubscribe date.
+                If chkCSV.Checked Then
+                    stLine = rd!fstGroupCode & "," & rd!fstMobileNo & "," & rd!fstContactName & "," & dt & "," & rd!fblSendBirthdaySMS.ToString() & "," & rd!fstVar1 & "," & rd!fstVar2 & "," & rd!fstVar3 & "," & rd!fstVar4 & "," & rd!fstVar5
+                Else
+                    stLine = rd!fstGroupCode & vbTab & rd!fstMobileNo & vbTab & rd!fstContactName & vbTab & dt & vbTab & rd!fblSendBirthdaySMS.ToString() & vbTab & rd!fstVar1 & vbTab & rd!fstVar2 & vbTab & rd!fstVar3 & vbTab & rd!fstVar4 & vbTab & rd!fstVar5
+                End If
+                sw.WriteLine(stLine)
+            End While
+            sw.Close()
+            rd.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Warning")
+        End Try
+        ocmd.Dispose()
+        ocmd = Nothing
+        rd = Nothing
+    End Sub
+
     Private Sub ExportInbox2CSV()
         Dim dtIn As Date
         Dim finInboxID As Long
@@ -88,6 +125,46 @@ Partial Public Class fmMainController
                     stLine = finInboxID.ToString() & "," & dtIn.Date.ToString("dd/MM/yyyy") & "," & rd!fstInboxTime & "," & rd!fstMobileNo & "," & rd!fstContactName & "," & rd!fstGroupCode & "," & stContent
                 Else
                     stLine = finInboxID.ToString() & vbTab & dtIn.Date.ToString("dd/MM/yyyy") & vbTab & rd!fstInboxTime & vbTab & rd!fstMobileNo & vbTab & rd!fstContactName & vbTab & rd!fstGroupCode & vbTab & stContent
+                End If
+                sw.WriteLine(stLine)
+            End While
+            sw.Close()
+            rd.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Warning")
+        End Try
+        ocmd.Dispose()
+        ocmd = Nothing
+        rd = Nothing
+    End Sub
+
+    Private Sub ExportOutbox2CSV()
+        Dim dtOutbox As Date
+        Dim finOutboxID As Long
+        Dim ocmd As New OleDbCommand
+        Dim rd As OleDbDataReader
+        Dim sw As StreamWriter
+        Dim stLine As String = ""
+        Dim stContent As String = ""
+
+        finOutboxID = 0
+
+        If ocn.State = ConnectionState.Closed Then ocn.Open()
+        ocmd.Connection = ocn
+        Try
+            ocmd.CommandText = "SELECT * FROM qOutbox ORDER BY fdtOutboxDate desc,fstOutboxTime desc"
+            rd = ocmd.ExecuteReader
+            sw = File.CreateText(txtCSVFolder.Text)
+
+            While rd.Read
+                finOutboxID = finOutboxID + 1
+                dtOutbox = rd!fdtOutboxDate
+                stContent = Replace(rd!fstMessage, vbCr, " ")
+                stContent = Replace(stContent, vbLf, " ")
+                If chkCSV.Checked Then
+                    stLine = finOutboxID.ToString() & "," & dtOutbox.Date.ToString("dd/MM/yyyy") & "," & rd!fstOutboxTime & "," & rd!fstMobileNo & "," & rd!fstContactName & "," & rd!fstGroupCode & "," & stContent
+                Else
+                    stLine = finOutboxID.ToString() & vbTab & dtOutbox.Date.ToString("dd/MM/yyyy") & vbTab & rd!fstOutboxTime & vbTab & rd!fstMobileNo & vbTab & rd!fstContactName & vbTab & rd!fstGroupCode & vbTab & stContent
                 End If
                 sw.WriteLine(stLine)
             End While
@@ -182,19 +259,93 @@ Partial Public Class fmMainController
         rd = Nothing
     End Sub
 
-    Private Sub btnFolderList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' Reads txtCSVFile, one contact per line in the tab-separated columns the contact export
+    ''' writes: group, mobile no, name, birthdate (dd/MM/yyyy), send birthday SMS, var 1 to 5.
+    ''' Rows with UNSUB as group go to tbContactsUnsub, the others through CreateContact. A number
+    ''' already stored is skipped.
+    ''' </summary>
+    Private Sub ImportContactFromCSV()
+        Dim ocmd As New OleDbCommand
+        Dim stLines() As String
+        Dim stCol() As String
+        Dim stMobileNo As String
+        Dim dtBirth As Date
+        Dim oBirth As Object
+        Dim lnCount As Long = 0
+        Dim i As Integer
+
+        Try
+            stLines = File.ReadAllLines(txtCSVFile.Text)
+            If ocn.State = ConnectionState.Closed Then ocn.Open()
+            ocmd.Connection = ocn
+            pBar.Value = 0
+            pBar.Visible = True
+            For i = 0 To stLines.Length - 1
+                pBar.Value = CInt((i + 1) / stLines.Length * 100)
+                ' Padded so that short lines still give ten columns.
+                stCol = Split(stLines(i) & StrDup(9, vbTab), vbTab)
+                stMobileNo = GetValidMobileNo(stCol(1))
+                If Date.TryParseExact(Trim(stCol(3)), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, dtBirth) Then
+                    oBirth = dtBirth
+                Else
+                    oBirth = DBNull.Value
+                End If
+                If stMobileNo <> "" And UCase(Trim(stCol(0))) = "UNSUB" Then
+                    If isInUnsubList(stMobileNo) = False Then
+                        ocmd.CommandText = "INSERT INTO tbContactsUnsub (fstGroupCode,fstMobileNo,fstContactName,fdtBirthdate,fblSendBirthdaySMS,fstVar1,fstVar2,fstVar3,fstVar4,fstVar5,fdtUnsubDate) VALUES('',?,?,?,?,?,?,?,?,?,?)"
+                        ocmd.Parameters.Clear()
+                        ocmd.Parameters.AddWithValue("@MobileNo", stMobileNo)
+                        ocmd.Parameters.AddWithValue("@ContactName", stCol(2))
+                        ocmd.Parameters.Add("@Birthdate", OleDbType.Date).Value = oBirth
+                        ocmd.Parameters.AddWithValue("@SendBirthdaySMS", UCase(Trim(stCol(4))) = "TRUE")
+                        ocmd.Parameters.AddWithValue("@Var1", stCol(5))
+                        ocmd.Parameters.AddWithValue("@Var2", stCol(6))
+                        ocmd.Parameters.AddWithValue("@Var3", stCol(7))
+                        ocmd.Parameters.AddWithValue("@Var4", stCol(8))
+                        ocmd.Parameters.AddWithValue("@Var5", stCol(9))
+                        ocmd.Parameters.Add("@UnsubDate", OleDbType.Date).Value = Date.Today
+                        ocmd.ExecuteNonQuery()
+                        lnCount = lnCount + 1
+                    End If
+                ElseIf stMobileNo <> "" Then
+                    ' CreateContact adds the group, the contact with var 1 and 2, and the membership.
+                    If CreateContact(Trim(stCol(0)), stMobileNo, stCol(2), stCol(5), stCol(6)) Then
+                        ocmd.CommandText = "UPDATE tbContacts SET fdtBirthdate=?,fblSendBirthdaySMS=?,fstVar3=?,fstVar4=?,fstVar5=? WHERE fstMobileNo=?"
+                        ocmd.Parameters.Clear()
+                        ocmd.Parameters.Add("@Birthdate", OleDbType.Date).Value = oBirth
+                        ocmd.Parameters.AddWithValue("@SendBirthdaySMS", UCase(Trim(stCol(4))) = "TRUE")
+                        ocmd.Parameters.AddWithValue("@Var3", stCol(7))
+                        ocmd.Parameters.AddWithValue("@Var4", stCol(8))
+                        ocmd.Parameters.AddWithValue("@Var5", stCol(9))
+                        ocmd.Parameters.AddWithValue("@MobileNo", stMobileNo)
+                        ocmd.ExecuteNonQuery()
+                        lnCount = lnCount + 1
+                    End If
+                End If
+            Next
+            MsgBox("Total " & lnCount.ToString & " Contact(s) imported!", MsgBoxStyle.Information, "Attention")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Warning")
+        End Try
+        pBar.Visible = False
+        ocmd.Dispose()
+        ocmd = Nothing
+    End Sub
+
+    Private Sub btnFolderList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFolderList.Click
         SaveFileDialog.Filter = "Text files (*.txt)|*.txt"
         SaveFileDialog.ShowDialog()
         txtCSVFolder.Text = SaveFileDialog.FileName
     End Sub
 
-    Private Sub btmOpenFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btmOpenFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmOpenFile.Click
         OpenFileDialog.Filter = "Text files (*.txt)|*.txt"
         OpenFileDialog.ShowDialog()
         txtCSVFile.Text = OpenFileDialog.FileName
     End Sub
 
-    Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
         If cboWhat2Export.SelectedIndex >= 0 Then
             If Not String.IsNullOrEmpty(txtCSVFolder.Text) And txtCSVFolder.TextLength > 0 Then
                 ' The indices assume the combo box lists contacts, unsubscribed, inbox, outbox,
@@ -218,7 +369,7 @@ Partial Public Class fmMainController
         End If
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         Dim rd As OleDbDataReader
         Dim ocmd As New OleDbCommand
         ' The template lists are rebuilt each time tab 1 is entered, so templates added elsewhere
@@ -262,7 +413,7 @@ Partial Public Class fmMainController
         ocmd = Nothing
     End Sub
 
-    Private Sub cboSMStemplate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboSMStemplate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSMStemplate.SelectedIndexChanged
         If cboSMStemplate.Text <> "" Then
             Dim ocmd As New OleDbCommand
             If ocn.State = ConnectionState.Closed Then ocn.Open()
@@ -276,11 +427,11 @@ Partial Public Class fmMainController
         End If
     End Sub
 
-    Private Sub dgInbox_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgInbox_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgInbox.CellContentClick
 
     End Sub
 
-    Private Sub TabControl2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabControl2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl2.SelectedIndexChanged
         If TabControl2.SelectedIndex = 0 Then
             txtSMSContent.Visible = False
         Else
@@ -288,19 +439,19 @@ Partial Public Class fmMainController
         End If
     End Sub
 
-    Private Sub dgOutbox_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgOutbox_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgOutbox.CellContentClick
 
     End Sub
 
-    Private Sub dgSent_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgSent_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgSent.CellContentClick
 
     End Sub
 
-    Private Sub dgFailed_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgFailed_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgFailed.CellContentClick
 
     End Sub
 
-    Private Sub mnuOutboxDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuOutboxDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOutboxDelete.Click
         If dgOutbox.SelectedRows.Count > 0 Then
             Dim i As Long
             Dim rc As Long
@@ -326,7 +477,7 @@ Partial Public Class fmMainController
         End If
     End Sub
 
-    Private Sub mnuOutboxDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuOutboxDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOutboxDeleteAll.Click
         ' The send timer stays paused while the prompt is open and the table is emptied. It is
         ' switched back on whether the answer is Yes or No.
         tmrSendBox.Enabled = False
@@ -344,7 +495,7 @@ Partial Public Class fmMainController
         tmrSendBox.Enabled = True
     End Sub
 
-    Private Sub mnuSentResend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuSentResend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSentResend.Click
         If dgSent.RowCount > 0 Then
             ' Only the current row's mobile number is checked, but every selected row is resent
             ' below.
@@ -410,7 +561,7 @@ Partial Public Class fmMainController
         End If
     End Sub
 
-    Private Sub mnuSentForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuSentForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSentForward.Click
         ' Forwarding works on one message only. With one or no row selected, the current row is
         ' used.
         If dgSent.SelectedRows.Count > 1 Then
@@ -435,7 +586,7 @@ Partial Public Class fmMainController
         End If
     End Sub
 
-    Private Sub mnuSentDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuSentDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSentDelete.Click
         If dgSent.Rows.Count > 0 Then
             If dgSent.SelectedRows.Count > 0 Then
                 If MsgBox("Delete this record?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Attention") = MsgBoxResult.Yes Then
@@ -460,7 +611,7 @@ Partial Public Class fmMainController
         End If
     End Sub
 
-    Private Sub mnuSentDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuSentDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSentDeleteAll.Click
         If MsgBox("Delete All records?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Attention") = MsgBoxResult.Yes Then
             Dim ocmd As New OleDbCommand
             If ocn.State = ConnectionState.Closed Then ocn.Open()

@@ -2,7 +2,7 @@ Partial Public Class fmMainController
     Inherits System.Windows.Forms.Form
 
     'MNU---------- SENT SMS --------------
-    Private ocmd As System.Data.OleDb.OleDbCommand
+    Private ocmd As New System.Data.OleDb.OleDbCommand
 
     Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
     Friend WithEvents txtToMobileNo As System.Windows.Forms.RichTextBox
@@ -12,7 +12,7 @@ Partial Public Class fmMainController
     Friend WithEvents finOutboxSCDid As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cboContactVar As System.Windows.Forms.ComboBox
 
-    Private Sub mnuSentAddContact_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuSentAddContact_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSentAddContact.Click
         Dim stNo As String = ""
         If dgSent.RowCount <= 0 Then
             Exit Sub
@@ -20,10 +20,10 @@ Partial Public Class fmMainController
         ' Exactly one selected row is required, but the number is read from CurrentRow.
         If dgSent.SelectedRows.Count = 1 Then
             Dim ContactName As String = ""
-            ' A non-empty name from getContactName means the number is already stored, so stop
+            ' A name other than getContactName's "???" means the number is already stored, so stop
             ' before the contact form opens.
             ContactName = getContactName(dgSent.CurrentRow.Cells(3).Value)
-            If ContactName <> "" Then
+            If ContactName <> "???" Then
                 MsgBox("This is number is already registered as : " & ContactName, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
                 Exit Sub
             End If
@@ -40,14 +40,14 @@ Partial Public Class fmMainController
             MsgBox("Please select 1 sms only!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Warning")
         End If
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ImportContactFromCSV()
     End Sub
-    Private Sub smsSent_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub smsSent_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles smsSent.Opening
 
     End Sub
     'MNU------------ FAILED SMS ---------------
-    Private Sub menuFailedResend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFailedResend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFailedResend.Click
         If dgFailed.RowCount <= 0 Then
             Exit Sub
         End If
@@ -122,7 +122,7 @@ Partial Public Class fmMainController
             End If
         End If
     End Sub
-    Private Sub menuFailedForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFailedForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFailedForward.Click
         ' Only more than one selected row is refused. The values are taken from CurrentRow.
         If dgFailed.SelectedRows.Count > 1 Then
             MsgBox("Sorry, please forward 1 sms only!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
@@ -144,7 +144,7 @@ Partial Public Class fmMainController
             txtContents.Focus()
         End If
     End Sub
-    Private Sub menuFailedDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFailedDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFailedDelete.Click
         If dgFailed.Rows.Count <= 0 Then
             Exit Sub
         End If
@@ -169,7 +169,7 @@ Partial Public Class fmMainController
             QFailedTableAdapter.Fill(DsSMSbox.qFailed)
         End If
     End Sub
-    Private Sub menuFailedDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFailedDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFailedDeleteAll.Click
         ' Empties the whole table, not just the rows shown in the grid, and needs no selection.
         If MsgBox("Delete All records?", MsgBoxStyle.OkOnly + MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "Attention") = MsgBoxResult.Yes Then
             Dim ocmd2 As New System.Data.OleDb.OleDbCommand
@@ -180,7 +180,7 @@ Partial Public Class fmMainController
             QFailedTableAdapter.Fill(DsSMSbox.qFailed)
         End If
     End Sub
-    Private Sub menuFailedAddContact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFailedAddContact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFailedAddContact.Click
         Dim stNo As String = ""
 
         If dgFailed.RowCount <= 0 Then
@@ -190,7 +190,7 @@ Partial Public Class fmMainController
             Dim ContactName As String = ""
             ' As for sent messages, an existing contact stops the form from opening.
             ContactName = getContactName(dgFailed.CurrentRow.Cells(3).Value)
-            If ContactName <> "" Then
+            If ContactName <> "???" Then
                 MsgBox("This is number is already registered as : " & ContactName, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
                 Exit Sub
             End If
@@ -206,7 +206,7 @@ Partial Public Class fmMainController
         End If
     End Sub
     'MNU-------------SCHEDULED SMS-----------------
-    Private Sub menuScheduledReschedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuScheduledReschedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuScheduledReschedule.Click
         Dim stDate As String = ""
         ' Return when the current row has no scheduled date.
         If String.IsNullOrEmpty(dgScheduled.CurrentRow.Cells(1).Value) Then
@@ -218,7 +218,7 @@ Partial Public Class fmMainController
         fmRescheduleSMS.Show()
         fmRescheduleSMS.cboReschedule.Text = stDate
     End Sub
-    Private Sub menuScheduledDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuScheduledDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuScheduledDelete.Click
         If dgScheduled.Rows.Count <= 0 Then
             Exit Sub
         End If
@@ -243,7 +243,7 @@ Partial Public Class fmMainController
             dgScheduled.Columns(0).Visible = False
         End If
     End Sub
-    Private Sub menuScheduledDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuScheduledDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuScheduledDeleteAll.Click
         ' Like the failed list, this clears all of tbOutboxSCD after one confirmation.
         If MsgBox("Delete All records?", MsgBoxStyle.OkOnly + MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "Attention") = MsgBoxResult.Yes Then
             Dim ocmd2 As New System.Data.OleDb.OleDbCommand
@@ -255,13 +255,13 @@ Partial Public Class fmMainController
             dgScheduled.Columns(0).Visible = False
         End If
     End Sub
-    Private Sub cboContactVar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboContactVar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboContactVar.SelectedIndexChanged
         ' Appends the chosen variable at the end of the message text, not at the caret.
         txtContents.Text = txtContents.Text & cboContactVar.Text
         txtContents.SelectionStart = txtContents.Text.Length
         txtContents.Focus()
     End Sub
-    Private Sub UnsubscribedContactsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UnsubscribedContactsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnsubscribedContactsToolStripMenuItem.Click
         fmUnsubContacts.Show()
     End Sub
     '==============================================================================================================================
@@ -529,7 +529,7 @@ Partial Public Class fmMainController
     ''' <summary>
     ''' Resends every row in the grid regardless of selection, then removes each one from tbFailed.
     ''' </summary>
-    Private Sub menuFailedResendAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFailedResendAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFailedResendAll.Click
         If dgFailed.RowCount <= 0 Then
             Exit Sub
         End If

@@ -276,7 +276,7 @@ Partial Public Class fmMainController
 
     End Sub
     
-    Private Sub btnReg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnReg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReg.Click
         If Not btnConnect.Enabled = True Then
             If txtSerialNumber.Text = txtRealSN.Text Then
                 Dim objCmd As New OleDb.OleDbCommand
@@ -330,12 +330,12 @@ Partial Public Class fmMainController
         
     End Sub
 
-    Private Sub txtBirthdaySMStime_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtBirthdaySMStime_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBirthdaySMStime.TextChanged
 
     End Sub
     
 
-    Private Sub txtBirthdaySMStime_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtBirthdaySMStime_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBirthdaySMStime.Validating
         Dim firstColonPos As Byte = 0, secondColonPos As Byte = 0, hour, minutes As Byte, seconds As Integer
 
         hour = 0 : minutes = 0 : seconds = 0
@@ -371,7 +371,7 @@ Partial Public Class fmMainController
     End Sub
 
 
-    Private Sub chkClearScreen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkClearScreen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkClearScreen.CheckedChanged
         Dim objCmd As New OleDb.OleDbCommand : If ocn.State = ConnectionState.Closed Then ocn.Open()
         objCmd.Connection = ocn
 

@@ -241,7 +241,7 @@ Partial Public Class fmMainController
     End Sub
     Private Sub tmrReadInbox_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrReadInbox.Tick
         tmrReadInbox.Enabled = False
-        ReadInbox()
+        ReadInboxOlder()
         tmrReadInbox.Enabled = True
     End Sub
     Private Sub btnConnectServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectServer.Click
@@ -383,7 +383,19 @@ Partial Public Class fmMainController
     Private Sub AutoRegistrationCodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoRegistrationCodeToolStripMenuItem.Click
         fmAutoRegCode.Show()
     End Sub
-    Private Sub txtToMobileNo_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GeneralAutoreplyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GeneralAutoreplyToolStripMenuItem.Click
+        fmAutoReply.Show()
+    End Sub
+    Private Sub SMSTemplateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SMSTemplateToolStripMenuItem.Click
+        fmTemplates.Show()
+    End Sub
+    Private Sub VariablesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VariablesToolStripMenuItem.Click
+        fmVariables.Show()
+    End Sub
+    Private Sub InternalContactsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InternalContactsToolStripMenuItem.Click
+        fmInternalContacts.Show()
+    End Sub
+    Private Sub txtToMobileNo_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtToMobileNo.Validated
         Dim lnCount As Integer
         lnCount = InstanceCount(txtToMobileNo.Text, vbLf)
         lblGrossCount.Text = Format(lnCount, "#,##0") & " Number(s)"
@@ -665,7 +677,7 @@ Partial Public Class fmMainController
         tabPage.Show()
     End Sub
 
-    Private Sub tabSMSbox_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub tabSMSbox_Click(sender As System.Object, e As System.EventArgs) Handles tabSMSbox.Click
 
     End Sub
 End Class

@@ -228,6 +228,65 @@ Partial Public Class fmMainController
     End Sub
 
     ''' <summary>
+    ''' Rebuilds lstBoxFinal from the lines of txtToMobileNo and the members of the groups listed in
+    ''' lstBox, with the same checks as ToFinalList2.
+    ''' </summary>
+    Private Sub ToFinalList()
+        Dim cmGroup As New OleDbCommand
+        Dim drGroup As OleDbDataReader
+        Dim stNumbers As New List(Of String)(Split(txtToMobileNo.Text, vbLf))
+        Dim stValidNo As String
+        Dim i As Integer
+
+        If ocn.State = ConnectionState.Closed Then ocn.Open()
+        cmGroup.Connection = ocn
+        cmGroup.CommandText = "SELECT fstMobileNo FROM tbGroupMembers WHERE fstGroupCode=?"
+        For i = 0 To lstBox.Items.Count - 1
+            cmGroup.Parameters.Clear()
+            cmGroup.Parameters.AddWithValue("@GroupCode", lstBox.Items(i).ToString)
+            drGroup = cmGroup.ExecuteReader
+            While drGroup.Read
+                stNumbers.Add(drGroup(0).ToString)
+            End While
+            drGroup.Close()
+        Next
+        cmGroup.Dispose()
+
+        lstBoxFinal.Items.Clear()
+        For i = 0 To stNumbers.Count - 1
+            stValidNo = QuabelixFormat.GetValidMobileNo(Replace(stNumbers(i), Chr(13), ""))
+            If chkCheckUnsub.Checked = True AndAlso stValidNo <> "" Then
+                If isInUnsubList(stValidNo) = True Then
+                    stValidNo = ""
+                End If
+            End If
+            If stValidNo <> "" Then
+                If lstBoxFinal.FindStringExact(stValidNo) < 0 Then
+                    lstBoxFinal.Items.Add(stValidNo)
+                End If
+            End If
+        Next
+        lblFinalCount.Text = Format(lstBoxFinal.Items.Count, "#,##0") & " Number(s)"
+        drGroup = Nothing
+        cmGroup = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' True when the number is in tbContactsUnsub.
+    ''' </summary>
+    Private Function isInUnsubList(ByVal stMobileNo As String) As Boolean
+        Dim cmUnsub As New OleDbCommand
+
+        If ocn.State = ConnectionState.Closed Then ocn.Open()
+        cmUnsub.Connection = ocn
+        cmUnsub.CommandText = "SELECT COUNT(*) FROM tbContactsUnsub WHERE fstMobileNo=?"
+        cmUnsub.Parameters.AddWithValue("@MobileNo", If(stMobileNo, ""))
+        isInUnsubList = (cmUnsub.ExecuteScalar > 0)
+        cmUnsub.Dispose()
+        cmUnsub = Nothing
+    End Function
+
+    ''' <summary>
     ''' Schedules renewal reminders counted back from cboRenewalDate. Each filled reminder box adds
     ''' one row per recipient.
     ''' </summary>
@@ -636,6 +695,37 @@ Partial Public Class fmMainController
         drMoveExpired = Nothing
         cmMoveExpired = Nothing
         cmDeleteOld = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Refills each box whose flag is set, hides its ID column again and clears the flag.
+    ''' </summary>
+    Private Sub RefreshBox()
+        If blInbox Then
+            Me.QInboxTableAdapter.Fill(Me.DsSMSbox.qInbox)
+            dgInbox.Columns(0).Visible = False
+            blInbox = False
+        End If
+        If blOutbox Then
+            Me.QOutboxTableAdapter.Fill(Me.DsSMSbox.qOutbox)
+            dgOutbox.Columns(0).Visible = False
+            blOutbox = False
+        End If
+        If blSent Then
+            Me.QSentTableAdapter.Fill(Me.DsSMSbox.qSent)
+            dgSent.Columns(0).Visible = False
+            blSent = False
+        End If
+        If blFailed Then
+            Me.QFailedTableAdapter.Fill(Me.DsSMSbox.qFailed)
+            dgFailed.Columns(0).Visible = False
+            blFailed = False
+        End If
+        If blOutboxSCD Then
+            Me.QOutboxSCDTableAdapter.Fill(Me.DsSMSbox.qOutboxSCD)
+            dgScheduled.Columns(0).Visible = False
+            blOutboxSCD = False
+        End If
     End Sub
 
 

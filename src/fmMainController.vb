@@ -42,10 +42,10 @@ Partial Public Class fmMainController
     Friend WithEvents Label84 As System.Windows.Forms.Label
     Friend WithEvents btnExportFinalList As System.Windows.Forms.Button
 
-    Dim WithEvents objSMS As SMS
-    Dim ocn As OleDbConnection
+    Dim WithEvents objSMS As New SMS
+    Dim ocn As New OleDbConnection
 
-    Private Sub GroupsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupsToolStripMenuItem.Click
         fmGroups.Show()
     End Sub
 
