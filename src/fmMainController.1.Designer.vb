@@ -565,14 +565,6 @@ Partial Class fmMainController
         Me.tabMaintenance.Text = "Settings"
         Me.tabMaintenance.UseVisualStyleBackColor = True
         '
-        'GroupsAndContactsToolStripMenuItem
-        '
-        Me.GroupsAndContactsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InternalContactsToolStripMenuItem})
-        '
-        'VariablesAndAutoreplyToolStripMenuItem
-        '
-        Me.VariablesAndAutoreplyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VariablesToolStripMenuItem})
-        '
         'InternalContactsToolStripMenuItem
         '
         Me.InternalContactsToolStripMenuItem.Name = "InternalContactsToolStripMenuItem"
@@ -948,6 +940,11 @@ Partial Class fmMainController
         Me.txtUnsubcode.Location = New System.Drawing.Point(249, 19)
         Me.txtUnsubcode.Name = "txtUnsubcode"
         Me.InitializeComponentPart2()
+        '
+        'GroupsAndContactsToolStripMenuItem, VariablesAndAutoreplyToolStripMenuItem: these items follow those added in Part2
+        '
+        Me.GroupsAndContactsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InternalContactsToolStripMenuItem})
+        Me.VariablesAndAutoreplyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VariablesToolStripMenuItem})
         Me.InitializeComponentPart3()
         Me.InitializeComponentPart4()
         Me.InitializeComponentPart5()

@@ -216,7 +216,7 @@ Partial Public Class fmMainController
         ' column 2.
         stDate = FormatDateDMY(CDate(dgScheduled.CurrentRow.Cells(1).Value)) & " " & dgScheduled.CurrentRow.Cells(2).Value
         fmRescheduleSMS.Show()
-        fmRescheduleSMS.cboReschedule.Text = stDate
+        fmRescheduleSMS.cboReschedule.Value = CDate(dgScheduled.CurrentRow.Cells(1).Value).Date + TimeSpan.Parse(dgScheduled.CurrentRow.Cells(2).Value)
     End Sub
     Private Sub menuScheduledDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuScheduledDelete.Click
         If dgScheduled.Rows.Count <= 0 Then
