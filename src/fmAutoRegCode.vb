@@ -5,6 +5,8 @@ Public Class fmAutoRegCode
         ' throw on them.
         DsSettings.EnforceConstraints = False
         TbAutoRegTableAdapter.Connection.ConnectionString = cConStr
+        ' Mono's grid needs this before the first Fill (GridOnMono).
+        FixBoundGrid(Me.DataGridView1, Me.BindingSource)
         Me.TbAutoRegTableAdapter.Fill(Me.DsSettings.tbAutoReg)
 
     End Sub

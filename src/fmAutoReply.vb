@@ -5,6 +5,8 @@ Public Class fmAutoReply
         ' editing.
         Me.DsSettings.EnforceConstraints = False
         Me.TbAutoReplyTableAdapter.Connection.ConnectionString = Constanta.cConStr
+        ' Mono's grid needs this before the first Fill (GridOnMono).
+        FixBoundGrid(Me.DataGridView1, Me.BindingSource)
         Me.TbAutoReplyTableAdapter.Fill(Me.DsSettings.tbAutoReply)
 
     End Sub

@@ -12,6 +12,9 @@ Public Class fmTemplates
         ' Must be set before Fill, which opens this connection.
         Me.TbTemplatesTableAdapter.Connection.ConnectionString = cConStr
 
+        ' Mono's grid needs this before the first Fill (GridOnMono).
+        FixBoundGrid(Me.DataGridView1, Me.BindingSource)
+
         Me.TbTemplatesTableAdapter.Fill(Me.DsSettings.tbTemplates)
 
     End Sub

@@ -12,6 +12,9 @@ Public Class fmVariables
         ' Must be set before Fill, which opens this connection.
         Me.TbVariablesTableAdapter.Connection.ConnectionString = cConStr
 
+        ' Mono's grid needs this before the first Fill (GridOnMono).
+        FixBoundGrid(Me.DataGridView1, Me.BindingSource)
+
         Me.TbVariablesTableAdapter.Fill(Me.DsSettings.tbVariables)
 
     End Sub

@@ -1,0 +1,51 @@
+''' <summary>
+''' Mono's DataGridView (seen with Mono 6.8) mishandles a grid bound through a BindingSource to a
+''' DataTable's view: its CurrencyManager announces the new position before the new rows, so the
+''' first Fill moves the current cell onto the empty new-row line, which then adds a blank item
+''' and hides the loaded rows; typing into that line and leaving it throws
+''' ArgumentOutOfRangeException; a row added with the navigator shows twice once it is committed;
+''' and a Delete moves the highlight by the row indexes from before the delete, so the current
+''' item is not the highlighted row and CellEnter reads a row that is gone. On .NET (Windows)
+''' nothing here runs.
+''' </summary>
+Public Module GridOnMono
+
+    ''' <summary>
+    ''' Called before the first Fill. Under Mono the grid gets no new-row line (rows are added with
+    ''' the navigator's Add button), leaving the grid ends the row edit as .NET's grid does (so a
+    ''' row just added reaches the table before Exit's Update), a row about to be deleted stops
+    ''' being the grid's current row, and after a row is added or deleted the grid is brought back
+    ''' in line with the BindingSource once the click is done.
+    ''' </summary>
+    Public Sub FixBoundGrid(ByVal grid As DataGridView, ByVal source As BindingSource)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+
+        grid.AllowUserToAddRows = False
+
+        AddHandler grid.Leave, Sub(sender, e) source.EndEdit()
+
+        AddHandler CType(source.List, DataView).Table.RowDeleting, Sub(sender, e) grid.CurrentCell = Nothing
+
+        AddHandler source.ListChanged,
+            Sub(sender, e)
+                If e.ListChangedType = ComponentModel.ListChangedType.ItemAdded OrElse
+                   e.ListChangedType = ComponentModel.ListChangedType.ItemDeleted Then
+                    grid.BeginInvoke(New MethodInvoker(Sub() SyncGrid(grid, source)))
+                End If
+            End Sub
+    End Sub
+
+    ''' <summary>
+    ''' A grid row too many (the committed row shown twice) is dropped by rebuilding the rows; with
+    ''' no current row (after a Delete) the current item's row becomes the current row again.
+    ''' </summary>
+    Private Sub SyncGrid(ByVal grid As DataGridView, ByVal source As BindingSource)
+        If grid.IsDisposed Then Return
+        If grid.Rows.Count > source.Count Then
+            source.ResetBindings(False)
+        ElseIf grid.CurrentRow Is Nothing AndAlso source.Position >= 0 Then
+            grid.CurrentCell = grid.Rows(source.Position).Cells(0)
+        End If
+    End Sub
+
+End Module
