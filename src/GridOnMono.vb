@@ -12,7 +12,8 @@ Public Module GridOnMono
 
     ''' <summary>
     ''' Called before the first Fill. Under Mono the grid gets no new-row line (rows are added with
-    ''' the navigator's Add button), leaving the grid ends the row edit as .NET's grid does (so a
+    ''' the navigator's Add button, which makes the added row the current one, as .NET's grid does),
+    ''' leaving the grid ends the row edit as .NET's grid does (so a
     ''' row just added reaches the table before Exit's Update), a row about to be deleted stops
     ''' being the grid's current row, and after a row is added or deleted the grid is brought back
     ''' in line with the BindingSource once the click is done.
@@ -23,6 +24,11 @@ Public Module GridOnMono
         grid.AllowUserToAddRows = False
 
         AddHandler grid.Leave, Sub(sender, e) source.EndEdit()
+
+        AddHandler source.AddingNew,
+            Sub(sender, e)
+                grid.BeginInvoke(New MethodInvoker(Sub() grid.CurrentCell = grid.Rows(grid.Rows.Count - 1).Cells(0)))
+            End Sub
 
         AddHandler CType(source.List, DataView).Table.RowDeleting, Sub(sender, e) grid.CurrentCell = Nothing
 

@@ -102,4 +102,59 @@ Public Class FormTests
             main.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ContactsSaveKeepsGroupMembershipInStepAndRefusesUnsubscribedNumber()
+        Constanta.cCountryCode = "62"
+        db.Exec("INSERT INTO tbGroups (fstGroupCode) VALUES ('FAMILY')")
+        db.Exec("INSERT INTO tbGroups (fstGroupCode) VALUES ('WORK')")
+        db.Exec("INSERT INTO tbContactsUnsub (fstGroupCode,fstMobileNo,fstContactName) VALUES ('','620899','Gone')")
+        Dim form As New fmContacts()
+        Try
+            form.Show()
+            form.cboGroupCode.Text = "FAMILY"
+            form.txtMobileNo.Text = "0811"
+            form.txtName.Text = "Carol"
+            Ui.WhileAnswering(Nothing, AddressOf form.btnSave.PerformClick)
+            form.cboGroupCode.Text = "WORK"
+            form.txtMobileNo.Text = "0811"
+            form.txtName.Text = "Carol"
+            Ui.WhileAnswering(Nothing, AddressOf form.btnSave.PerformClick)
+            Assert.Empty(Ui.Messages)
+            Assert.Equal({"WORK"}, db.Column("SELECT fstGroupCode FROM tbContacts WHERE fstMobileNo='620811'"))
+            Assert.Equal({"WORK"}, db.Column("SELECT fstGroupCode FROM tbGroupMembers WHERE fstMobileNo='620811'"))
+
+            form.cboGroupCode.Text = "WORK"
+            form.txtMobileNo.Text = "0899"
+            Ui.WhileAnswering(Nothing, AddressOf form.btnSave.PerformClick)
+            Assert.Equal({"Warning: This mobile number already unsubscribed and registered as : Gone"}, Ui.Messages)
+            Assert.Empty(db.Column("SELECT fstMobileNo FROM tbContacts WHERE fstMobileNo='620899'"))
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AutoReplyFormShowsStoredRowsAndExitSavesAnAddedRow()
+        db.Exec("INSERT INTO tbAutoReply (fstReplyCode,fstReplyContent) VALUES ('INFO','Open 9-5')")
+        Dim form As New fmAutoReply()
+        Try
+            form.Show()
+            Assert.Equal({"INFO"}, form.DataGridView1.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+            Assert.Equal(0, form.BindingSource.Position)
+            form.BindingNavigatorAddNewItem.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(1, form.BindingSource.Position)
+            Dim added = CType(form.BindingSource.Current, DataRowView)
+            added("fstReplyCode") = "PRICE"
+            added("fstReplyContent") = "Rp 10.000"
+            ' What the grid does when the user leaves the row.
+            form.BindingSource.EndEdit()
+            Ui.WhileAnswering(Nothing, AddressOf form.btnExit.PerformClick)
+            Assert.Empty(Ui.Messages)
+            Assert.Equal({"INFO", "PRICE"}, db.Column("SELECT fstReplyCode FROM tbAutoReply ORDER BY fstReplyCode"))
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
 End Class
