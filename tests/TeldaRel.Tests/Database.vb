@@ -16,21 +16,14 @@ Public Class FreshDatabase
     End Sub
 
     Public Function Exec(sql As String, ParamArray values() As Object) As Integer
-        Using cn = TeldaRel.IO.kon.getAccess()
-            cn.Open()
-            Using cm = cn.CreateCommand()
-                cm.CommandText = sql
-                For Each v In values
-                    Dim p = cm.CreateParameter()
-                    p.Value = v
-                    cm.Parameters.Add(p)
-                Next
-                Return cm.ExecuteNonQuery()
-            End Using
-        End Using
+        Return Run(sql, values, Function(cm) cm.ExecuteNonQuery())
     End Function
 
     Public Function Scalar(sql As String, ParamArray values() As Object) As Object
+        Return Run(sql, values, Function(cm) cm.ExecuteScalar())
+    End Function
+
+    Private Function Run(sql As String, values() As Object, execute As Func(Of Common.DbCommand, Object)) As Object
         Using cn = TeldaRel.IO.kon.getAccess()
             cn.Open()
             Using cm = cn.CreateCommand()
@@ -40,7 +33,7 @@ Public Class FreshDatabase
                     p.Value = v
                     cm.Parameters.Add(p)
                 Next
-                Return cm.ExecuteScalar()
+                Return execute(cm)
             End Using
         End Using
     End Function
