@@ -146,9 +146,9 @@ Public Class fmGroups
     Private Sub DataGridView1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.SelectionChanged
         Try
 
-            ' The grid's placeholder row for adding counts as a row, so a count of 1 means there
-            ' are no groups.
-            If Me.DataGridView1.Rows.Count > 1 Then
+            ' The grid's placeholder row for adding (where the grid shows one) is a row too, and
+            ' counts no members.
+            If Me.DataGridView1.CurrentRow IsNot Nothing Then
                 If Not Me.DataGridView1.CurrentRow.IsNewRow Then
                     Dim odConnection As New OleDbConnection
                     Dim odCommand As New OleDbCommand
