@@ -202,30 +202,21 @@ Namespace Global.System.Data.OleDb
             Return Convert.ToString(v, CultureInfo.InvariantCulture)
         End Function
 
-        ''' <summary>The .NET type a column of this declared SQLite type reads as (Nothing: by value).</summary>
+        ''' <summary>The .NET type a column of this declared type in the schema reads as (Nothing: by value).</summary>
         Friend Shared Function ColumnType(ByVal declared As String) As Type
-            Dim d As String = If(declared, "").ToUpperInvariant()
-            Dim paren As Integer = d.IndexOf("("c)
-            If paren >= 0 Then d = d.Substring(0, paren)
-            d = d.Trim()
-            Select Case d
+            Select Case If(declared, "").ToUpperInvariant()
                 Case "" : Return Nothing
-                Case "DATETIME", "DATE", "TIME", "TIMESTAMP" : Return GetType(DateTime)
-                Case "BOOLEAN", "BOOL", "BIT", "YESNO", "LOGICAL" : Return GetType(Boolean)
-                Case "TINYINT", "BYTE" : Return GetType(Byte)
-                Case "SMALLINT", "SHORT" : Return GetType(Short)
-                Case "INTEGER", "INT", "LONG", "COUNTER", "AUTOINCREMENT" : Return GetType(Integer)
-                Case "BIGINT" : Return GetType(Long)
-                Case "REAL", "DOUBLE", "FLOAT" : Return GetType(Double)
-                Case "SINGLE" : Return GetType(Single)
-                Case "CURRENCY", "MONEY", "DECIMAL", "NUMERIC" : Return GetType(Decimal)
-                Case "BLOB", "BINARY", "VARBINARY", "OLEOBJECT" : Return GetType(Byte())
+                Case "DATETIME" : Return GetType(DateTime)
+                Case "BOOLEAN" : Return GetType(Boolean)
+                Case "TINYINT" : Return GetType(Byte)
+                Case "SMALLINT" : Return GetType(Short)
+                Case "INTEGER" : Return GetType(Integer)
             End Select
             Return GetType(String)
         End Function
 
         ''' <summary>
-        ''' A value read from SQLite (Int64, Double, String, Byte() or DBNull) as the .NET type of its
+        ''' A value read from SQLite (Int64, Double, String or DBNull) as the .NET type of its
         ''' column; with no declared type an integer that fits reads as Integer (Jet's Long).
         ''' </summary>
         Friend Shared Function FromSqlite(ByVal raw As Object, ByVal target As Type) As Object
@@ -236,37 +227,13 @@ Namespace Global.System.Data.OleDb
             End If
             If raw.GetType() Is target Then Return raw
             If target Is GetType(DateTime) Then
-                If TypeOf raw Is String Then
-                    Dim d As DateTime
-                    If DateTime.TryParseExact(CStr(raw), DateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
-                    If DateTime.TryParse(CStr(raw), CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
-                    Return raw
-                End If
-                If TypeOf raw Is Double OrElse TypeOf raw Is Long Then Return DateTime.FromOADate(Convert.ToDouble(raw, CultureInfo.InvariantCulture))
+                Dim d As DateTime
+                If DateTime.TryParseExact(CStr(raw), DateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
+                If DateTime.TryParse(CStr(raw), CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
                 Return raw
             End If
-            If target Is GetType(Boolean) Then
-                If TypeOf raw Is String Then
-                    Dim b As Boolean
-                    If Boolean.TryParse(CStr(raw), b) Then Return b
-                    Dim n As Double
-                    If Double.TryParse(CStr(raw), NumberStyles.Float, CultureInfo.InvariantCulture, n) Then Return n <> 0
-                    Return raw
-                End If
-                Return Convert.ToDouble(raw, CultureInfo.InvariantCulture) <> 0
-            End If
-            If target Is GetType(String) Then
-                If TypeOf raw Is Byte() Then Return raw
-                Return Convert.ToString(raw, CultureInfo.InvariantCulture)
-            End If
-            If target Is GetType(Byte()) Then Return raw
-            Try
-                Return Convert.ChangeType(raw, target, CultureInfo.InvariantCulture)
-            Catch ex As Exception When TypeOf ex Is OverflowException OrElse TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException
-                ' A value that does not fit its column (SQLite does not enforce types) reads as stored.
-                If TypeOf raw Is Long AndAlso CLng(raw) >= Integer.MinValue AndAlso CLng(raw) <= Integer.MaxValue Then Return CInt(CLng(raw))
-                Return raw
-            End Try
+            If target Is GetType(Boolean) Then Return Convert.ToDouble(raw, CultureInfo.InvariantCulture) <> 0
+            Return Convert.ChangeType(raw, target, CultureInfo.InvariantCulture)
         End Function
 
     End Class

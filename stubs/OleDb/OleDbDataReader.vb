@@ -74,22 +74,14 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' One value as Mono.Data.Sqlite reads it; stored text its declared type can't parse (a
-        ''' date in another form) comes back as the stored text or number.
+        ''' date in another form) comes back as the stored text.
         ''' </summary>
         Private Shared Function RawValue(ByVal source As SqliteDataReader, ByVal i As Integer) As Object
             If source.IsDBNull(i) Then Return DBNull.Value
             Try
                 Return source.GetValue(i)
-            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
-                Try
-                    Return source.GetString(i)
-                Catch ex2 As InvalidCastException
-                    Try
-                        Return source.GetInt64(i)
-                    Catch ex3 As InvalidCastException
-                        Return source.GetDouble(i)
-                    End Try
-                End Try
+            Catch ex As FormatException
+                Return source.GetString(i)
             End Try
         End Function
 

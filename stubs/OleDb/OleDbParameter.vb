@@ -40,41 +40,19 @@ Namespace Global.System.Data.OleDb
             OleDbType = dataType
         End Sub
 
-        Public Sub New(ByVal name As String, ByVal dataType As OleDbType, ByVal size As Integer)
-            Me.New(name, dataType)
-            _size = size
-        End Sub
-
-        Public Sub New(ByVal name As String, ByVal dataType As OleDbType, ByVal size As Integer, ByVal srcColumn As String)
-            Me.New(name, dataType, size)
-            _sourceColumn = If(srcColumn, "")
-        End Sub
-
-        Public Sub New(ByVal parameterName As String, ByVal dbType As OleDbType, ByVal size As Integer, ByVal direction As ParameterDirection,
-                       ByVal isNullable As Boolean, ByVal precision As Byte, ByVal scale As Byte, ByVal srcColumn As String,
-                       ByVal srcVersion As DataRowVersion, ByVal value As Object)
-            Me.New(parameterName, dbType, size, srcColumn)
-            _direction = direction
-            _isNullable = isNullable
-            _precision = precision
-            _scale = scale
-            _sourceVersion = srcVersion
-            _value = value
-        End Sub
-
+        ''' <summary>The form the DataSet designer writes into the TableAdapters.</summary>
         Public Sub New(ByVal parameterName As String, ByVal dbType As OleDbType, ByVal size As Integer, ByVal direction As ParameterDirection,
                        ByVal precision As Byte, ByVal scale As Byte, ByVal sourceColumn As String, ByVal sourceVersion As DataRowVersion,
                        ByVal sourceColumnNullMapping As Boolean, ByVal value As Object)
-            Me.New(parameterName, dbType, size, direction, False, precision, scale, sourceColumn, sourceVersion, value)
+            Me.New(parameterName, dbType)
+            _size = size
+            _direction = direction
+            _precision = precision
+            _scale = scale
+            _sourceColumn = If(sourceColumn, "")
+            _sourceVersion = sourceVersion
             _sourceColumnNullMapping = sourceColumnNullMapping
-        End Sub
-
-        ''' <summary>Both of the designer's forms in one: isNullable and sourceColumnNullMapping.</summary>
-        Public Sub New(ByVal parameterName As String, ByVal dbType As OleDbType, ByVal size As Integer, ByVal direction As ParameterDirection,
-                       ByVal isNullable As Boolean, ByVal precision As Byte, ByVal scale As Byte, ByVal sourceColumn As String,
-                       ByVal sourceVersion As DataRowVersion, ByVal sourceColumnNullMapping As Boolean, ByVal value As Object)
-            Me.New(parameterName, dbType, size, direction, isNullable, precision, scale, sourceColumn, sourceVersion, value)
-            _sourceColumnNullMapping = sourceColumnNullMapping
+            _value = value
         End Sub
 
         ''' <summary>The declared type, or the one the value implies (as AddWithValue leaves it).</summary>

@@ -46,14 +46,6 @@ Namespace Global.System.Data.OleDb
             Return Add(New OleDbParameter(parameterName, oleDbType))
         End Function
 
-        Public Overloads Function Add(ByVal parameterName As String, ByVal oleDbType As OleDbType, ByVal size As Integer) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, oleDbType, size))
-        End Function
-
-        Public Overloads Function Add(ByVal parameterName As String, ByVal oleDbType As OleDbType, ByVal size As Integer, ByVal sourceColumn As String) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, oleDbType, size, sourceColumn))
-        End Function
-
         Public Overrides Function Add(ByVal value As Object) As Integer
             Add(CType(value, OleDbParameter))
             Return _items.Count - 1
