@@ -343,24 +343,6 @@ Public Class fmContacts
         End If
     End Sub
 
-    ''' <summary>
-    ''' Escapes text for a DataColumn LIKE pattern, as fmContactList does.
-    ''' </summary>
-    Private Function EscapeFilterValue(ByVal stValue As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each ch As Char In stValue
-            Select Case ch
-                Case "'"c
-                    sb.Append("''")
-                Case "["c, "]"c, "*"c, "%"c
-                    sb.Append("[").Append(ch).Append("]")
-                Case Else
-                    sb.Append(ch)
-            End Select
-        Next
-        Return sb.ToString()
-    End Function
-
     Private Sub txtSearchMobile_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearchMobile.TextChanged
         'search contact by mobile number
         Me.BindingSource.Filter = "fstMobileNo LIKE '%" & EscapeFilterValue(txtSearchMobile.Text) & "%'"

@@ -32,19 +32,7 @@ Public Class fmTemplates
     End Sub
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
-        ' Same escaping as fmVariables: [ ] * % are wrapped in brackets and a quote is doubled.
-        Dim pattern As New System.Text.StringBuilder()
-        For Each ch As Char In ToolStripTextBox1.Text
-            Select Case ch
-                Case "["c, "]"c, "*"c, "%"c
-                    pattern.Append("[").Append(ch).Append("]")
-                Case "'"c
-                    pattern.Append("''")
-                Case Else
-                    pattern.Append(ch)
-            End Select
-        Next
-        BindingSource.Filter = "fstTemplateCode LIKE '%" & pattern.ToString() & "%'"
+        BindingSource.Filter = "fstTemplateCode LIKE '%" & EscapeFilterValue(ToolStripTextBox1.Text) & "%'"
     End Sub
 
     Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError

@@ -27,17 +27,7 @@ Public Class fmUnsubContacts
     End Sub
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
-        Dim search As String = ""
-        For Each ch As Char In ToolStripTextBox1.Text
-            If ch = "["c OrElse ch = "]"c OrElse ch = "*"c OrElse ch = "%"c Then
-                search &= "[" & ch & "]"
-            ElseIf ch = "'"c Then
-                search &= "''"
-            Else
-                search &= ch
-            End If
-        Next
-        BindingSource.Filter = "fstMobileNo LIKE '%" & search & "%'"
+        BindingSource.Filter = "fstMobileNo LIKE '%" & EscapeFilterValue(ToolStripTextBox1.Text) & "%'"
     End Sub
 
 End Class
