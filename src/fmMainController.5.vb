@@ -207,14 +207,11 @@ Partial Public Class fmMainController
     End Sub
     'MNU-------------SCHEDULED SMS-----------------
     Private Sub menuScheduledReschedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuScheduledReschedule.Click
-        Dim stDate As String = ""
         ' Return when the current row has no scheduled date.
         If String.IsNullOrEmpty(dgScheduled.CurrentRow.Cells(1).Value) Then
             Return
         End If
-        ' The date from column 1 in day/month/year form, then a space, then the time text from
-        ' column 2.
-        stDate = FormatDateDMY(CDate(dgScheduled.CurrentRow.Cells(1).Value)) & " " & dgScheduled.CurrentRow.Cells(2).Value
+        ' The date from column 1 plus the time text from column 2.
         fmRescheduleSMS.Show()
         fmRescheduleSMS.cboReschedule.Value = CDate(dgScheduled.CurrentRow.Cells(1).Value).Date + TimeSpan.Parse(dgScheduled.CurrentRow.Cells(2).Value)
     End Sub
