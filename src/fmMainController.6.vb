@@ -45,7 +45,7 @@ Partial Public Class fmMainController
                         sHold2 = "SELECT " & sFld & " FROM tbContacts WHERE fstMobileNo=?"
                         objCmd.CommandText = sHold2
                         objCmd.Parameters.AddWithValue("@MobileNo", objmssg.Phone)
-                        sPass = objCmd.ExecuteScalar
+                        sPass = Convert.ToString(objCmd.ExecuteScalar)
                         objCmd.Parameters.Clear()
                         If Not String.IsNullOrEmpty(sPass) Then
                             If sPass = "" Then
@@ -64,7 +64,7 @@ Partial Public Class fmMainController
                         objCmd.Connection = ocn
                         objCmd.CommandText = sHold2
                         objCmd.Parameters.AddWithValue("@ReplyCode", UCase(Microsoft.VisualBasic.Right(objmssg.Text, objmssg.Text.Length - 1)))
-                        sHold1 = objCmd.ExecuteScalar()
+                        sHold1 = Convert.ToString(objCmd.ExecuteScalar())
                         objCmd.Parameters.Clear()
                         If Not String.IsNullOrEmpty(sHold1) Then
                             sHold1 = QuabelixFormat.GetRealContent(sHold1, objmssg.Phone)
