@@ -431,6 +431,107 @@ Partial Public Class fmMainController
 
     End Sub
 
+    Private Sub menuReplyInbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuReplyInbox.Click
+        If dgInbox.SelectedRows.Count > 1 Then
+            MsgBox("Sorry, please reply 1 sms only!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
+        ElseIf dgInbox.RowCount > 0 Then
+            TabControl2.SelectedIndex = 0
+            txtToMobileNo.Text = dgInbox.CurrentRow.Cells(3).Value
+            txtContents.Focus()
+            ToFinalList()
+        End If
+    End Sub
+
+    Private Sub menuReplyWithContent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuReplyWithContent.Click
+        If dgInbox.SelectedRows.Count > 1 Then
+            MsgBox("Sorry, please reply 1 sms only!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
+        ElseIf dgInbox.RowCount > 0 Then
+            TabControl2.SelectedIndex = 0
+            txtToMobileNo.Text = dgInbox.CurrentRow.Cells(3).Value
+            txtContents.Text = dgInbox.CurrentRow.Cells(6).Value
+            txtContents.SelectionStart = txtContents.TextLength
+            txtContents.Focus()
+            ToFinalList()
+        End If
+    End Sub
+
+    Private Sub menuForwardInbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuForwardInbox.Click
+        If dgInbox.SelectedRows.Count > 1 Then
+            MsgBox("Sorry, please forward 1 sms only!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
+        ElseIf dgInbox.RowCount > 0 Then
+            TabControl2.SelectedIndex = 0
+            txtContents.Text = dgInbox.CurrentRow.Cells(6).Value
+            txtContents.SelectionStart = txtContents.TextLength
+            txtContents.Focus()
+        End If
+    End Sub
+
+    Private Sub menuDeleteInbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuDeleteInbox.Click
+        If dgInbox.Rows.Count > 0 Then
+            If dgInbox.SelectedRows.Count > 0 Then
+                If MsgBox("Delete this record?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Attention") = MsgBoxResult.Yes Then
+                    Dim i As Integer
+                    Dim ocmd As New OleDbCommand
+                    If ocn.State = ConnectionState.Closed Then ocn.Open()
+                    ocmd.Connection = ocn
+                    For i = 0 To dgInbox.Rows.Count - 1
+                        If dgInbox.Rows(i).Selected Then
+                            ocmd.CommandText = "DELETE FROM tbInbox WHERE finInboxID=?"
+                            ocmd.Parameters.Clear()
+                            ocmd.Parameters.AddWithValue("@InboxID", dgInbox.Rows(i).Cells(0).Value)
+                            ocmd.ExecuteNonQuery()
+                        End If
+                    Next
+                    Me.QInboxTableAdapter.Fill(Me.DsSMSbox.qInbox)
+                End If
+            Else
+                MsgBox("Please select sms to delete!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
+            End If
+        End If
+    End Sub
+
+    Private Sub menuDeleteAllInbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuDeleteAllInbox.Click
+        If MsgBox("Delete All records?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Attention") = MsgBoxResult.Yes Then
+            Dim ocmd As New OleDbCommand
+            If ocn.State = ConnectionState.Closed Then ocn.Open()
+            ocmd.Connection = ocn
+            ocmd.CommandText = "DELETE FROM tbInbox"
+            ocmd.ExecuteNonQuery()
+            Me.QInboxTableAdapter.Fill(Me.DsSMSbox.qInbox)
+        End If
+    End Sub
+
+    Private Sub menuAddtoContactInbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuAddtoContactInbox.Click
+        Dim stNo As String = ""
+        If dgInbox.RowCount <= 0 Then
+            Exit Sub
+        End If
+        If dgInbox.SelectedRows.Count = 1 Then
+            Dim ContactName As String = ""
+            ContactName = getContactName(dgInbox.CurrentRow.Cells(3).Value)
+            If ContactName <> "???" Then
+                MsgBox("This is number is already registered as : " & ContactName, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
+                Exit Sub
+            End If
+            fmContacts.Show()
+            stNo = dgInbox.CurrentRow.Cells(3).Value
+            If Strings.Left(stNo, 1) <> "+" Then
+                stNo = cCountryCode & stNo
+            End If
+            fmContacts.txtMobileNo.Text = stNo
+            fmContacts.txtMobileNo.Focus()
+        Else
+            MsgBox("Please select 1 sms only!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Warning")
+        End If
+    End Sub
+
+    Private Sub ManualUnsubToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualUnsubToolStripMenuItem.Click
+        If dgInbox.RowCount > 0 Then
+            If ocn.State = ConnectionState.Closed Then ocn.Open()
+            InsertBlankUnsub(dgInbox.CurrentRow.Cells(3).Value)
+        End If
+    End Sub
+
     Private Sub TabControl2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl2.SelectedIndexChanged
         If TabControl2.SelectedIndex = 0 Then
             txtSMSContent.Visible = False
