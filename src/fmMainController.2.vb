@@ -712,6 +712,7 @@ Partial Public Class fmMainController
         Me.cboRepeatingStartDateTime.Value = Date.Today
 
         Me.lstBoxFinal.Items.Clear()
+        Me.lblFinalCount.Text = ""
         Me.txtToMobileNo.Text = ""
         Me.lstBox.Items.Clear()
         Me.txtContents.Text = ""

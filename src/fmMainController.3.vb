@@ -121,6 +121,8 @@ Partial Public Class fmMainController
         ' month/day/year.
         stSendDate = Me.cboCustomSendDate.Value.Date.ToString("MM/dd/yyyy")
         stSendTime = Me.cboCustomSendDate.Value.TimeOfDay.ToString()
+        ' As in SendRepeating: "hh:mm:ss" without the fractional seconds a picked time carries.
+        stSendTime = Microsoft.VisualBasic.Left(stSendTime, 8)
 
         oBar.Visible = True
         oBar.Value = 0
@@ -236,6 +238,41 @@ Partial Public Class fmMainController
         Me.QOutboxSCDTableAdapter.Fill(Me.DsSMSbox.qOutboxSCD)
         Me.dgScheduled.Columns(0).Visible = False
 
+    End Sub
+
+    Private Sub chkSchedule_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSchedule.CheckedChanged
+        Me.groupboxDateTime.Enabled = Me.chkSchedule.Checked
+        Me.groupboxRepeatingJob.Enabled = Me.chkSchedule.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Sets cboCustomSendDate, which SendScheduled reads, from the day (today plus 0 to 4 days) and
+    ''' the time chosen. "Custom date" or "Custom Time" leaves that part to the picker and enables it.
+    ''' </summary>
+    Private Sub cboDay2Send_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboDay2Send.SelectedIndexChanged, cboTime2Send.SelectedIndexChanged
+        Dim dtSend As DateTime = Me.cboCustomSendDate.Value
+        If Me.cboDay2Send.SelectedIndex >= 0 And Me.cboDay2Send.SelectedIndex <= 4 Then
+            dtSend = Date.Today.AddDays(Me.cboDay2Send.SelectedIndex).Add(dtSend.TimeOfDay)
+        End If
+        Select Case Me.cboTime2Send.SelectedIndex
+            Case 0
+                dtSend = dtSend.Date.Add(New TimeSpan(Now.Hour, Now.Minute, Now.Second))
+            Case 1
+                dtSend = dtSend.Date.AddHours(9)
+            Case 2
+                dtSend = dtSend.Date.AddHours(12)
+            Case 3
+                dtSend = dtSend.Date.AddHours(13)
+            Case 4
+                dtSend = dtSend.Date.AddHours(18)
+        End Select
+        Me.cboCustomSendDate.Value = dtSend
+        Me.cboCustomSendDate.Enabled = (Me.cboDay2Send.SelectedIndex = 5 Or Me.cboTime2Send.SelectedIndex = 5)
+    End Sub
+
+    Private Sub cboRepeatingJob_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRepeatingJob.SelectedIndexChanged
+        Me.txtRepeatingTimes.Enabled = (Me.cboRepeatingJob.SelectedIndex <> 0)
+        Me.cboRepeatingStartDateTime.Enabled = Me.txtRepeatingTimes.Enabled
     End Sub
 
     ''' <summary>

@@ -339,6 +339,24 @@ Partial Public Class fmMainController
         txtCSVFolder.Text = SaveFileDialog.FileName
     End Sub
 
+    Private Sub btnExportFinalList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportFinalList.Click
+        Dim sw As StreamWriter
+        Dim i As Integer
+        If lstBoxFinal.Items.Count = 0 Then
+            MsgBox("No data found, please check final box!", MsgBoxStyle.Critical, "Attention")
+            Exit Sub
+        End If
+        SaveFileDialog.Filter = "Text files (*.txt)|*.txt"
+        If SaveFileDialog.ShowDialog() = DialogResult.OK Then
+            sw = File.CreateText(SaveFileDialog.FileName)
+            For i = 0 To lstBoxFinal.Items.Count - 1
+                sw.WriteLine(lstBoxFinal.Items(i))
+            Next
+            sw.Close()
+            MsgBox("Completed!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Attention")
+        End If
+    End Sub
+
     Private Sub btmOpenFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmOpenFile.Click
         OpenFileDialog.Filter = "Text files (*.txt)|*.txt"
         OpenFileDialog.ShowDialog()

@@ -271,6 +271,24 @@ Partial Public Class fmMainController
         cmGroup = Nothing
     End Sub
 
+    Private Sub btnToFinal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnToFinal.Click
+        ToFinalList()
+    End Sub
+
+    Private Sub btnClearFinal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearFinal.Click
+        lstBoxFinal.Items.Clear()
+        lblFinalCount.Text = ""
+    End Sub
+
+    Private Sub btnClearGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearGroup.Click
+        lstBox.Items.Clear()
+    End Sub
+
+    Private Sub btnClearMobileNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearMobileNo.Click
+        txtToMobileNo.Text = ""
+        lblGrossCount.Text = ""
+    End Sub
+
     ''' <summary>
     ''' True when the number is in tbContactsUnsub.
     ''' </summary>
