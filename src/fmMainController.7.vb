@@ -316,6 +316,24 @@ Partial Public Class fmMainController
         End Try
 
     End Function
+    ''' <summary>
+    ''' Sets the line starting with stKey (as GetCommPort and GetServer find it) in the ini file
+    ''' beside the program to stKey=stValue, or adds it; the other lines stay.
+    ''' </summary>
+    Private Sub SetIniValue(ByVal stFile As String, ByVal stKey As String, ByVal stValue As String)
+        Dim stLines As New List(Of String)(File.ReadAllLines(Application.StartupPath & stFile))
+        Dim blFound As Boolean = False
+        Dim i As Integer
+
+        For i = 0 To stLines.Count - 1
+            If Strings.Left(UCase(stLines(i)), Len(stKey)) = stKey Then
+                stLines(i) = stKey & "=" & stValue
+                blFound = True
+            End If
+        Next
+        If Not blFound Then stLines.Add(stKey & "=" & stValue)
+        File.WriteAllLines(Application.StartupPath & stFile, stLines)
+    End Sub
     Private Sub GetConStr()
         Dim stData As String = ""
         Dim lnPos As Byte = 0

@@ -600,11 +600,9 @@ Partial Public Class fmMainController
         ' "--" means no pause time and skips validation.
         If txtAutoPauseTime.Text <> "--" Then
             If IsNumeric(txtAutoPauseTime.Text) Then
-                Dim bPausetime As Byte
-                ' Numeric text outside 0 to 255 fails the Byte conversion and throws instead of
-                ' showing the message, so only 0 to 255 reach the range check.
+                Dim bPausetime As Double
                 bPausetime = txtAutoPauseTime.Text
-                If bPausetime > 23 Then
+                If bPausetime < 0 Or bPausetime > 23 Then
                     MsgBox("Please enter number between 0 to 23 !", MsgBoxStyle.Critical, "Warning")
                     e.Cancel = True
                 End If

@@ -236,4 +236,68 @@ Partial Public Class fmMainController
         drConfig = Nothing
         cmdConfig = Nothing
     End Sub
+
+    ''' <summary>
+    ''' Writes back what LoadGSettings reads, in the same columns and forms, and the port and server
+    ''' that GetCommPort and GetServer read from data.ini and server.ini.
+    ''' </summary>
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Dim cmdConfig As New OleDbCommand
+        Dim stPort As String = Replace(cboPort.Text, "COM", "")
+
+        Try
+            If ocn.State = ConnectionState.Closed Then
+                ocn.Open()
+            End If
+            cmdConfig.Connection = ocn
+            cmdConfig.CommandText = "UPDATE tbGSettings SET finPort=?,finBaudRate=?,finDataBit=?,finParity=?,finStopbit=?,finFlowControl=?,fstPIN=?,finSendDelay=?,finSendRetry=?,finSendTimeOut=?,fstPrefixCountryCode=?,fblAutoResponse=?," & _
+                                    "fstAutoResponseText=?,fstUnsubCode=?,fstUnsubReplyText=?,fstBirthdaySMStime=?,fstBirthdaySMSText=?,fblPauseOutbox=?,fstPassword=?,fstTeldaReluserID=?,fstTeldaRelpassword=?,fstTeldaRelsenderID=?"
+            cmdConfig.Parameters.AddWithValue("@Port", Val(stPort))
+            cmdConfig.Parameters.AddWithValue("@BaudRate", cboBaudRate.SelectedIndex)
+            cmdConfig.Parameters.AddWithValue("@DataBit", cboDataBits.SelectedIndex)
+            cmdConfig.Parameters.AddWithValue("@Parity", cboParity.SelectedIndex)
+            cmdConfig.Parameters.AddWithValue("@Stopbit", cboStopBits.SelectedIndex)
+            cmdConfig.Parameters.AddWithValue("@FlowControl", cboFlowControl.SelectedIndex)
+            cmdConfig.Parameters.AddWithValue("@PIN", txtPIN.Text)
+            cmdConfig.Parameters.AddWithValue("@SendDelay", Val(txtSendDelay.Text))
+            cmdConfig.Parameters.AddWithValue("@SendRetry", Val(txtSendRetry.Text))
+            cmdConfig.Parameters.AddWithValue("@SendTimeOut", Val(txtTimeout.Text))
+            cmdConfig.Parameters.AddWithValue("@PrefixCountryCode", txtPrefixNumber.Text)
+            cmdConfig.Parameters.AddWithValue("@AutoResponse", chkAutoResponse.Checked)
+            cmdConfig.Parameters.AddWithValue("@AutoResponseText", txtAutoResponseText.Text)
+            cmdConfig.Parameters.AddWithValue("@UnsubCode", txtUnsubcode.Text)
+            cmdConfig.Parameters.AddWithValue("@UnsubReplyText", txtUnsubReplyText.Text)
+            cmdConfig.Parameters.AddWithValue("@BirthdaySMStime", txtBirthdaySMStime.Text)
+            cmdConfig.Parameters.AddWithValue("@BirthdaySMSText", txtBirthdaySMSText.Text)
+            cmdConfig.Parameters.AddWithValue("@PauseOutbox", chkPauseOutbox.Checked)
+            cmdConfig.Parameters.AddWithValue("@Password", txtPassword.Text)
+            cmdConfig.Parameters.AddWithValue("@TeldaReluserID", txtTeldaRelUserID.Text)
+            cmdConfig.Parameters.AddWithValue("@TeldaRelpassword", txtTeldaRelpassword.Text)
+            cmdConfig.Parameters.AddWithValue("@TeldaRelsenderID", txtTeldaRelSenderID.Text)
+            cmdConfig.ExecuteNonQuery()
+
+            cmdConfig.Parameters.Clear()
+            cmdConfig.CommandText = "UPDATE tbSetup SET fstReserverd1=?,fstReserverd2=?,fstReserverd3=?,fstPauseTime=?"
+            cmdConfig.Parameters.AddWithValue("@Proxy", txtProxy.Text)
+            cmdConfig.Parameters.AddWithValue("@NetUserName", txtNetUserName.Text)
+            cmdConfig.Parameters.AddWithValue("@NetPassword", txtNetPassword.Text)
+            cmdConfig.Parameters.AddWithValue("@PauseTime", txtAutoPauseTime.Text)
+            cmdConfig.ExecuteNonQuery()
+
+            SetIniValue("\data.ini", "PORT", stPort)
+            SetIniValue("\server.ini", "SERVER", Replace(cboServer.Text, "Server #", ""))
+
+            Constanta.cCountryCode = txtPrefixNumber.Text
+            Constanta.cUnsubcode = txtUnsubcode.Text
+            MsgBox("Settings saved!", MsgBoxStyle.Information, "Attention")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Warning")
+        End Try
+        cmdConfig.Dispose()
+        cmdConfig = Nothing
+    End Sub
+
+    Private Sub chkAutoResponse_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAutoResponse.CheckedChanged
+        txtAutoResponseText.Enabled = chkAutoResponse.Checked
+    End Sub
 End Class
