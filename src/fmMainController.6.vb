@@ -343,7 +343,7 @@ Partial Public Class fmMainController
         firstColonPos = InStr(txtBirthdaySMStime.Text, ":")
         secondColonPos = InStr((firstColonPos + 1), txtBirthdaySMStime.Text, ":")
 
-        If firstColonPos = 3 And secondColonPos = 6 Then
+        If firstColonPos = 3 And secondColonPos = 6 And txtBirthdaySMStime.Text Like "##:##:##" Then
             hour = Microsoft.VisualBasic.Left(txtBirthdaySMStime.Text, firstColonPos - 1)
             minutes = Microsoft.VisualBasic.Mid(txtBirthdaySMStime.Text, (firstColonPos + 1), (secondColonPos - firstColonPos) - 1)
             seconds = CInt(Microsoft.VisualBasic.Right(txtBirthdaySMStime.Text, 2))
