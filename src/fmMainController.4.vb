@@ -238,6 +238,7 @@ Partial Public Class fmMainController
             sw = File.CreateText(txtCSVFolder.Text)
 
             While rd.Read
+                finFailedID = finFailedID + 1
                 dtFailed = rd!fdtOutboxDate
                 ' Line breaks are flattened so one failed message is one output line.
                 stContent = Replace(rd!fstMessage, vbCr, " ")
@@ -263,7 +264,7 @@ Partial Public Class fmMainController
     ''' Reads txtCSVFile, one contact per line in the tab-separated columns the contact export
     ''' writes: group, mobile no, name, birthdate (dd/MM/yyyy), send birthday SMS, var 1 to 5.
     ''' Rows with UNSUB as group go to tbContactsUnsub, the others through CreateContact. A number
-    ''' already stored is skipped.
+    ''' already stored or unsubscribed is skipped.
     ''' </summary>
     Private Sub ImportContactFromCSV()
         Dim ocmd As New OleDbCommand
@@ -310,7 +311,7 @@ Partial Public Class fmMainController
                     End If
                 ElseIf stMobileNo <> "" Then
                     ' CreateContact adds the group, the contact with var 1 and 2, and the membership.
-                    If CreateContact(Trim(stCol(0)), stMobileNo, stCol(2), stCol(5), stCol(6)) Then
+                    If isInUnsubList(stMobileNo) = False AndAlso CreateContact(Trim(stCol(0)), stMobileNo, stCol(2), stCol(5), stCol(6)) Then
                         ocmd.CommandText = "UPDATE tbContacts SET fdtBirthdate=?,fblSendBirthdaySMS=?,fstVar3=?,fstVar4=?,fstVar5=? WHERE fstMobileNo=?"
                         ocmd.Parameters.Clear()
                         ocmd.Parameters.Add("@Birthdate", OleDbType.Date).Value = oBirth
@@ -324,7 +325,7 @@ Partial Public Class fmMainController
                     End If
                 End If
             Next
-            MsgBox("Total " & lnCount.ToString & " Contact(s) imported!", MsgBoxStyle.Information, "Attention")
+            MsgBox("Total " & lnCount.ToString & " Contact(s) imported!" & vbCrLf & "Total " & (stLines.Length - lnCount).ToString & " line(s) skipped!", MsgBoxStyle.Information, "Attention")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Warning")
         End Try
