@@ -322,7 +322,7 @@ Partial Public Class fmMainController
     Private Sub btnManual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnManual.Click
         Dim sFilename As String = ""
         Try
-            sFilename = CurDir() & "\manual.pdf"
+            sFilename = System.IO.Path.Combine(Application.StartupPath, "manual.pdf")
             Process.Start(sFilename)
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & sFilename, MsgBoxStyle.Critical, "Warning")
