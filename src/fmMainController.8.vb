@@ -523,10 +523,8 @@ Partial Public Class fmMainController
         Dim i, icount As Long
 
         If IsDBNull(txtMobileNo.Text) = False And txtMobileNo.Text <> "" Then
-            ' Tests the list's Text, not its check states, so GetFirstCheckedGroup can still
-            ' return "" here.
-            If IsDBNull(cmbGroupCode.Text) = False And cmbGroupCode.Text <> "" Then
-                stGroupCode = GetFirstCheckedGroup()
+            stGroupCode = GetFirstCheckedGroup()
+            If stGroupCode <> "" Then
                 icount = 0
                 cnSet(cnVal)
                 cmAddContact.Connection = cnVal

@@ -215,8 +215,10 @@ Public Class ExportImportTests
             Assert.Equal("Warning: This mobile number already registered as : Stored", leave("620822"))
             Assert.Equal("", leave("620833"))
             main.txtContactName.Text = "Dan"
+            main.cmbGroupCode.SelectedIndex = 1
             Ui.WhileAnswering(Nothing, AddressOf main.btnAddContact.PerformClick)
             Assert.Equal({"Warning: Please enter Group for this contact!"}, Ui.Messages)
+            Assert.Empty(db.Column("SELECT fstMobileNo FROM tbContacts WHERE fstMobileNo='620833'"))
             main.cmbGroupCode.SetItemChecked(0, True)
             main.cmbGroupCode.SetItemChecked(1, True)
             main.cmbGroupCode.SelectedIndex = 0
