@@ -16,14 +16,31 @@ Public Module GridOnMono
     ''' leaving the grid ends the row edit as .NET's grid does (so a
     ''' row just added reaches the table before Exit's Update), a row about to be deleted stops
     ''' being the grid's current row, and after a row is added or deleted the grid is brought back
-    ''' in line with the BindingSource once the click is done.
+    ''' in line with the BindingSource once the click is done; the navigator's search boxes get
+    ''' their width.
     ''' </summary>
     Public Sub FixBoundGrid(ByVal grid As DataGridView, ByVal source As BindingSource)
         If Type.GetType("Mono.Runtime") Is Nothing Then Return
 
         grid.AllowUserToAddRows = False
 
-        AddHandler grid.Leave, Sub(sender, e) source.EndEdit()
+        AddHandler grid.Leave, Sub(sender, e) EndRowEdit(grid, source)
+
+        For Each nav In grid.FindForm().Controls.OfType(Of BindingNavigator)()
+            If nav.BindingSource IsNot source Then Continue For
+            ' Mono sizes a navigator's text boxes to their text: an empty search box has no width.
+            For Each box In nav.Items.OfType(Of ToolStripTextBox)()
+                box.AutoSize = False
+                box.TextBox.MinimumSize = box.Size
+            Next
+            ' Mono's navigator adds without validating first, as .NET's does: the typed text would
+            ' be lost and a row that cannot be stored would throw from the click.
+            Dim addItem = nav.AddNewItem
+            If addItem IsNot Nothing Then
+                nav.AddNewItem = Nothing
+                AddHandler addItem.Click, Sub(sender, e) If EndRowEdit(grid, source) Then source.AddNew()
+            End If
+        Next
 
         AddHandler source.AddingNew,
             Sub(sender, e)
@@ -40,6 +57,22 @@ Public Module GridOnMono
                 End If
             End Sub
     End Sub
+
+    ''' <summary>
+    ''' Ends the cell and the row edit; a row the table refuses (a blank or repeated key) goes to the
+    ''' grid's DataError, as on .NET, and stays in edit. False when the row was not stored.
+    ''' </summary>
+    Private Function EndRowEdit(ByVal grid As DataGridView, ByVal source As BindingSource) As Boolean
+        If Not grid.EndEdit() Then Return False
+        Try
+            source.EndEdit()
+            Return True
+        Catch ex As DataException
+            GetType(DataGridView).GetMethod("OnDataError", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(
+                grid, {False, New DataGridViewDataErrorEventArgs(ex, 0, source.Position, DataGridViewDataErrorContexts.Commit)})
+            Return False
+        End Try
+    End Function
 
     ''' <summary>
     ''' A grid row too many (the committed row shown twice) is dropped by rebuilding the rows; with

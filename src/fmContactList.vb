@@ -8,6 +8,8 @@ Public Class fmContactList
     Private Sub fmContactList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The connection string is set before the fill so the query uses the configured database.
         Me.TrGroupMembersTempTableAdapter.Connection.ConnectionString = Constanta.cConStr
+        ' Mono's grid and search boxes need this before the first Fill (GridOnMono).
+        FixBoundGrid(Me.dgContact, Me.BindingSource)
         Me.TrGroupMembersTempTableAdapter.FillByContactsTable(Me.DsGroupsContacts.trGroupMembersTemp)
 
         Me.dgContact.Refresh()

@@ -5,6 +5,8 @@ Public Class fmGroupList
     Private Sub fmGroupList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set before the fill so the adapter reads from cConStr.
         Me.TrGroupMembersTempTableAdapter.Connection.ConnectionString = cConStr
+        ' Mono's grid and search box need this before the first Fill (GridOnMono).
+        FixBoundGrid(Me.dgGroup, Me.BindingSource)
         Me.TrGroupMembersTempTableAdapter.FillByGroupOnly(Me.DsGroupsContacts.trGroupMembersTemp)
 
 

@@ -303,9 +303,9 @@ Public Class fmGroups
     Private Sub DataGridView1_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValidated
         If blOK = True Then
             If IsDBNull(Me.DataGridView1.CurrentCell.Value) = False Then
-                ' CellValidated fires after the edit is committed, so this stores the new value
-                ' next to the old one captured above.
-                arCode(inIndex, 2) = Me.DataGridView1.CurrentCell.Value
+                ' The edited text is the new value; Mono raises CellValidated before it stores
+                ' the value in the cell. Stored next to the old one captured above.
+                arCode(inIndex, 2) = Me.DataGridView1.CurrentCell.EditedFormattedValue
             End If
         End If
     End Sub

@@ -8,6 +8,8 @@ Public Class fmUnsubContacts
         ' With constraint checks off, rows that break the dataset schema are still loaded.
         Me.DsGroupsContacts.EnforceConstraints = False
         Me.TbContactsUnsubTableAdapter.Connection.ConnectionString = Constanta.cConStr
+        ' Mono's grid and search box need this before the first Fill (GridOnMono).
+        FixBoundGrid(Me.DataGridView1, Me.BindingSource)
         Me.TbContactsUnsubTableAdapter.Fill(Me.DsGroupsContacts.tbContactsUnsub)
 
     End Sub
