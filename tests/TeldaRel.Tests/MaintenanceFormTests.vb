@@ -1,0 +1,220 @@
+Imports TeldaRel
+
+''' <summary>The maintenance forms' jobs, run through their buttons, read back from the database.</summary>
+Public Class MaintenanceFormTests
+    Private ReadOnly db As New FreshDatabase()
+
+    Private Sub Groups()
+        For Each g In {"FAMILY", "WORK"}
+            db.Exec("INSERT INTO tbGroups (fstGroupCode) VALUES (?)", g)
+        Next
+        For Each c In {({"FAMILY", "0811", "Alice"}), ({"WORK", "0822", "Bob"}), ({"FAMILY", "0833", "Carol"})}
+            db.Exec("INSERT INTO tbContacts (fstGroupCode,fstMobileNo,fstContactName) VALUES (?,?,?)", c(0), c(1), c(2))
+            db.Exec("INSERT INTO tbGroupMembers (fstGroupCode,fstMobileNo) VALUES (?,?)", c(0), c(1))
+        Next
+    End Sub
+
+    ''' <summary>Runs action and presses Yes on every message box it asks.</summary>
+    Private Shared Sub AnsweringYes(action As Action)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick,
+                Sub()
+                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType().Name = "MessageBoxForm" AndAlso m.Visible).ToList()
+                        f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
+                    Next
+                End Sub
+            t.Start()
+            action()
+            t.Stop()
+        End Using
+    End Sub
+
+    Private Shared Function GridColumn(grid As DataGridView, cell As Integer) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(cell).Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub GroupRenameAndDeleteCarryMembersAndContactsAndBlankRowShowsFormMessage()
+        Groups()
+        Dim form As New fmGroups()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = form.DataGridView1
+            grid.CurrentCell = grid.Rows(1).Cells(0)
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "OFFICE"
+            grid.EndEdit()
+            form.bsGroupsContacts.EndEdit()
+            Ui.WhileAnswering(Nothing, AddressOf form.btnExit.PerformClick)
+            Assert.Empty(Ui.Messages)
+            Assert.Equal({"FAMILY", "OFFICE"}, db.Column("SELECT fstGroupCode FROM tbGroups ORDER BY fstGroupCode"))
+            Assert.Equal({"OFFICE"}, db.Column("SELECT fstGroupCode FROM tbGroupMembers WHERE fstMobileNo='0822'"))
+            Assert.Equal({"OFFICE"}, db.Column("SELECT fstGroupCode FROM tbContacts WHERE fstMobileNo='0822'"))
+        Finally
+            form.Dispose()
+        End Try
+
+        form = New fmGroups()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Assert.Equal("Total : 2 member(s)", form.lblMembersCount.Text)
+            form.BindingNavigatorAddNewItem.PerformClick()
+            Application.DoEvents()
+            Ui.WhileAnswering(Nothing, AddressOf form.BindingNavigatorAddNewItem.PerformClick)
+            Assert.Equal(1, Ui.Messages.Count)
+            Assert.EndsWith(": Column 'fstGroupCode' does not allow nulls.", Ui.Messages(0))
+            form.bsGroupsContacts.CancelEdit()
+
+            form.DataGridView1.CurrentCell = form.DataGridView1.Rows(0).Cells(0)
+            AnsweringYes(AddressOf form.BindingNavigatorDeleteItem.PerformClick)
+            Ui.WhileAnswering(Nothing, AddressOf form.btnExit.PerformClick)
+            Assert.Empty(Ui.Messages)
+            Assert.Equal({"OFFICE"}, db.Column("SELECT fstGroupCode FROM tbGroups"))
+            Assert.Equal({"0822"}, db.Column("SELECT fstMobileNo FROM tbGroupMembers"))
+            Assert.Equal({"0822"}, db.Column("SELECT fstMobileNo FROM tbContacts"))
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GroupMembersSearchAndSaveWriteTheTickedContacts()
+        Groups()
+        Dim form As New fmGroupMembers("WORK", False)
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = form.dgridContact
+            Assert.Equal({"Bob"}, GridColumn(grid, 4).Where(Function(n, i) CBool(grid.Rows(i).Cells(1).Value)))
+            form.txtSearchName.Text = "car"
+            Assert.Equal({"Carol"}, GridColumn(grid, 4))
+            form.txtSearchName.Text = ""
+            form.txtSearchMobile.Text = "81"
+            Assert.Equal({"Alice"}, GridColumn(grid, 4))
+            form.txtSearchMobile.Text = ""
+            grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(4).Value) = "Carol").Cells(1).Value = True
+            form.btnInsert.PerformClick()
+            Assert.Equal({"0822", "0833"}, GridColumn(form.dgSelected, 0))
+            form.btnSave.PerformClick()
+            Assert.Equal({"0822", "0833"}, db.Column("SELECT fstMobileNo FROM tbGroupMembers WHERE fstGroupCode='WORK' ORDER BY fstMobileNo"))
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ContactAndGroupListsHandThePicksToTheMainWindow()
+        Groups()
+        Dim main = TeldaRel.My.MyProject.Forms.fmMainController
+        Dim contacts As New fmContactList("1")
+        Dim groupList As New fmGroupList()
+        Try
+            main.txtToMobileNo.Text = "0800"
+            contacts.Show()
+            Application.DoEvents()
+            contacts.ToolStripSearchName.Text = "o"
+            Assert.Equal({"Bob", "Carol"}, GridColumn(contacts.dgContact, 2))
+            contacts.ToolStripSearchName.Text = ""
+            For Each r In contacts.dgContact.Rows.Cast(Of DataGridViewRow)().Where(Function(x) CStr(x.Cells(2).Value) <> "Alice")
+                r.Cells(1).Value = True
+            Next
+            contacts.btnOk.PerformClick()
+            Assert.Equal("0800" & vbCrLf & "0822" & vbCrLf & "0833" & vbCrLf, main.txtToMobileNo.Text)
+
+            groupList.Show()
+            Application.DoEvents()
+            groupList.ToolStripTextBox1.Text = "wo"
+            Assert.Equal({"WORK"}, GridColumn(groupList.dgGroup, 2))
+            groupList.dgGroup.Rows(0).Cells(1).Value = True
+            groupList.btnOk.PerformClick()
+            Assert.Equal({"WORK"}, main.lstBox.Items.Cast(Of String)())
+        Finally
+            contacts.Dispose()
+            groupList.Dispose()
+            TeldaRel.My.MyProject.Forms.fmMainController = Nothing
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ContactDeleteRemovesContactAndMembership()
+        Groups()
+        Dim form As New fmContacts()
+        Try
+            form.Show()
+            form.txtMobileNo.Text = "0833"
+            AnsweringYes(AddressOf form.btnDelete.PerformClick)
+            Assert.Equal({"0811", "0822"}, db.Column("SELECT fstMobileNo FROM tbContacts ORDER BY fstMobileNo"))
+            Assert.Equal({"0811", "0822"}, db.Column("SELECT fstMobileNo FROM tbGroupMembers ORDER BY fstMobileNo"))
+            Assert.Equal({"Alice", "Bob"}, GridColumn(form.DataGridView1, form.FstContactNameDataGridViewTextBoxColumn.Index))
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InternalContactSaveUpdateRefusesDuplicateNameSearchAndDelete()
+        Dim form As New fmInternalContacts()
+        Try
+            form.Show()
+            Dim messages As New List(Of String)
+            For Each c In {({"D1", "Dr. Ann", "Room 1"}), ({"D1", "Dr. Ann B", "Room 2"}), ({"D2", "Dr. Ann B", "Room 3"}), ({"D3", "Dr. Budi", "Room 4"})}
+                form.txtID.Text = c(0)
+                form.txtName.Text = c(1)
+                form.txtAddress.Text = c(2)
+                Ui.WhileAnswering(Nothing, AddressOf form.btnSave.PerformClick)
+                messages.AddRange(Ui.Messages)
+            Next
+            Assert.Equal({"Warning: Dr. Ann B is already exist in database with id : D1 !!!"}, messages)
+            Assert.Equal({"D1|Dr. Ann B|Room 2", "D3|Dr. Budi|Room 4"}, db.Column("SELECT fstID||'|'||fstName||'|'||fstAddress FROM tbInternalContacts ORDER BY fstID"))
+
+            form.txtSearchName.Text = "bud"
+            Assert.Equal({"D3"}, GridColumn(form.DataGridView1, 0))
+            form.txtSearchID.Text = "1"
+            Assert.Equal({"D1"}, GridColumn(form.DataGridView1, 0))
+
+            form.txtID.Text = "D1"
+            AnsweringYes(AddressOf form.btnDelete.PerformClick)
+            Assert.Equal({"D3"}, db.Column("SELECT fstID FROM tbInternalContacts"))
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Adds a row with the navigator's Add, fills it as the user would and presses Exit.</summary>
+    Private Shared Sub AddRowAndExit(form As Form, add As ToolStripItem, source As BindingSource, exitButton As Button, ParamArray values() As String)
+        form.Show()
+        Application.DoEvents()
+        add.PerformClick()
+        Application.DoEvents()
+        Dim row = CType(source.Current, DataRowView)
+        For i = 0 To values.Length - 1
+            row(i) = values(i)
+        Next
+        source.EndEdit()
+        Ui.WhileAnswering(Nothing, AddressOf exitButton.PerformClick)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub RegCodeVariableAndTemplateAreSavedAndReadBackWhereTheProgramUsesThem()
+        Dim reg As New fmAutoRegCode()
+        AddRowAndExit(reg, reg.BindingNavigatorAddNewItem, reg.BindingSource, reg.btnExit, "JOIN")
+        reg.Dispose()
+        reg = New fmAutoRegCode()
+        reg.Show()
+        Assert.Equal({"JOIN"}, GridColumn(reg.DataGridView1, 0))
+        reg.Dispose()
+
+        Dim vars As New fmVariables()
+        AddRowAndExit(vars, vars.BindingNavigatorAddNewItem, vars.BindingSource, vars.btnExit, "SHOP", "Toko Maju")
+        vars.Dispose()
+        Assert.Equal("Welcome to Toko Maju", QuabelixFormat.GetRealContent("Welcome to <SHOP>", "0811"))
+
+        Dim templates As New fmTemplates()
+        AddRowAndExit(templates, templates.BindingNavigatorAddNewItem, templates.BindingSource, templates.btnExit, "PROMO", "Sale at <SHOP>")
+        templates.Dispose()
+        Assert.Equal({"Sale at <SHOP>"}, db.Column("SELECT fstTemplateContent FROM tbTemplates WHERE fstTemplateCode='PROMO'"))
+    End Sub
+End Class
