@@ -23,7 +23,7 @@ Public Class fmVariables
         Try
             Me.TbVariablesTableAdapter.Update(Me.DsSettings.tbVariables)
 
-        Catch ex As System.ExecutionEngineException
+        Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Warning")
         End Try
 

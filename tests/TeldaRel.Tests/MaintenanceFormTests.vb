@@ -184,6 +184,12 @@ Public Class MaintenanceFormTests
 
     ''' <summary>Adds a row with the navigator's Add, fills it as the user would and presses Exit.</summary>
     Private Shared Sub AddRowAndExit(form As Form, add As ToolStripItem, source As BindingSource, exitButton As Button, ParamArray values() As String)
+        AddRow(form, add, source, values)
+        Ui.WhileAnswering(Nothing, AddressOf exitButton.PerformClick)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    Private Shared Sub AddRow(form As Form, add As ToolStripItem, source As BindingSource, ParamArray values() As String)
         form.Show()
         Application.DoEvents()
         add.PerformClick()
@@ -193,8 +199,6 @@ Public Class MaintenanceFormTests
             row(i) = values(i)
         Next
         source.EndEdit()
-        Ui.WhileAnswering(Nothing, AddressOf exitButton.PerformClick)
-        Assert.Empty(Ui.Messages)
     End Sub
 
     <Fact>
@@ -211,6 +215,13 @@ Public Class MaintenanceFormTests
         AddRowAndExit(vars, vars.BindingNavigatorAddNewItem, vars.BindingSource, vars.btnExit, "SHOP", "Toko Maju")
         vars.Dispose()
         Assert.Equal("Welcome to Toko Maju", QuabelixFormat.GetRealContent("Welcome to <SHOP>", "0811"))
+        vars = New fmVariables()
+        AddRow(vars, vars.BindingNavigatorAddNewItem, vars.BindingSource, "SHOP", "Toko Lain")
+        Ui.WhileAnswering(Nothing, AddressOf vars.btnExit.PerformClick)
+        Assert.True(vars.IsDisposed)
+        Assert.Equal(1, Ui.Messages.Count)
+        Assert.StartsWith("Warning: ", Ui.Messages(0))
+        Assert.Equal({"Toko Maju"}, db.Column("SELECT fstContent FROM tbVariables"))
 
         Dim templates As New fmTemplates()
         AddRowAndExit(templates, templates.BindingNavigatorAddNewItem, templates.BindingSource, templates.btnExit, "PROMO", "Sale at <SHOP>")
