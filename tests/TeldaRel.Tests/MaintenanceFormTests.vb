@@ -228,4 +228,32 @@ Public Class MaintenanceFormTests
         templates.Dispose()
         Assert.Equal({"Sale at <SHOP>"}, db.Column("SELECT fstTemplateContent FROM tbTemplates WHERE fstTemplateCode='PROMO'"))
     End Sub
+
+    <Fact>
+    Public Sub RescheduleOkMovesTheSelectedJobAndCancelLeavesIt()
+        db.Exec("INSERT INTO tbOutboxSCD (fdtOutboxSCDDate,fstOutboxSCDTime,fstMobileNo,fstMessage) VALUES ('2026-12-20 00:00:00','08:00:00','0811','a')")
+        db.Exec("INSERT INTO tbOutboxSCD (fdtOutboxSCDDate,fstOutboxSCDTime,fstMobileNo,fstMessage) VALUES ('2026-12-21 00:00:00','09:00:00','0822','b')")
+        Dim main = TeldaRel.My.MyProject.Forms.fmMainController
+        Try
+            main.QOutboxSCDTableAdapter.Connection.ConnectionString = Constanta.cConStr
+            main.QOutboxSCDTableAdapter.Fill(main.DsSMSbox.qOutboxSCD)
+            Dim grid = main.dgScheduled
+            grid.BindingContext = New BindingContext()
+            For Each answer In {"Cancel", "OK"}
+                grid.CurrentCell = grid.Rows(1).Cells(1)
+                grid.Rows(1).Selected = True
+                main.menuScheduledReschedule.PerformClick()
+                Dim dialog = TeldaRel.My.MyProject.Forms.fmRescheduleSMS
+                Assert.Equal(#12/21/2026 9:00:00 AM#, dialog.cboReschedule.Value)
+                dialog.cboReschedule.Value = #12/25/2026 10:30:00 AM#
+                If answer = "OK" Then dialog.OK_Button.PerformClick() Else dialog.Cancel_Button.PerformClick()
+                Assert.False(dialog.Visible)
+            Next
+            Assert.Equal({"2026-12-20 00:00:00|08:00:00", "2026-12-25 00:00:00|10:30:00"},
+                         db.Column("SELECT fdtOutboxSCDDate||'|'||fstOutboxSCDTime FROM tbOutboxSCD ORDER BY finOutboxSCDid"))
+            Assert.Equal("10:30:00", CStr(grid.Rows(1).Cells(2).Value))
+        Finally
+            TeldaRel.My.MyProject.Forms.fmMainController = Nothing
+        End Try
+    End Sub
 End Class
