@@ -104,10 +104,6 @@ Public Class fmGroups
                             odCommand.Parameters.AddWithValue("@OldGroupCode", arCode(inI, 1))
                             lnDummy = odCommand.ExecuteScalar
 
-                            ' Only the first differing pair is carried over per call. CreateArray
-                            ' below then clears the rest.
-                            Exit For
-
                         End If
                     End If
 

@@ -45,12 +45,16 @@ Public Class MaintenanceFormTests
             grid.BeginEdit(True)
             grid.EditingControl.Text = "OFFICE"
             grid.EndEdit()
+            grid.CurrentCell = grid.Rows(0).Cells(0)
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "HOME"
+            grid.EndEdit()
             form.bsGroupsContacts.EndEdit()
             Ui.WhileAnswering(Nothing, AddressOf form.btnExit.PerformClick)
             Assert.Empty(Ui.Messages)
-            Assert.Equal({"FAMILY", "OFFICE"}, db.Column("SELECT fstGroupCode FROM tbGroups ORDER BY fstGroupCode"))
-            Assert.Equal({"OFFICE"}, db.Column("SELECT fstGroupCode FROM tbGroupMembers WHERE fstMobileNo='0822'"))
-            Assert.Equal({"OFFICE"}, db.Column("SELECT fstGroupCode FROM tbContacts WHERE fstMobileNo='0822'"))
+            Assert.Equal({"HOME", "OFFICE"}, db.Column("SELECT fstGroupCode FROM tbGroups ORDER BY fstGroupCode"))
+            Assert.Equal({"HOME", "OFFICE", "HOME"}, db.Column("SELECT fstGroupCode FROM tbGroupMembers ORDER BY fstMobileNo"))
+            Assert.Equal({"HOME", "OFFICE", "HOME"}, db.Column("SELECT fstGroupCode FROM tbContacts ORDER BY fstMobileNo"))
         Finally
             form.Dispose()
         End Try
