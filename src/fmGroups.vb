@@ -104,10 +104,6 @@ Public Class fmGroups
                             odCommand.Parameters.AddWithValue("@OldGroupCode", arCode(inI, 1))
                             lnDummy = odCommand.ExecuteScalar
 
-                            ' Only the first differing pair is carried over per call. CreateArray
-                            ' below then clears the rest.
-                            Exit For
-
                         End If
                     End If
 
@@ -303,9 +299,9 @@ Public Class fmGroups
     Private Sub DataGridView1_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValidated
         If blOK = True Then
             If IsDBNull(Me.DataGridView1.CurrentCell.Value) = False Then
-                ' CellValidated fires after the edit is committed, so this stores the new value
-                ' next to the old one captured above.
-                arCode(inIndex, 2) = Me.DataGridView1.CurrentCell.Value
+                ' The edited text is the new value; Mono raises CellValidated before it stores
+                ' the value in the cell. Stored next to the old one captured above.
+                arCode(inIndex, 2) = Me.DataGridView1.CurrentCell.EditedFormattedValue
             End If
         End If
     End Sub
