@@ -495,6 +495,12 @@ Partial Public Class fmMainController
         tmrSendBox.Enabled = True
     End Sub
 
+    Private Sub CopyMobileNumberToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyMobileNumberToolStripMenuItem2.Click
+        If dgOutbox.RowCount > 0 Then
+            Clipboard.SetText(dgOutbox.CurrentRow.Cells(3).Value)
+        End If
+    End Sub
+
     Private Sub mnuSentResend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSentResend.Click
         If dgSent.RowCount > 0 Then
             ' Only the current row's mobile number is checked, but every selected row is resent

@@ -40,6 +40,11 @@ Partial Public Class fmMainController
             MsgBox("Please select 1 sms only!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Warning")
         End If
     End Sub
+    Private Sub CopyMobileNumberToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyMobileNumberToolStripMenuItem1.Click
+        If dgSent.RowCount > 0 Then
+            Clipboard.SetText(dgSent.CurrentRow.Cells(3).Value)
+        End If
+    End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ImportContactFromCSV()
     End Sub
@@ -142,6 +147,7 @@ Partial Public Class fmMainController
             ' The caret goes to the end so further typing appends to the copied message.
             txtContents.SelectionStart = txtContents.TextLength
             txtContents.Focus()
+            ToFinalList()
         End If
     End Sub
     Private Sub menuFailedDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFailedDelete.Click
@@ -205,6 +211,11 @@ Partial Public Class fmMainController
             MsgBox("Please select 1 sms only!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Warning")
         End If
     End Sub
+    Private Sub CopyMobileNumberToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyMobileNumberToolStripMenuItem3.Click
+        If dgFailed.RowCount > 0 Then
+            Clipboard.SetText(dgFailed.CurrentRow.Cells(3).Value)
+        End If
+    End Sub
     'MNU-------------SCHEDULED SMS-----------------
     Private Sub menuScheduledReschedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuScheduledReschedule.Click
         ' Return when the current row has no scheduled date.
@@ -252,6 +263,40 @@ Partial Public Class fmMainController
             dgScheduled.Columns(0).Visible = False
         End If
     End Sub
+    Private Sub DeleteAllExpiredJobsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteAllExpiredJobsToolStripMenuItem.Click
+        If MsgBox("Delete All expired jobs?", MsgBoxStyle.OkOnly + MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "Attention") = MsgBoxResult.Yes Then
+            MoveSCD2Outbox(True, "fdtOutboxSCDDate < ? OR (fdtOutboxSCDDate = ? AND fstOutboxSCDTime <= ?)", Date.Today, Date.Today, Date.Now.ToString("HH:mm:ss"))
+        End If
+    End Sub
+    Private Sub DeleteAllExpiredJobsForTodayOnlyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteAllExpiredJobsForTodayOnlyToolStripMenuItem.Click
+        If MsgBox("Delete All today's expired jobs?", MsgBoxStyle.OkOnly + MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "Attention") = MsgBoxResult.Yes Then
+            MoveSCD2Outbox(True, "fdtOutboxSCDDate = ? AND fstOutboxSCDTime <= ?", Date.Today, Date.Now.ToString("HH:mm:ss"))
+        End If
+    End Sub
+    Private Sub SendOutAllTodaysScheduleincludeExpiredJobsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendOutAllTodaysScheduleincludeExpiredJobsToolStripMenuItem.Click
+        MoveSCD2Outbox(False, "fdtOutboxSCDDate = ?", Date.Today)
+    End Sub
+    Private Sub SendOutAllTodaysScheduleExcludeTodaysExpiredToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendOutAllTodaysScheduleExcludeTodaysExpiredToolStripMenuItem.Click
+        MoveSCD2Outbox(False, "fdtOutboxSCDDate = ? AND fstOutboxSCDTime > ?", Date.Today, Date.Now.ToString("HH:mm:ss"))
+    End Sub
+    Private Sub SendOutAllTodaysExpiredScheduleOnlyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendOutAllTodaysExpiredScheduleOnlyToolStripMenuItem.Click
+        MoveSCD2Outbox(False, "fdtOutboxSCDDate = ? AND fstOutboxSCDTime <= ?", Date.Today, Date.Now.ToString("HH:mm:ss"))
+    End Sub
+    Private Sub SendOutAllTomorrowsScheduleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendOutAllTomorrowsScheduleToolStripMenuItem.Click
+        MoveSCD2Outbox(False, "fdtOutboxSCDDate = ?", Date.Today.AddDays(1))
+    End Sub
+    Private Sub SendOutAllThisMonthsScheduleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendOutAllThisMonthsScheduleToolStripMenuItem.Click
+        Dim dtFirst As New Date(Date.Today.Year, Date.Today.Month, 1)
+        MoveSCD2Outbox(False, "fdtOutboxSCDDate >= ? AND fdtOutboxSCDDate < ?", dtFirst, dtFirst.AddMonths(1))
+    End Sub
+    Private Sub SendOutAllExpiredJobsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendOutAllExpiredJobsToolStripMenuItem.Click
+        MoveAllExpiredSCD2Outbox()
+    End Sub
+    Private Sub CopyMobileNumberToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyMobileNumberToolStripMenuItem4.Click
+        If dgScheduled.RowCount > 0 Then
+            Clipboard.SetText(dgScheduled.CurrentRow.Cells(4).Value)
+        End If
+    End Sub
     Private Sub cboContactVar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboContactVar.SelectedIndexChanged
         ' Appends the chosen variable at the end of the message text, not at the caret.
         txtContents.Text = txtContents.Text & cboContactVar.Text
@@ -288,10 +333,10 @@ Partial Public Class fmMainController
         If ocn.State = ConnectionState.Closed Then ocn.Open()
         d = Date.Today
         stCurrentTime = TimeOfDay.ToString("HH:mm:ss")
-        ' The unpadded hour is compared with the first two characters of the setting. Hour 14
+        ' The padded hour is compared with the first two characters of the setting. Hour 14
         ' matches "14:30:00", so together with the check above the pass runs between 14:30:00 and
         ' 14:59:59.
-        If TimeOfDay.Hour.ToString = Strings.Left(txtBirthdaySMStime.Text, 2) Then
+        If TimeOfDay.ToString("HH") = Strings.Left(txtBirthdaySMStime.Text, 2) Then
             ocmd2.Connection = ocn
             ocmd3.Connection = ocn
             stSQL = "SELECT fstMobileNo FROM tbContacts WHERE fblSendBirthdaySMS=TRUE AND DAY(fdtBirthdate)=" & iDay.ToString & " AND MONTH(fdtBirthDate)=" & iMonth.ToString & " AND (fdtLastBirthdaySMS < #" & FormatDateMDY(Date.Today) & "# OR fdtLastBirthDaySMS IS NULL)"

@@ -397,6 +397,12 @@ Partial Public Class fmMainController
         BindingSourceInbox.Filter = ("fstMobileNo LIKE '%" & Replace(txtSearchInbox.Text, "'", "''") & "%' OR fstMessage LIKE '%" & Replace(txtSearchInbox.Text, "'", "''") & "%'")
     End Sub
 
+    Private Sub CopyMobileNumberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyMobileNumberToolStripMenuItem.Click
+        If dgInbox.RowCount > 0 Then
+            Clipboard.SetText(dgInbox.CurrentRow.Cells(3).Value)
+        End If
+    End Sub
+
     Private Sub txtSearchOutbox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearchOutbox.TextChanged
         BindingSourceOutbox.Filter = ("fstMobileNo LIKE '%" & Replace(txtSearchOutbox.Text, "'", "''") & "%' OR fstMessage LIKE '%" & Replace(txtSearchOutbox.Text, "'", "''") & "%'")
     End Sub

@@ -230,6 +230,71 @@ Partial Public Class fmMainController
 
         End Try
     End Function
+
+    ''' <summary>
+    ''' Sends every tbOutbox row with finStatus 0 through SendTeldaRel with the Settings tab's user
+    ''' ID, password and sender ID. Each row moves to tbSent with the gateway's message id, or to
+    ''' tbFailed when the answer starts with "-" or is empty, in the columns SendOutbox writes.
+    ''' </summary>
+    Private Sub SendOutboxTeldaRel()
+        Dim myCmd, myCmd2 As OleDbCommand
+        Dim reader As OleDbDataReader
+        Dim stText As String
+        Dim stMessage As String
+        If Me.chkPauseOutbox.Checked = False Then
+            myCmd = New OleDbCommand
+            myCmd2 = New OleDbCommand
+            If ocn.State = ConnectionState.Closed Or ocn.State = ConnectionState.Broken Then
+                ocn.Open()
+            End If
+            myCmd.Connection = ocn
+            myCmd2.Connection = ocn
+            myCmd.CommandText = "SELECT fstMobileNo,fstMessage,finOutboxID,fbyLongSMS,fbyEncodingSMS,fblAlertSMS FROM tbOutbox WHERE finStatus=0 ORDER BY fdtOutboxDate"
+            reader = myCmd.ExecuteReader()
+            Do While reader.Read
+                ' SendTeldaRel disables the server after a connection error.
+                If Me.chkPauseOutbox.Checked = True Or btnDisconnectServer.Enabled = False Then
+                    Exit Do
+                End If
+                stText = reader.Item(1).ToString()
+                If Me.btnReg.Enabled = True Then
+                    stText = stText & "* Powered by Northwind Labs SMS Broadcast System. Please Activate Software To Remove This Message *"
+                End If
+                If isUnicode(stText) Then
+                    stMessage = ConvertToUTF16(stText)
+                Else
+                    stMessage = formatContentSMS(stText)
+                End If
+                ' SendTeldaRel puts "%2B" in front of the number itself.
+                stMessage = SendTeldaRel(txtTeldaRelUserID.Text, txtTeldaRelpassword.Text, txtTeldaRelSenderID.Text, Replace(reader.Item(0).ToString(), "+", ""), stMessage, reader.Item(5), stText)
+                If stMessage = "" Or Microsoft.VisualBasic.Left(stMessage, 1) = "-" Then
+                    myCmd2.CommandText = "INSERT INTO tbFailed (fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,fstExceptionMsg,fblRead,fstOutboxRef,fbyLongSMS,fbyEncodingSMS,fblAlertSMS,fblRetry) VALUES(?,?,?,?,'Negative response (might be inssuficient balance)',0,'',?,?,?,False)"
+                    blFailed = True
+                Else
+                    ' The text before the first comma is the message id, as in SendOutbox.
+                    myCmd2.CommandText = "INSERT INTO tbSent (fdtSentDate,fstSentTime,fstMobileNo,fstMessage,finStatus,finMessageID,fblRead,fstOutboxRef,fbyLongSMS,fbyEncodingSMS,fblAlertSMS) VALUES(?,?,?,?,2," & CLng(Val(stMessage)).ToString() & ",0,'',?,?,?)"
+                    blSent = True
+                End If
+                myCmd2.Parameters.Clear()
+                myCmd2.Parameters.AddWithValue("@Date", Date.Today)
+                myCmd2.Parameters.AddWithValue("@Time", getNowTimeStr())
+                myCmd2.Parameters.AddWithValue("@MobileNo", reader.Item(0).ToString())
+                myCmd2.Parameters.AddWithValue("@Message", reader.Item(1).ToString())
+                myCmd2.Parameters.AddWithValue("@LongSMS", reader.Item(3))
+                myCmd2.Parameters.AddWithValue("@EncodingSMS", reader.Item(4))
+                myCmd2.Parameters.AddWithValue("@AlertSMS", reader.Item(5))
+                myCmd2.ExecuteNonQuery()
+                myCmd2.Parameters.Clear()
+                myCmd2.CommandText = "DELETE FROM tbOutbox WHERE finOutboxID=?"
+                myCmd2.Parameters.AddWithValue("@OutboxID", reader.Item(2))
+                myCmd2.ExecuteNonQuery()
+                blOutbox = True
+            Loop
+            reader.Close()
+            myCmd.Dispose()
+            myCmd2.Dispose()
+        End If
+    End Sub
     Private Sub txtTeldaRelSenderID_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTeldaRelSenderID.Validating
         Dim stSenderID As String
 
@@ -243,6 +308,29 @@ Partial Public Class fmMainController
         tmrReadInbox.Enabled = False
         ReadInboxOlder()
         tmrReadInbox.Enabled = True
+    End Sub
+    Private Sub tmrSMSBox_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrSMSBox.Tick
+        tmrSMSBox.Enabled = False
+        If objSMS.IsConnected Then
+            SendOutbox()
+        End If
+        RefreshBox()
+        tmrSMSBox.Enabled = True
+    End Sub
+    Private Sub tmrSendBox_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrSendBox.Tick
+        ' Runs only while the TeldaRel server is enabled (DISABLE TeldaRel is then clickable).
+        tmrSendBox.Enabled = False
+        If btnDisconnectServer.Enabled Then
+            SendOutboxTeldaRel()
+        End If
+        tmrSendBox.Enabled = btnDisconnectServer.Enabled
+    End Sub
+    Private Sub tmrSchedule_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrSchedule.Tick
+        tmrSchedule.Enabled = False
+        MoveAllExpiredSCD2Outbox()
+        SendBirthdaySMS()
+        CheckAutoPause()
+        tmrSchedule.Enabled = True
     End Sub
     Private Sub btnConnectServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectServer.Click
         btnConnectServer.Enabled = False

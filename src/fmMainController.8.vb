@@ -698,6 +698,38 @@ Partial Public Class fmMainController
     End Sub
 
     ''' <summary>
+    ''' Moves the scheduled rows matching stWhere (its ? marks filled from values) to tbOutbox, or
+    ''' only deletes them when blDeleteOnly, then refreshes the grids as MoveAllExpiredSCD2Outbox does.
+    ''' </summary>
+    Private Sub MoveSCD2Outbox(ByVal blDeleteOnly As Boolean, ByVal stWhere As String, ByVal ParamArray values() As Object)
+        Dim cmMove As New OleDbCommand
+        Dim v As Object
+
+        Try
+            If ocn.State = ConnectionState.Closed Or ocn.State = ConnectionState.Broken Then
+                ocn.Open()
+            End If
+            cmMove.Connection = ocn
+            For Each v In values
+                cmMove.Parameters.AddWithValue("@Value", v)
+            Next
+            If blDeleteOnly = False Then
+                cmMove.CommandText = "INSERT INTO tbOutbox (fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,finStatus,finMessageID,fblRead,fstOutboxRef,fbyLongSMS,fbyEncodingSMS,fblAlertSMS) SELECT fdtOutboxSCDDate,fstOutboxSCDTime,fstMobileNo,fstMessage,0,0,0,'',fbyLongSMS,fbyEncodingSMS,fblAlertSMS FROM tbOutboxSCD WHERE " & stWhere
+                cmMove.ExecuteNonQuery()
+            End If
+            cmMove.CommandText = "DELETE FROM tbOutboxSCD WHERE " & stWhere
+            cmMove.ExecuteNonQuery()
+
+            blOutbox = True
+            blOutboxSCD = True
+            RefreshBox()
+        Catch excError As Exception
+            MsgBox(excError.Message)
+        End Try
+        cmMove.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Refills each box whose flag is set, hides its ID column again and clears the flag.
     ''' </summary>
     Private Sub RefreshBox()
