@@ -42,6 +42,17 @@ Public Module GridOnMono
     End Sub
 
     ''' <summary>
+    ''' Mono sizes a ToolStripTextBox by its text, so an empty search box on a grid's navigator has
+    ''' no width to click into; under Mono the designed width (100) is kept as its least width.
+    ''' </summary>
+    Public Sub FixSearchBox(ByVal ParamArray boxes() As ToolStripTextBox)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        For Each box As ToolStripTextBox In boxes
+            box.Control.MinimumSize = New Size(100, 0)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' A grid row too many (the committed row shown twice) is dropped by rebuilding the rows; with
     ''' no current row (after a Delete) the current item's row becomes the current row again.
     ''' </summary>

@@ -60,6 +60,7 @@ Partial Public Class fmMainController
         dgSent.Columns.Item(0).Visible = False
         dgFailed.Columns.Item(0).Visible = False
         dgScheduled.Columns.Item(0).Visible = False
+        FixSearchBox(txtSearchInbox, txtSearchOutbox, txtSearchSent, txtSearchFailed, txtSearchScheduled)
 
 
         objSMS.License.Company = "EXAMPLE SYSTEMS"
