@@ -573,7 +573,7 @@ Partial Public Class fmMainController
         If dgSent.SelectedRows.Count > 1 Then
             MsgBox("Sorry, please forward 1 sms only!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
         Else
-            If dgSent.CurrentRow.Cells(3).Value <> "" Then
+            If dgSent.RowCount > 0 AndAlso dgSent.CurrentRow.Cells(3).Value <> "" Then
                 Dim stDestination As String = ""
                 Dim stMessage As String
                 stMessage = ""

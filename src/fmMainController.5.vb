@@ -133,7 +133,7 @@ Partial Public Class fmMainController
             MsgBox("Sorry, please forward 1 sms only!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Attention")
             Exit Sub
         End If
-        If dgFailed.CurrentRow.Cells(3).Value <> "" Then
+        If dgFailed.RowCount > 0 AndAlso dgFailed.CurrentRow.Cells(3).Value <> "" Then
             Dim stMobileNo As String = ""
             Dim stMessage As String = ""
             ocmd.Connection = ocn
@@ -218,8 +218,8 @@ Partial Public Class fmMainController
     End Sub
     'MNU-------------SCHEDULED SMS-----------------
     Private Sub menuScheduledReschedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuScheduledReschedule.Click
-        ' Return when the current row has no scheduled date.
-        If String.IsNullOrEmpty(dgScheduled.CurrentRow.Cells(1).Value) Then
+        ' Return when there is no row or the current row has no scheduled date.
+        If dgScheduled.RowCount <= 0 OrElse String.IsNullOrEmpty(dgScheduled.CurrentRow.Cells(1).Value) Then
             Return
         End If
         ' The date from column 1 plus the time text from column 2.
