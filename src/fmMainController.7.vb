@@ -267,12 +267,15 @@ Partial Public Class fmMainController
                 End If
                 ' SendTeldaRel puts "%2B" in front of the number itself.
                 stMessage = SendTeldaRel(txtTeldaRelUserID.Text, txtTeldaRelpassword.Text, txtTeldaRelSenderID.Text, Replace(reader.Item(0).ToString(), "+", ""), stMessage, reader.Item(5), stText)
+                ' The fifth value is the exception text for tbFailed, or the message id for tbSent.
                 If stMessage = "" Or Microsoft.VisualBasic.Left(stMessage, 1) = "-" Then
-                    myCmd2.CommandText = "INSERT INTO tbFailed (fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,fstExceptionMsg,fblRead,fstOutboxRef,fbyLongSMS,fbyEncodingSMS,fblAlertSMS,fblRetry) VALUES(?,?,?,?,'Negative response (might be inssuficient balance)',0,'',?,?,?,False)"
+                    myCmd2.CommandText = "INSERT INTO tbFailed (fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,fstExceptionMsg,fblRead,fstOutboxRef,fbyLongSMS,fbyEncodingSMS,fblAlertSMS,fblRetry) VALUES(?,?,?,?,?,0,'',?,?,?,False)"
+                    stMessage = "Negative response (might be inssuficient balance)"
                     blFailed = True
                 Else
                     ' The text before the first comma is the message id, as in SendOutbox.
-                    myCmd2.CommandText = "INSERT INTO tbSent (fdtSentDate,fstSentTime,fstMobileNo,fstMessage,finStatus,finMessageID,fblRead,fstOutboxRef,fbyLongSMS,fbyEncodingSMS,fblAlertSMS) VALUES(?,?,?,?,2," & CLng(Val(stMessage)).ToString() & ",0,'',?,?,?)"
+                    myCmd2.CommandText = "INSERT INTO tbSent (fdtSentDate,fstSentTime,fstMobileNo,fstMessage,finStatus,finMessageID,fblRead,fstOutboxRef,fbyLongSMS,fbyEncodingSMS,fblAlertSMS) VALUES(?,?,?,?,2,?,0,'',?,?,?)"
+                    stMessage = CLng(Val(stMessage)).ToString()
                     blSent = True
                 End If
                 myCmd2.Parameters.Clear()
@@ -280,6 +283,7 @@ Partial Public Class fmMainController
                 myCmd2.Parameters.AddWithValue("@Time", getNowTimeStr())
                 myCmd2.Parameters.AddWithValue("@MobileNo", reader.Item(0).ToString())
                 myCmd2.Parameters.AddWithValue("@Message", reader.Item(1).ToString())
+                myCmd2.Parameters.AddWithValue("@Result", stMessage)
                 myCmd2.Parameters.AddWithValue("@LongSMS", reader.Item(3))
                 myCmd2.Parameters.AddWithValue("@EncodingSMS", reader.Item(4))
                 myCmd2.Parameters.AddWithValue("@AlertSMS", reader.Item(5))
