@@ -28,11 +28,7 @@ Public Module GridOnMono
 
         For Each nav In grid.FindForm().Controls.OfType(Of BindingNavigator)()
             If nav.BindingSource IsNot source Then Continue For
-            ' Mono sizes a navigator's text boxes to their text: an empty search box has no width.
-            For Each box In nav.Items.OfType(Of ToolStripTextBox)()
-                box.AutoSize = False
-                box.TextBox.MinimumSize = box.Size
-            Next
+            FixSearchBox(nav.Items.OfType(Of ToolStripTextBox)().ToArray())
             ' Mono's navigator adds without validating first, as .NET's does: the typed text would
             ' be lost and a row that cannot be stored would throw from the click.
             Dim addItem = nav.AddNewItem
@@ -73,6 +69,18 @@ Public Module GridOnMono
             Return False
         End Try
     End Function
+
+    ''' <summary>
+    ''' Mono sizes a ToolStripTextBox by its text, so an empty search box on a grid's navigator has
+    ''' no width to click into; under Mono the designed width is kept as its least width.
+    ''' </summary>
+    Public Sub FixSearchBox(ByVal ParamArray boxes() As ToolStripTextBox)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        For Each box As ToolStripTextBox In boxes
+            box.AutoSize = False
+            box.Control.MinimumSize = box.Size
+        Next
+    End Sub
 
     ''' <summary>
     ''' A grid row too many (the committed row shown twice) is dropped by rebuilding the rows; with
