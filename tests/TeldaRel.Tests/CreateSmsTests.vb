@@ -9,46 +9,10 @@ Public Class CreateSmsTests
 
     ''' <summary>Shows the main window on a new database, the login answered, on the given tab.</summary>
     Private Function ShowMain(tab As Integer) As fmMainController
-        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data"), "dbALL.MDB*")
-            File.Delete(f)
-        Next
-        Dim main As New fmMainController()
-        Dim loginAnswered = False
-        Ui.FromTestFolder(
-            Sub() Ui.WhileAnswering(
-                Sub(f)
-                    Dim login = TryCast(f, fmLogin)
-                    If login IsNot Nothing AndAlso Not loginAnswered Then
-                        loginAnswered = True
-                        login.BeginInvoke(New MethodInvoker(AddressOf login.OK_Button.PerformClick))
-                    End If
-                End Sub,
-                AddressOf main.Show))
+        Dim main = MainWindow.Open(True, "")
         main.TabControl1.SelectedIndex = tab
         Return main
     End Function
-
-    Private Sub CloseMain(main As fmMainController)
-        Constanta.cblCanceld = True
-        main.Close()
-        main.Dispose()
-        Constanta.cblCanceld = False
-    End Sub
-
-    ''' <summary>Runs action while every message box it opens is answered Yes.</summary>
-    Private Sub AnsweringYes(action As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick,
-                Sub()
-                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm").ToList()
-                        f.DialogResult = DialogResult.Yes
-                    Next
-                End Sub
-            t.Start()
-            action()
-            t.Stop()
-        End Using
-    End Sub
 
     Private Shared Function Items(list As ListBox) As String()
         Return list.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray()
@@ -83,7 +47,7 @@ Public Class CreateSmsTests
             Assert.Equal("", main.lblFinalCount.Text)
             Assert.Equal("", main.txtContents.Text)
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 
@@ -105,7 +69,7 @@ Public Class CreateSmsTests
             main.btnToFinal.PerformClick()
             Assert.Equal({"0811555123", "+62812999", "628333", "628111", "628444"}, Items(main.lstBoxFinal))
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 
@@ -143,7 +107,7 @@ Public Class CreateSmsTests
             Assert.Empty(Items(main.lstBoxFinal))
             Assert.Equal("", main.lblFinalCount.Text)
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 
@@ -198,7 +162,7 @@ Public Class CreateSmsTests
             Assert.False(main.groupboxDateTime.Enabled)
             Assert.False(main.groupboxRepeatingJob.Enabled)
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 
@@ -229,7 +193,7 @@ Public Class CreateSmsTests
             Assert.Empty(db.Column("SELECT fstMobileNo FROM tbOutbox"))
             Assert.Equal(8, main.dgScheduled.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 
@@ -248,17 +212,17 @@ Public Class CreateSmsTests
             main.txtBirthdaySMSText.Text = "Happy birthday <name>"
             Dim queued = Function() db.Column("SELECT fstMobileNo || ' ' || fstMessage FROM tbOutbox ORDER BY finOutboxID")
 
-            AnsweringYes(AddressOf main.btnTodayBD.PerformClick)
+            Ui.AnsweringYes(AddressOf main.btnTodayBD.PerformClick)
             Assert.Equal({"62900 Happy birthday Tina"}, queued())
-            AnsweringYes(AddressOf main.btnThisMonthBD.PerformClick)
+            Ui.AnsweringYes(AddressOf main.btnThisMonthBD.PerformClick)
             Assert.Equal({"62900 Happy birthday Tina", "62903 Happy birthday Mia"}, queued())
-            AnsweringYes(AddressOf main.btnNextMonthBD.PerformClick)
+            Ui.AnsweringYes(AddressOf main.btnNextMonthBD.PerformClick)
             Assert.Equal({"62900 Happy birthday Tina", "62903 Happy birthday Mia", "62904 Happy birthday Ned"}, queued())
-            AnsweringYes(AddressOf main.btnTodayBD.PerformClick)
+            Ui.AnsweringYes(AddressOf main.btnTodayBD.PerformClick)
             Assert.Equal(3, queued().Count)
             Assert.Equal(3, main.dgOutbox.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 End Class

@@ -9,34 +9,19 @@ Public Class InboxTests
     Implements IDisposable
 
     Private ReadOnly db As New FreshDatabase()
-    Private ReadOnly main As New fmMainController()
+    Private ReadOnly main As fmMainController
     Private ReadOnly modemInbox As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "modem", "inbox")
 
     Public Sub New()
-        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data"), "dbALL.MDB*")
-            File.Delete(f)
-        Next
         If Directory.Exists(modemInbox) Then Directory.Delete(modemInbox, True)
-        Dim loginAnswered = False
-        Ui.FromTestFolder(
-            Sub() Ui.WhileAnswering(
-                Sub(f)
-                    If TypeOf f Is fmLogin AndAlso Not loginAnswered Then
-                        loginAnswered = True
-                        f.BeginInvoke(New MethodInvoker(AddressOf CType(f, fmLogin).OK_Button.PerformClick))
-                    End If
-                End Sub,
-                AddressOf main.Show))
+        main = MainWindow.Open(True, "")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot main).ToList()
             f.Close()
         Next
-        Constanta.cblCanceld = True
-        main.Close()
-        main.Dispose()
-        Constanta.cblCanceld = False
+        MainWindow.Close(main)
     End Sub
 
     Private Sub Click(button As Button)
@@ -49,21 +34,6 @@ Public Class InboxTests
         Dim name = Path.Combine(modemInbox, Guid.NewGuid().ToString("N") & ".txt")
         File.WriteAllText(name, phone & vbLf & text)
         File.SetLastWriteTime(name, at)
-    End Sub
-
-    ''' <summary>Runs action and answers Yes to each message box it opens.</summary>
-    Private Sub AnsweringYes(action As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick,
-                Sub()
-                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm").ToList()
-                        f.DialogResult = DialogResult.Yes
-                    Next
-                End Sub
-            t.Start()
-            action()
-            t.Stop()
-        End Using
     End Sub
 
     Private Sub SelectInboxRow(phone As String)
@@ -209,14 +179,14 @@ Public Class InboxTests
         Ui.WhileAnswering(Nothing, AddressOf main.menuDeleteInbox.PerformClick)
         Assert.Equal({"Attention: Delete this record?"}, Ui.Messages)
         Assert.Equal(2, main.dgInbox.RowCount)
-        AnsweringYes(AddressOf main.menuDeleteInbox.PerformClick)
+        Ui.AnsweringYes(AddressOf main.menuDeleteInbox.PerformClick)
         Assert.Equal({"+6281100000002"}, db.Column("SELECT fstMobileNo FROM tbInbox"))
         Assert.Equal(1, main.dgInbox.RowCount)
 
         Ui.WhileAnswering(Nothing, AddressOf main.menuDeleteAllInbox.PerformClick)
         Assert.Equal({"Attention: Delete All records?"}, Ui.Messages)
         Assert.Equal(1, main.dgInbox.RowCount)
-        AnsweringYes(AddressOf main.menuDeleteAllInbox.PerformClick)
+        Ui.AnsweringYes(AddressOf main.menuDeleteAllInbox.PerformClick)
         Assert.Empty(db.Column("SELECT fstMobileNo FROM tbInbox"))
         Assert.Equal(0, main.dgInbox.RowCount)
     End Sub

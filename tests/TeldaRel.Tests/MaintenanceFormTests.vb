@@ -14,21 +14,6 @@ Public Class MaintenanceFormTests
         Next
     End Sub
 
-    ''' <summary>Runs action and presses Yes on every message box it asks.</summary>
-    Private Shared Sub AnsweringYes(action As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick,
-                Sub()
-                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType().Name = "MessageBoxForm" AndAlso m.Visible).ToList()
-                        f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
-                    Next
-                End Sub
-            t.Start()
-            action()
-            t.Stop()
-        End Using
-    End Sub
-
     Private Shared Function GridColumn(grid As DataGridView, cell As Integer) As String()
         Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(cell).Value)).ToArray()
     End Function
@@ -72,7 +57,7 @@ Public Class MaintenanceFormTests
             form.bsGroupsContacts.CancelEdit()
 
             form.DataGridView1.CurrentCell = form.DataGridView1.Rows(0).Cells(0)
-            AnsweringYes(AddressOf form.BindingNavigatorDeleteItem.PerformClick)
+            Ui.AnsweringYes(AddressOf form.BindingNavigatorDeleteItem.PerformClick)
             Ui.WhileAnswering(Nothing, AddressOf form.btnExit.PerformClick)
             Assert.Empty(Ui.Messages)
             Assert.Equal({"OFFICE"}, db.Column("SELECT fstGroupCode FROM tbGroups"))
@@ -148,7 +133,7 @@ Public Class MaintenanceFormTests
         Try
             form.Show()
             form.txtMobileNo.Text = "0833"
-            AnsweringYes(AddressOf form.btnDelete.PerformClick)
+            Ui.AnsweringYes(AddressOf form.btnDelete.PerformClick)
             Assert.Equal({"0811", "0822"}, db.Column("SELECT fstMobileNo FROM tbContacts ORDER BY fstMobileNo"))
             Assert.Equal({"0811", "0822"}, db.Column("SELECT fstMobileNo FROM tbGroupMembers ORDER BY fstMobileNo"))
             Assert.Equal({"Alice", "Bob"}, GridColumn(form.DataGridView1, form.FstContactNameDataGridViewTextBoxColumn.Index))
@@ -179,7 +164,7 @@ Public Class MaintenanceFormTests
             Assert.Equal({"D1"}, GridColumn(form.DataGridView1, 0))
 
             form.txtID.Text = "D1"
-            AnsweringYes(AddressOf form.btnDelete.PerformClick)
+            Ui.AnsweringYes(AddressOf form.btnDelete.PerformClick)
             Assert.Equal({"D3"}, db.Column("SELECT fstID FROM tbInternalContacts"))
         Finally
             form.Dispose()

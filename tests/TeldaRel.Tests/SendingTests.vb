@@ -13,30 +13,10 @@ Public Class SendingTests
 
     ''' <summary>The main window after Load and login, on a new Data/dbALL.MDB beside the tests.</summary>
     Private Function ShowMain() As fmMainController
-        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data"), "dbALL.MDB*")
-            File.Delete(f)
-        Next
-        Dim main As New fmMainController()
-        Dim answered = False
-        Ui.FromTestFolder(
-            Sub() Ui.WhileAnswering(
-                Sub(f)
-                    If TypeOf f Is fmLogin AndAlso Not answered Then
-                        answered = True
-                        f.BeginInvoke(New MethodInvoker(AddressOf CType(f, fmLogin).OK_Button.PerformClick))
-                    End If
-                End Sub,
-                AddressOf main.Show))
+        Dim main = MainWindow.Open(True, "")
         main.tmrSchedule.Enabled = False
         Return main
     End Function
-
-    Private Sub CloseMain(main As fmMainController)
-        Constanta.cblCanceld = True
-        main.Close()
-        main.Dispose()
-        Constanta.cblCanceld = False
-    End Sub
 
     ''' <summary>Lets the window's timers run until condition holds, closing message boxes meanwhile.</summary>
     Private Sub RunUntil(condition As Func(Of Boolean))
@@ -50,23 +30,6 @@ Public Class SendingTests
             End Sub)
         Assert.True(condition(), "timed out")
     End Sub
-
-    ''' <summary>Runs action answering Yes to each message box; returns how many were asked.</summary>
-    Private Function AnsweringYes(action As Action) As Integer
-        Dim asked As New HashSet(Of Form)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick,
-                Sub()
-                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                        asked.Add(f)
-                        f.DialogResult = DialogResult.Yes
-                    Next
-                End Sub
-            t.Start()
-            action()
-        End Using
-        Return asked.Count
-    End Function
 
     Private Function Messages(table As String) As List(Of String)
         Return db.Column("SELECT fstMessage FROM " & table & " ORDER BY fstMessage")
@@ -95,7 +58,7 @@ Public Class SendingTests
             Assert.Equal({"62811 Hello " & sent(0)}, db.Column("SELECT fstMobileNo || ' ' || fstMessage || ' ' || finMessageID FROM tbSent"))
             Assert.Equal({"nobody Lost Invalid phone number: 'nobody'"}, db.Column("SELECT fstMobileNo || ' ' || fstMessage || ' ' || fstExceptionMsg FROM tbFailed"))
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 
@@ -144,7 +107,7 @@ Public Class SendingTests
             Assert.True(main.btnConnectServer.Enabled AndAlso Not main.tmrSendBox.Enabled)
         Finally
             If Not gateway.HasExited Then gateway.Kill()
-            If main IsNot Nothing Then CloseMain(main)
+            If main IsNot Nothing Then MainWindow.Close(main)
         End Try
     End Sub
 
@@ -176,7 +139,7 @@ Public Class SendingTests
             Assert.False(main.chkPauseOutbox.Checked)
             Assert.Equal("Pause Send", main.btnPause.Text)
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 
@@ -201,7 +164,7 @@ Public Class SendingTests
                 For Each r In rows
                     db.Exec("INSERT INTO tbOutboxSCD (fdtOutboxSCDDate,fstOutboxSCDTime,fstMobileNo,fstMessage) VALUES (?,?,'62811',?)", Date.Today.AddDays(r.Item1), r.Item2, r.Item3)
                 Next
-                Dim asked = AnsweringYes(AddressOf c.Item1.PerformClick)
+                Dim asked = Ui.AnsweringYes(AddressOf c.Item1.PerformClick)
                 Dim name = c.Item1.Name
                 Assert.True(If(c.Item3, 1, 0) = asked, name & " asked " & asked & " times")
                 Assert.True(If(c.Item3, New String() {}, c.Item2).SequenceEqual(Messages("tbOutbox")), name & " moved " & String.Join(",", Messages("tbOutbox")))
@@ -210,7 +173,7 @@ Public Class SendingTests
                 Assert.Equal(If(c.Item3, 0, c.Item2.Length), main.dgOutbox.RowCount)
             Next
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 
@@ -232,7 +195,7 @@ Public Class SendingTests
             Assert.Equal(1, main.dgOutbox.RowCount)
             Assert.Equal(1, main.dgFailed.RowCount)
         Finally
-            CloseMain(main)
+            MainWindow.Close(main)
         End Try
     End Sub
 End Class

@@ -1,3 +1,4 @@
+Imports TeldaRel
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.InteropServices
@@ -63,5 +64,60 @@ Friend Module Ui
         Finally
             mono_runtime_set_main_args(original.Length, original)
         End Try
+    End Sub
+
+    ''' <summary>Runs action answering Yes to each message box it opens; gives how many were asked.</summary>
+    Friend Function AnsweringYes(action As Action) As Integer
+        Dim asked As New HashSet(Of Form)
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick,
+                Sub()
+                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm").ToList()
+                        asked.Add(f)
+                        f.DialogResult = DialogResult.Yes
+                    Next
+                End Sub
+            t.Start()
+            action()
+            t.Stop()
+        End Using
+        Return asked.Count
+    End Function
+End Module
+
+''' <summary>
+''' Starts the main window as the program does (Load reads data.ini beside the tests, so the
+''' database is Data/dbALL.MDB there) and answers the login with the given passwords in turn.
+''' </summary>
+Friend Module MainWindow
+    Friend Function Open(fresh As Boolean, ParamArray passwords() As String) As fmMainController
+        Dim dataFolder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data")
+        If fresh Then
+            For Each f In Directory.GetFiles(dataFolder, "dbALL.MDB*")
+                File.Delete(f)
+            Next
+        End If
+        Dim tries As New Queue(Of String)(passwords)
+        Dim main As New fmMainController()
+        Ui.FromTestFolder(
+            Sub() Ui.WhileAnswering(
+                Sub(f)
+                    Dim login = TryCast(f, fmLogin)
+                    Dim boxOpen = Application.OpenForms.Cast(Of Form)().Any(Function(o) o.Visible AndAlso o.GetType().Name = "MessageBoxForm")
+                    If login IsNot Nothing AndAlso tries.Count > 0 AndAlso Not boxOpen Then
+                        login.txtPassword.Text = tries.Dequeue()
+                        login.BeginInvoke(New MethodInvoker(AddressOf login.OK_Button.PerformClick))
+                    End If
+                End Sub,
+                AddressOf main.Show))
+        Return main
+    End Function
+
+    Friend Sub Close(main As fmMainController)
+        If main.IsDisposed Then Return
+        Constanta.cblCanceld = True
+        main.Close()
+        main.Dispose()
+        Constanta.cblCanceld = False
     End Sub
 End Module
