@@ -66,11 +66,6 @@ Public Class SendingTests
     Public Sub GatewaySendsThroughProxyIntoSentAndRefusedOrUnansweredRowsIntoFailed()
         Dim gatewayDir = AppDomain.CurrentDomain.BaseDirectory.Replace(Path.Combine("tests", "TeldaRel.Tests"), Path.Combine("stubs", "SmsGateway"))
         Dim gatewayExe = Path.Combine(gatewayDir, "SmsGateway.exe")
-        If Not File.Exists(gatewayExe) Then
-            ' `dotnet test` builds only the projects the tests reference.
-            Dim build = $"build ""{Path.Combine(gatewayDir, "..", "..", "..", "SmsGateway.vbproj")}"" -o ""{gatewayDir}"""
-            Process.Start(New ProcessStartInfo("dotnet", build) With {.UseShellExecute = False}).WaitForExit()
-        End If
         Dim log = Path.Combine(db.Folder, "sms.log")
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
