@@ -537,6 +537,9 @@ Partial Public Class fmMainController
                 objSMS.FlowControl = CType(Me.cboFlowControl.SelectedIndex, mCore.FlowControl)
                 objSMS.PIN = Me.txtPIN.Text
                 objSMS.DisableCheckPIN = Me.chkDisableCheckPIN.Checked
+                objSMS.SendDelay = Val(Me.txtSendDelay.Text) * 1000
+                objSMS.SendRetry = Val(Me.txtSendRetry.Text)
+                objSMS.Timeout = Val(Me.txtTimeout.Text) * 1000
             End If
         Catch gx As GeneralException
             MsgBox(gx.Message, MsgBoxStyle.Critical, stAppName)

@@ -84,9 +84,13 @@ Partial Public Class fmMainController
                     objCmd2.Connection = ocn
                     If UCase(objmssg.Text) = UCase(Constanta.cUnsubcode) Then
 
+                        ' The reply is filled while the contact still exists; a sender who is no contact
+                        ' goes on the unsubscribed list as it is.
+                        sHold1 = QuabelixFormat.GetRealContent(txtUnsubReplyText.Text, objmssg.Phone)
                         objCmd2.CommandText = "SELECT * FROM tbContacts WHERE fstMobileNo=?"
                         objCmd2.Parameters.AddWithValue("@MobileNo", objmssg.Phone)
                         objdr = objCmd2.ExecuteReader()
+                        If Not objdr.HasRows Then InsertBlankUnsub(objmssg.Phone)
                         While (objdr.Read())
                             sHold2 = "INSERT INTO tbContactsUnsub (fstGroupCode,fstMobileNo,fstContactName,fdtBirthdate,fblSendBirthdaySMS,fstVar1,fstVar2,fstVar3,fstVar4,fstVar5,fdtUnsubDate) " & _
                                      "VALUES(?,?,?,#" & QuabelixFormat.FormatDateMDY(IIf(String.IsNullOrEmpty(objdr.Item("fdtBirthDate").ToString), CDate("01/01/1901"), objdr.Item("fdtBirthDate"))) & _
@@ -116,17 +120,17 @@ Partial Public Class fmMainController
                             objCmd.ExecuteNonQuery()
                             objCmd.Parameters.Clear()
 
-                            blNotProcessed = True
-                            If txtUnsubReplyText.Text <> "" Then
-                                objCmd.CommandText = "INSERT INTO tbOutbox(fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,fbyLongSMS,fbyEncodingSMS,fblAlertSMS) VALUES(#" & QuabelixFormat.FormatDateMDY(objmssg.TimeStamp.Date) & "#,'" & objmssg.TimeStamp.TimeOfDay.ToString & "',?,'" & _
-                                    QuabelixFormat.formatString(QuabelixFormat.GetRealContent(txtUnsubReplyText.Text, objmssg.Phone)) & "',3,0,false)"
-                                objCmd.Parameters.AddWithValue("@MobileNo", objmssg.Phone)
-                                objCmd.ExecuteNonQuery()
-                                objCmd.Parameters.Clear()
-                                blOutbox = True
-                            End If
                         End While
                         objdr.Close()
+                        blNotProcessed = True
+                        If txtUnsubReplyText.Text <> "" Then
+                            objCmd.CommandText = "INSERT INTO tbOutbox(fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,fbyLongSMS,fbyEncodingSMS,fblAlertSMS) VALUES(#" & QuabelixFormat.FormatDateMDY(objmssg.TimeStamp.Date) & "#,'" & objmssg.TimeStamp.TimeOfDay.ToString & "',?,'" & _
+                                QuabelixFormat.formatString(sHold1) & "',3,0,false)"
+                            objCmd.Parameters.AddWithValue("@MobileNo", objmssg.Phone)
+                            objCmd.ExecuteNonQuery()
+                            objCmd.Parameters.Clear()
+                            blOutbox = True
+                        End If
 
                     ElseIf Microsoft.VisualBasic.Left(UCase(objmssg.Text), 4) = "REG " Then
                         If Len(objmssg.Text) > 4 Then
@@ -249,7 +253,7 @@ Partial Public Class fmMainController
                     If sTmp.Length > 6 Then
                         sTmp = "******" & Microsoft.VisualBasic.Right(sTmp, Len(sTmp) - 6)
                     Else
-                        sTmp = Microsoft.VisualBasic.Right("******" & sTmp, Len(sTmp))
+                        sTmp = Microsoft.VisualBasic.Left("******", Len(sTmp))
                     End If
                 End If
 

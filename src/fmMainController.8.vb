@@ -630,14 +630,14 @@ Partial Public Class fmMainController
     End Sub
 
     ''' <summary>
-    ''' Moves due scheduled rows to tbOutbox, one insert and one delete per row, then refreshes the
+    ''' Moves due scheduled rows to tbOutbox, one insert and one delete per row; when a row moved, it refreshes the
     ''' scheduled grid and the boxes. An error shows a message and stops part-way; rows already
     ''' moved stay moved.
     ''' </summary>
     Private Sub MoveAllExpiredSCD2Outbox()
         Dim cmMoveExpired As New OleDbCommand
         Dim cmDeleteOld As New OleDbCommand
-        Dim blMovingData As Boolean
+        Dim blMovingData, blMoved As Boolean
         Dim drMoveExpired As OleDbDataReader
 
         blMovingData = False
@@ -690,15 +690,18 @@ Partial Public Class fmMainController
                     cmDeleteOld.Parameters.Clear()
                     cmDeleteOld.Parameters.AddWithValue("@OutboxSCDID", drMoveExpired(0))
                     cmDeleteOld.ExecuteNonQuery()
+                    blMoved = True
                 End If
             End While
 
-            ' Both flags are set even when nothing moved.
-            blOutbox = True
+            ' The grids are refilled only when a row moved, so a selection stays put otherwise.
+            If blMoved Then
+                blOutbox = True
 
-            blOutboxSCD = True
-            QOutboxSCDTableAdapter.Fill(Me.DsSMSbox.qOutboxSCD)
-            dgScheduled.Columns(0).Visible = False
+                blOutboxSCD = True
+                QOutboxSCDTableAdapter.Fill(Me.DsSMSbox.qOutboxSCD)
+                dgScheduled.Columns(0).Visible = False
+            End If
             RefreshBox()
             drMoveExpired.Close()
             cmDeleteOld.Dispose()

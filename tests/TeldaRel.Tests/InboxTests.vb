@@ -45,6 +45,9 @@ Public Class InboxTests
     Public Sub ConnectShowsModemInformationSetSendsSmscUssdAnswersAndDisconnectSavesPause()
         Assert.True(main.cboPort.SelectedIndex >= 0, "no serial port listed")
         main.chkDisableCheckPIN.Checked = True
+        main.txtSendDelay.Text = "2"
+        main.txtSendRetry.Text = "4"
+        main.txtTimeout.Text = "45"
         Click(main.btnConnect)
         Assert.Equal({"TeldaRel: Connection to modem successful"}, Ui.Messages)
         Assert.False(main.btnConnect.Enabled)
@@ -58,8 +61,9 @@ Public Class InboxTests
         Assert.Equal(75, main.prbSignal.Value)
         Assert.Equal("Stand-in network", main.lblNetwork.Text)
         Assert.Equal("+15555550100", main.txtSMSC.Text)
-        ' Read back from the modem after connecting: the checkbox went to the modem.
+        ' Read back from the modem after connecting: the checkbox and the boxes went to the modem.
         Assert.True(main.chkDisableCheckPIN.Checked)
+        Assert.Equal({"2", "4", "45"}, {main.txtSendDelay.Text, main.txtSendRetry.Text, main.txtTimeout.Text})
 
         main.txtSMSC.Text = "6281100000099"
         Click(main.btnSet)
@@ -92,7 +96,7 @@ Public Class InboxTests
         db.Exec("INSERT INTO tbAutoReply (fstReplyCode,fstReplyContent) VALUES ('INFO','Hi <name>, we open 9-5')")
         db.Exec("INSERT INTO tbAutoReply (fstReplyCode) VALUES ('EMPTY')")
         db.Exec("INSERT INTO tbAutoReg (fstAutoRegCode) VALUES ('CLUB')")
-        main.txtUnsubReplyText.Text = "You are unsubscribed"
+        main.txtUnsubReplyText.Text = "Bye <NAME>, you are unsubscribed"
         main.chkAutoResponse.Checked = True
         main.txtAutoResponseText.Text = "Thank you"
         Dim t0 = Date.Today.AddHours(9)
@@ -104,23 +108,24 @@ Public Class InboxTests
         Receive("+6281100000003", "REG Carol", t0.AddMinutes(4))
         Receive("+6281100000004", "club Dave", t0.AddMinutes(5))
         Receive("+6281100000005", "hello there", t0.AddMinutes(6))
+        Receive("+6281100000007", "UNSUB", t0.AddMinutes(6).AddSeconds(30))
 
         Click(main.btnConnect)
         Assert.Equal({"TeldaRel: Connection to modem successful"}, Ui.Messages)
         Assert.Empty(Directory.GetFiles(modemInbox))
-        Assert.Equal({"+6281100000001 #F1", "+6281100000001 #info", "+6281100000001 #F2", "+6281100000001 #empty", "+6281100000002 unsub",
-                      "+6281100000003 ******rol", "+6281100000004 ******ave", "+6281100000005 ******there"},
+        Assert.Equal({"+6281100000001 ***", "+6281100000001 *****", "+6281100000001 ***", "+6281100000001 ******", "+6281100000002 *****",
+                      "+6281100000003 ******rol", "+6281100000004 ******ave", "+6281100000005 ******there", "+6281100000007 *****"},
                      db.Column("SELECT fstMobileNo || ' ' || fstMessage FROM tbInbox ORDER BY fstInboxTime"))
-        Assert.Equal(8, main.dgInbox.RowCount)
+        Assert.Equal(9, main.dgInbox.RowCount)
         Assert.Equal({"+6281100000001 Gold member", "+6281100000001 Hi Alice, we open 9-5",
-                      "+6281100000002 You are unsubscribed", "+6281100000005 Thank you"},
+                      "+6281100000002 Bye Bob, you are unsubscribed", "+6281100000005 Thank you", "+6281100000007 Bye , you are unsubscribed"},
                      db.Column("SELECT fstMobileNo || ' ' || fstMessage FROM tbOutbox ORDER BY fstOutboxTime"))
         Assert.Equal({"FAMILY +6281100000001 Alice", "REG +6281100000003 Carol", "CLUB +6281100000004 DAVE"},
                      db.Column("SELECT fstGroupCode || ' ' || fstMobileNo || ' ' || fstContactName FROM tbContacts ORDER BY fstMobileNo"))
         Assert.Equal({"REG +6281100000003", "CLUB +6281100000004"},
                      db.Column("SELECT fstGroupCode || ' ' || fstMobileNo FROM tbGroupMembers ORDER BY fstMobileNo"))
-        Assert.Equal({"FAMILY +6281100000002 Bob B2"},
-                     db.Column("SELECT fstGroupCode || ' ' || fstMobileNo || ' ' || fstContactName || ' ' || fstVar2 FROM tbContactsUnsub"))
+        Assert.Equal({"FAMILY +6281100000002 Bob B2", " +6281100000007 ** From Unsub Code ** "},
+                     db.Column("SELECT fstGroupCode || ' ' || fstMobileNo || ' ' || fstContactName || ' ' || fstVar2 FROM tbContactsUnsub ORDER BY fstMobileNo"))
 
         ' Afterwards the inbox timer reads what arrives; sending is kept out of the way.
         main.tmrSMSBox.Enabled = False
@@ -131,9 +136,9 @@ Public Class InboxTests
             Threading.Thread.Sleep(50)
         End While
         Application.DoEvents()
-        Assert.Equal({"Hi"}, db.Column("SELECT fstMessage FROM tbInbox WHERE fstMobileNo='+6281100000006'"))
+        Assert.Equal({"**"}, db.Column("SELECT fstMessage FROM tbInbox WHERE fstMobileNo='+6281100000006'"))
         Assert.Equal({"Thank you"}, db.Column("SELECT fstMessage FROM tbOutbox WHERE fstMobileNo='+6281100000006'"))
-        Assert.Equal(9, main.dgInbox.RowCount)
+        Assert.Equal(10, main.dgInbox.RowCount)
     End Sub
 
     <Fact>

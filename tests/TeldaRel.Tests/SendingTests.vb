@@ -124,6 +124,12 @@ Public Class SendingTests
             Assert.Equal({"A", "B", "Happy birthday"}, Messages("tbOutbox"))
             Assert.Equal({"C later today", "D tomorrow"}, Messages("tbOutboxSCD"))
             Assert.Equal(2, main.dgScheduled.RowCount)
+            ' With nothing more due, the timer leaves the grids and their selections alone.
+            main.dgOutbox.CurrentCell = main.dgOutbox.Rows(1).Cells(1)
+            main.dgScheduled.CurrentCell = main.dgScheduled.Rows(1).Cells(1)
+            Dim later = Date.Now.AddSeconds(1)
+            RunUntil(Function() Date.Now > later)
+            Assert.Equal({1, 1}, {main.dgOutbox.CurrentRow.Index, main.dgScheduled.CurrentRow.Index})
             Assert.True(main.chkPauseOutbox.Checked)
             Assert.Equal("Resume Send", main.btnPause.Text)
 
