@@ -20,25 +20,6 @@ Public Class QuabelixFormat
     End Function
 
     ''' <summary>
-    ''' Escapes text for a DataView LIKE filter, as the search boxes of the forms do: [ ] * % are
-    ''' wrapped in brackets so they match literally ("50%" becomes "50[%]"), and a quote is doubled.
-    ''' </summary>
-    Public Shared Function EscapeFilterValue(ByVal stValue As String) As String
-        Dim sbResult As New System.Text.StringBuilder
-        For Each chValue As Char In stValue
-            Select Case chValue
-                Case "["c, "]"c, "*"c, "%"c
-                    sbResult.Append("[").Append(chValue).Append("]")
-                Case "'"c
-                    sbResult.Append("''")
-                Case Else
-                    sbResult.Append(chValue)
-            End Select
-        Next
-        Return sbResult.ToString()
-    End Function
-
-    ''' <summary>
     ''' No zero padding: day 5 and month 3 give "5/3/" followed by the year. The getToday variants
     ''' pad day and month to two digits.
     ''' </summary>

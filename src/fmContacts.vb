@@ -345,12 +345,12 @@ Public Class fmContacts
 
     Private Sub txtSearchMobile_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearchMobile.TextChanged
         'search contact by mobile number
-        Me.BindingSource.Filter = "fstMobileNo LIKE '%" & EscapeFilterValue(txtSearchMobile.Text) & "%'"
+        Me.BindingSource.Filter = "fstMobileNo LIKE '%" & fmGroups.EscapeFilterValue(txtSearchMobile.Text) & "%'"
     End Sub
 
     Private Sub txtSearchName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearchName.TextChanged
         'search contact by name
-        Me.BindingSource.Filter = "fstContactName LIKE '%" & EscapeFilterValue(txtSearchName.Text) & "%'"
+        Me.BindingSource.Filter = "fstContactName LIKE '%" & fmGroups.EscapeFilterValue(txtSearchName.Text) & "%'"
     End Sub
 
     ''' <summary>

@@ -40,7 +40,7 @@ Public Class fmGroups
         Call CreateArray()
     End Sub
 
-    Private Function EscapeFilterValue(ByVal stValue As String) As String
+    Friend Shared Function EscapeFilterValue(ByVal stValue As String) As String
         Dim sbResult As New System.Text.StringBuilder
         If stValue Is Nothing Then Return ""
         For Each chValue As Char In stValue

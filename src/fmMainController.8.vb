@@ -630,9 +630,9 @@ Partial Public Class fmMainController
     End Sub
 
     ''' <summary>
-    ''' Moves due scheduled rows to tbOutbox, one insert and one delete per row; when a row moved, it refreshes the
-    ''' scheduled grid and the boxes. An error shows a message and stops part-way; rows already
-    ''' moved stay moved.
+    ''' Moves due scheduled rows to tbOutbox, one insert and one delete per row; when a row moved,
+    ''' it refreshes the scheduled grid and the boxes. An error shows a message and stops part-way;
+    ''' rows already moved stay moved.
     ''' </summary>
     Private Sub MoveAllExpiredSCD2Outbox()
         Dim cmMoveExpired As New OleDbCommand

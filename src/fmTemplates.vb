@@ -32,7 +32,7 @@ Public Class fmTemplates
     End Sub
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
-        BindingSource.Filter = "fstTemplateCode LIKE '%" & EscapeFilterValue(ToolStripTextBox1.Text) & "%'"
+        BindingSource.Filter = "fstTemplateCode LIKE '%" & fmGroups.EscapeFilterValue(ToolStripTextBox1.Text) & "%'"
     End Sub
 
     Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError

@@ -29,7 +29,7 @@ Public Class fmUnsubContacts
     End Sub
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
-        BindingSource.Filter = "fstMobileNo LIKE '%" & EscapeFilterValue(ToolStripTextBox1.Text) & "%'"
+        BindingSource.Filter = "fstMobileNo LIKE '%" & fmGroups.EscapeFilterValue(ToolStripTextBox1.Text) & "%'"
     End Sub
 
 End Class
