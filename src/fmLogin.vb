@@ -13,6 +13,8 @@ Public Class fmLogin
         cmd.Connection = dbCon
         cmd.CommandText = "SELECT IIF(ISNULL(fstPassword),'',fstPassword) AS fstPassword FROM tbGSettings"
         pass = CType(cmd.ExecuteScalar, String)
+        cmd.Dispose()
+        dbCon.Close()
 
         If String.IsNullOrEmpty(pass) Then
             Me.Close()

@@ -13,6 +13,8 @@ Public Class fmLoginSystem
         cmd.Connection = dbCon
         cmd.CommandText = "SELECT IIF(ISNULL(fstPassword),'',fstPassword) AS fstPassword FROM tbGSettings"
         pass = CType(cmd.ExecuteScalar, String)
+        cmd.Dispose()
+        dbCon.Close()
 
         If String.IsNullOrEmpty(pass) Then
             Me.Close()
@@ -27,8 +29,9 @@ Public Class fmLoginSystem
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        cblCanceld = True
         Me.Close()
-        fmMainController.Show()
+        fmMainController.Close()
     End Sub
 
     Private Sub fmLogin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
