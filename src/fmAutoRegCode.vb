@@ -13,10 +13,12 @@ Public Class fmAutoRegCode
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Try
-            ' If Update fails, the message is shown and the form still closes.
+            ' If Update fails, the message is shown and the form stays open.
+            Me.BindingSource.EndEdit()
             Me.TbAutoRegTableAdapter.Update(Me.DsSettings.tbAutoReg)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
         Me.Close()
     End Sub

@@ -13,11 +13,13 @@ Public Class fmAutoReply
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Try
+            Me.BindingSource.EndEdit()
             Me.TbAutoReplyTableAdapter.Update(Me.DsSettings.tbAutoReply)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ERROR")
+            ' The form stays open when the save fails, so the edits can be corrected.
+            Exit Sub
         End Try
-        ' The form closes even when Update fails, so unsaved edits are lost after the message.
         Me.Close()
     End Sub
 

@@ -83,9 +83,9 @@ Public Class fmGroupMembers
                  " VALUES(FALSE,?,?,?)"
                 cmd1.CommandText = stSQL
                 cmd1.Parameters.Clear()
-                cmd1.Parameters.AddWithValue("?", CType(rd(0), String))
+                cmd1.Parameters.AddWithValue("?", rd(0).ToString)
                 cmd1.Parameters.AddWithValue("?", rd(1).ToString)
-                cmd1.Parameters.AddWithValue("?", CType(rd(2), String))
+                cmd1.Parameters.AddWithValue("?", rd(2).ToString)
                 cmd1.ExecuteNonQuery()
             End While
 
@@ -179,8 +179,11 @@ Public Class fmGroupMembers
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim i As Long
         Dim r As Long
-        ' Only rows currently loaded in the grid are read. After a search, ticked rows hidden by
-        ' the filter are not inserted.
+        ' The ticks are written back to the temp table and all of its rows loaded again, so rows
+        ' hidden by a search are read too.
+        Me.BindingSource.EndEdit()
+        Me.TrGroupMembersTempTableAdapter.Update(Me.DsGroupsContacts.trGroupMembersTemp)
+        Me.TrGroupMembersTempTableAdapter.Fill(Me.DsGroupsContacts.trGroupMembersTemp)
         r = dgridContact.RowCount
 
         i = 0

@@ -8,6 +8,8 @@ Public Class fmGroups
     ''' </summary>
     Private arCode(1, 2) As String
     Private inIndex As Integer = -1
+    ''' <summary>The slot of the cell being validated; inIndex stays the last slot in use.</summary>
+    Private inCurrent As Integer = -1
     Private lnTotRec As Long = 0
     Private blOK As Boolean = False
 
@@ -15,6 +17,7 @@ Public Class fmGroups
     Private Sub CreateArray()
         Dim inI As Long = 0
         inIndex = -1
+        inCurrent = -1
 
         Me.DsGroupsContacts.Clear()
 
@@ -113,6 +116,8 @@ Public Class fmGroups
             Next
         End If
 
+        odCommand.Dispose()
+        odConnection.Close()
         Call CreateArray()
     End Sub
 
@@ -279,16 +284,20 @@ Public Class fmGroups
                 ' The same old code reuses its earlier slot, so repeated edits of one group keep a
                 ' single pair.
                 If inReturn = -1 Then
-                    '-- Not found, so add in the end of row and save it
+                    '-- Not found, so add in the end of row and save it. A changed code is saved
+                    '   when its row is validated, so once every slot is taken the pairs left
+                    '   hold unchanged codes and the slots are used again from the start.
+                    If inIndex = UBound(arCode, 1) Then inIndex = -1
                     inIndex = inIndex + 1
+                    inCurrent = inIndex
                 Else
                     '--We save it based on row no
-                    inIndex = inReturn
+                    inCurrent = inReturn
                 End If
 
                 blOK = True
 
-                arCode(inIndex, 1) = Me.DataGridView1.CurrentCell.Value
+                arCode(inCurrent, 1) = Me.DataGridView1.CurrentCell.Value
             End If
 
         Catch ex As Exception
@@ -301,16 +310,16 @@ Public Class fmGroups
             If IsDBNull(Me.DataGridView1.CurrentCell.Value) = False Then
                 ' The edited text is the new value; Mono raises CellValidated before it stores
                 ' the value in the cell. Stored next to the old one captured above.
-                arCode(inIndex, 2) = Me.DataGridView1.CurrentCell.EditedFormattedValue
+                arCode(inCurrent, 2) = Me.DataGridView1.CurrentCell.EditedFormattedValue
             End If
         End If
     End Sub
 
     Private Sub DataGridView1_RowValidated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.RowValidated
-        If inIndex > 0 Then
+        If inCurrent >= 0 Then
             ' Saves immediately only when the row's code actually changed. Otherwise the pending
             ' pairs wait for SaveData on exit.
-            If arCode(inIndex, 1) <> arCode(inIndex, 2) Then
+            If arCode(inCurrent, 1) <> arCode(inCurrent, 2) Then
                 Call SaveData()
             End If
         End If

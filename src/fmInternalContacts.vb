@@ -82,18 +82,19 @@ Public Class fmInternalContacts
     ''' only one ID.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Dim dr As OleDbDataReader = Nothing
+        Dim trans As OleDbTransaction = Nothing
         Try
             Dim stValidMsg As String
             stValidMsg = ""
             stValidMsg = isValidForm()
             If stValidMsg = "" Then
                 Dim cmdSave As New OleDb.OleDbCommand
-                Dim dr As OleDbDataReader
                 Dim blnSave As Boolean
                 blnSave = True
                 cnSet(cn)
                 'use transaction instead of direct update to make sure perfectly updated or rollback
-                Dim trans As OleDbTransaction = Me.cn.BeginTransaction(IsolationLevel.ReadCommitted)
+                trans = Me.cn.BeginTransaction(IsolationLevel.ReadCommitted)
                 cmdSave.Connection = cn
                 cmdSave.Transaction = trans
                 cmdSave.CommandText = "SELECT * FROM tbInternalContacts WHERE fstID=?"
@@ -178,7 +179,10 @@ Public Class fmInternalContacts
             End If
 
         Catch ex As Exception
-            ' Errors are only reported. The form keeps what the user typed.
+            ' Errors are reported after the open reader is closed and the unfinished transaction
+            ' rolled back. The form keeps what the user typed.
+            If dr IsNot Nothing Then dr.Close()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Attention")
         End Try
 
@@ -190,6 +194,8 @@ Public Class fmInternalContacts
         Dim row As DataGridViewRow
         InitForm()
         row = Me.DataGridView1.CurrentRow
+        ' The blank new row, or no current row, has nothing to show.
+        If row Is Nothing OrElse row.IsNewRow Then Exit Sub
         txtID.Text = ""
         If Not String.IsNullOrEmpty(row.Cells(0).Value.ToString) Then
             txtID.Text = row.Cells(0).Value

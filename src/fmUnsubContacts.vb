@@ -16,9 +16,11 @@ Public Class fmUnsubContacts
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Try
+            Me.BindingSource.EndEdit()
             Me.TbContactsUnsubTableAdapter.Update(Me.DsGroupsContacts.tbContactsUnsub)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ERROR")
+            Exit Sub
         End Try
         Me.Close()
     End Sub

@@ -21,10 +21,12 @@ Public Class fmVariables
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Try
+            Me.BindingSource.EndEdit()
             Me.TbVariablesTableAdapter.Update(Me.DsSettings.tbVariables)
 
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Warning")
+            Exit Sub
         End Try
 
 

@@ -71,6 +71,7 @@ Public Class MaintenanceFormTests
     <Fact>
     Public Sub GroupMembersSearchAndSaveWriteTheTickedContacts()
         Groups()
+        db.Exec("INSERT INTO tbContacts (fstMobileNo) VALUES ('0844')")
         Dim form As New fmGroupMembers("WORK", False)
         Try
             form.Show()
@@ -86,6 +87,10 @@ Public Class MaintenanceFormTests
             grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(4).Value) = "Carol").Cells(1).Value = True
             form.btnInsert.PerformClick()
             Assert.Equal({"0822", "0833"}, GridColumn(form.dgSelected, 0))
+            ' Leaving the grid for the search box writes the ticks back; the search hides Bob.
+            form.ActiveControl = form.dgridContact
+            form.ActiveControl = form.txtSearchName
+            form.txtSearchName.Text = "car"
             form.btnSave.PerformClick()
             Assert.Equal({"0822", "0833"}, db.Column("SELECT fstMobileNo FROM tbGroupMembers WHERE fstGroupCode='WORK' ORDER BY fstMobileNo"))
         Finally
@@ -162,6 +167,11 @@ Public Class MaintenanceFormTests
             Assert.Equal({"D3"}, GridColumn(form.DataGridView1, 0))
             form.txtSearchID.Text = "1"
             Assert.Equal({"D1"}, GridColumn(form.DataGridView1, 0))
+            ' A double-click on the header of a grid that a search left empty shows nothing.
+            form.txtSearchName.Text = "zzz"
+            GetType(fmInternalContacts).GetMethod("DataGridView1_CellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(
+                form, {form.DataGridView1, New DataGridViewCellEventArgs(1, -1)})
+            Assert.Equal("", form.txtName.Text)
 
             form.txtID.Text = "D1"
             Ui.AnsweringYes(AddressOf form.btnDelete.PerformClick)
@@ -207,10 +217,19 @@ Public Class MaintenanceFormTests
         vars = New fmVariables()
         AddRow(vars, vars.BindingNavigatorAddNewItem, vars.BindingSource, "SHOP", "Toko Lain")
         Ui.WhileAnswering(Nothing, AddressOf vars.btnExit.PerformClick)
-        Assert.True(vars.IsDisposed)
+        Assert.False(vars.IsDisposed)
         Assert.Equal(1, Ui.Messages.Count)
         Assert.StartsWith("Warning: ", Ui.Messages(0))
         Assert.Equal({"Toko Maju"}, db.Column("SELECT fstContent FROM tbVariables"))
+        ' The refused row is corrected in the grid and Exit is pressed without leaving the row.
+        vars.DataGridView1.CurrentCell = vars.DataGridView1.Rows(1).Cells(0)
+        vars.DataGridView1.BeginEdit(True)
+        vars.DataGridView1.EditingControl.Text = "CITY"
+        vars.DataGridView1.EndEdit()
+        Ui.WhileAnswering(Nothing, AddressOf vars.btnExit.PerformClick)
+        Assert.Empty(Ui.Messages)
+        Assert.True(vars.IsDisposed)
+        Assert.Equal({"CITY|Toko Lain", "SHOP|Toko Maju"}, db.Column("SELECT fstVariable||'|'||fstContent FROM tbVariables ORDER BY 1"))
 
         Dim templates As New fmTemplates()
         AddRowAndExit(templates, templates.BindingNavigatorAddNewItem, templates.BindingSource, templates.btnExit, "PROMO", "Sale at <SHOP>")
