@@ -49,9 +49,9 @@ Public Class General
         cm.Parameters.AddWithValue("@fstMobileNo", If(stNo, ""))
         cm.Connection = cn
 
-        ' ExecuteScalar gives the first column of the first row, or Nothing when no row matches.
-        ' Both of these empty cases keep "???".
-        resultX = cm.ExecuteScalar
+        ' ExecuteScalar gives the first column of the first row, or Nothing when no row matches;
+        ' & "" turns that and a null name into "", and these empty cases keep "???".
+        resultX = cm.ExecuteScalar & ""
 
         If Not String.IsNullOrEmpty(resultX) Then
 
@@ -217,6 +217,7 @@ Public Class General
                 End If
 
             Next
+            cn.Close()
         Catch ex As Exception
             ' Errors are only shown, not rethrown. Tables relinked before the failure keep their
             ' new path.

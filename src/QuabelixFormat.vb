@@ -58,10 +58,12 @@ Public Class QuabelixFormat
     Public Shared Function getNowTimeStr() As String
 
         Dim stTime As String
+        Dim dtNow As DateTime = DateTime.Now
 
         ' 24-hour clock with each part padded: Right("00" & n, 2) keeps the last two characters,
-        ' so 9:05:07 gives "09:05:07" and 12 stays "12".
-        stTime = Right("00" & DateTime.Now.Hour.ToString, 2) & ":" & Right("00" & DateTime.Now.Minute.ToString, 2) & ":" & Right("00" & DateTime.Now.Second.ToString, 2)
+        ' so 9:05:07 gives "09:05:07" and 12 stays "12". The parts come from one reading of the
+        ' clock.
+        stTime = Right("00" & dtNow.Hour.ToString, 2) & ":" & Right("00" & dtNow.Minute.ToString, 2) & ":" & Right("00" & dtNow.Second.ToString, 2)
 
         Return stTime
 
@@ -231,7 +233,7 @@ Public Class QuabelixFormat
                     End If
 
 
-                    stValue = cm.ExecuteScalar
+                    stValue = cm.ExecuteScalar & ""
 
                     If Not String.IsNullOrEmpty(stValue) Then
                         ' Replace swaps every occurrence of this exact tag text, so repeated tags

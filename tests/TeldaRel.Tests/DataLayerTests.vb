@@ -15,6 +15,8 @@ Public Class DataLayerTests
         db.Exec("INSERT INTO tbVariables (fstVariable,fstContent) VALUES (?,?)", "SHOP", "Jl. Merdeka 1")
         Dim text = QuabelixFormat.GetRealContent("Hi <NAME> (<MOBILENO>), <F1> member at <SHOP><NOPE>!", "+62811000111")
         Assert.Equal("Hi Budi (+62811000111), Gold member at Jl. Merdeka 1!", text)
+        db.Exec("INSERT INTO tbContacts (fstMobileNo) VALUES ('+62811000444')")
+        Assert.Equal("Hi , !", QuabelixFormat.GetRealContent("Hi <NAME>, <F1>!", "+62811000444"))
     End Sub
 
     <Fact>
@@ -22,6 +24,8 @@ Public Class DataLayerTests
         AddContact("+62811000222", "Sari")
         Assert.Equal("Sari", General.getContactName("+62811000222"))
         Assert.Equal("???", General.getContactName("+62899999999"))
+        db.Exec("INSERT INTO tbContacts (fstMobileNo) VALUES ('+62811000444')")
+        Assert.Equal("???", General.getContactName("+62811000444"))
     End Sub
 
     <Fact>
