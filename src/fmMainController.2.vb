@@ -154,9 +154,10 @@ Partial Public Class fmMainController
             .Items.Add("6")
             .Items.Add("7")
             .Items.Add("8")
-            ' FindString picks the first item whose text starts with the current DataBits value.
-            ' If none matches it returns -1 and nothing is selected.
-            .SelectedIndex = cboDataBits.FindString(objSMS.DataBits.ToString)
+            ' FindString picks the first item whose text starts with the current DataBits number
+            ' (the enum's text is its member name). If none matches it returns -1 and nothing is
+            ' selected.
+            .SelectedIndex = cboDataBits.FindString(CInt(objSMS.DataBits).ToString)
         End With
 
         With Me.cboParity
@@ -463,6 +464,7 @@ Partial Public Class fmMainController
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, stAppName)
         End Try
 
     End Sub

@@ -341,7 +341,7 @@ Partial Public Class fmMainController
                     Exit Do
                 End If
                 If reader.Item("fblRetry") Then
-                    blRetry = False
+                    blRetry = True
                 Else
                     blRetry = False
                 End If
@@ -364,8 +364,10 @@ Partial Public Class fmMainController
                         stMessage = objSMS.SendSMS(reader.Item(0), reader.Item(1), reader.Item(5))
                     End If
                     ' A reply starting with "-" is logged to tbFailed. On this path the tbOutbox
-                    ' row is not deleted.
+                    ' row is not deleted: the UPDATE prepared above sets its finStatus to 1, so it
+                    ' is not sent again.
                     If Microsoft.VisualBasic.Left(stMessage, 1) = "-" Then
+                        myCmd2.ExecuteNonQuery()
                         stSQL = "INSERT INTO tbFailed (fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,fstExceptionMsg,fblRead,fstOutboxRef,fbyLongSMS,fbyEncodingSMS,fblAlertSMS,fblRetry) VALUES(#" & getTodayDateStrMDY() & _
                             "#,'" & getNowTimeStr() & "',?," & _
                             "?,'Negative response (might be inssuficient balance)',0,''," & reader.Item(3) & "," & reader.Item(4) & "," & reader.Item(5) & "," & blRetry.ToString() & ")"

@@ -4,6 +4,18 @@ Imports System.IO
 Partial Public Class fmMainController
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' One comma-separated field: text holding a comma, a quote or a line break is put in quotes,
+    ''' with its quotes doubled, so it stays one field. A null gives an empty field.
+    ''' </summary>
+    Private Function CsvField(ByVal vValue As Object) As String
+        Dim stValue As String = vValue & ""
+        If stValue.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
+            Return """" & Replace(stValue, """", """""") & """"
+        End If
+        Return stValue
+    End Function
+
     Private Sub ExportUnsubContact2CSV()
         Dim ocmd As New OleDbCommand
         Dim rd As OleDbDataReader
@@ -39,7 +51,7 @@ Partial Public Class fmMainController
                 ' The checkbox picks a comma or a tab as separator. Both branches must list the
                 ' same eleven fields in the same order.
                 If chkCSV.Checked Then
-                    stLine = rd!fstGroupCode & "," & rd!fstMobileNo & "," & rd!fstContactName & "," & dt & "," & rd!fblSendBirthdaySMS.ToString() & "," & rd!fstVar1 & "," & rd!fstVar2 & "," & rd!fstVar3 & "," & rd!fstVar4 & "," & rd!fstVar5 & "," & unsubdt
+                    stLine = CsvField(rd!fstGroupCode) & "," & CsvField(rd!fstMobileNo) & "," & CsvField(rd!fstContactName) & "," & dt & "," & rd!fblSendBirthdaySMS.ToString() & "," & CsvField(rd!fstVar1) & "," & CsvField(rd!fstVar2) & "," & CsvField(rd!fstVar3) & "," & CsvField(rd!fstVar4) & "," & CsvField(rd!fstVar5) & "," & unsubdt
                 Else
                     stLine = rd!fstGroupCode & vbTab & rd!fstMobileNo & vbTab & rd!fstContactName & vbTab & dt & vbTab & rd!fblSendBirthdaySMS.ToString() & vbTab & rd!fstVar1 & vbTab & rd!fstVar2 & vbTab & rd!fstVar3 & vbTab & rd!fstVar4 & vbTab & rd!fstVar5 & vbTab & unsubdt
                 End If
@@ -76,7 +88,7 @@ Partial Public Class fmMainController
                 End If
                 ' Same ten fields as the unsubscribed export, without the unsubscribe date.
                 If chkCSV.Checked Then
-                    stLine = rd!fstGroupCode & "," & rd!fstMobileNo & "," & rd!fstContactName & "," & dt & "," & rd!fblSendBirthdaySMS.ToString() & "," & rd!fstVar1 & "," & rd!fstVar2 & "," & rd!fstVar3 & "," & rd!fstVar4 & "," & rd!fstVar5
+                    stLine = CsvField(rd!fstGroupCode) & "," & CsvField(rd!fstMobileNo) & "," & CsvField(rd!fstContactName) & "," & dt & "," & rd!fblSendBirthdaySMS.ToString() & "," & CsvField(rd!fstVar1) & "," & CsvField(rd!fstVar2) & "," & CsvField(rd!fstVar3) & "," & CsvField(rd!fstVar4) & "," & CsvField(rd!fstVar5)
                 Else
                     stLine = rd!fstGroupCode & vbTab & rd!fstMobileNo & vbTab & rd!fstContactName & vbTab & dt & vbTab & rd!fblSendBirthdaySMS.ToString() & vbTab & rd!fstVar1 & vbTab & rd!fstVar2 & vbTab & rd!fstVar3 & vbTab & rd!fstVar4 & vbTab & rd!fstVar5
                 End If
@@ -122,7 +134,7 @@ Partial Public Class fmMainController
                 stContent = Replace(stContent, vbLf, " ")
 
                 If chkCSV.Checked Then
-                    stLine = finInboxID.ToString() & "," & dtIn.Date.ToString("dd/MM/yyyy") & "," & rd!fstInboxTime & "," & rd!fstMobileNo & "," & rd!fstContactName & "," & rd!fstGroupCode & "," & stContent
+                    stLine = finInboxID.ToString() & "," & dtIn.Date.ToString("dd/MM/yyyy") & "," & rd!fstInboxTime & "," & CsvField(rd!fstMobileNo) & "," & CsvField(rd!fstContactName) & "," & CsvField(rd!fstGroupCode) & "," & CsvField(stContent)
                 Else
                     stLine = finInboxID.ToString() & vbTab & dtIn.Date.ToString("dd/MM/yyyy") & vbTab & rd!fstInboxTime & vbTab & rd!fstMobileNo & vbTab & rd!fstContactName & vbTab & rd!fstGroupCode & vbTab & stContent
                 End If
@@ -162,7 +174,7 @@ Partial Public Class fmMainController
                 stContent = Replace(rd!fstMessage, vbCr, " ")
                 stContent = Replace(stContent, vbLf, " ")
                 If chkCSV.Checked Then
-                    stLine = finOutboxID.ToString() & "," & dtOutbox.Date.ToString("dd/MM/yyyy") & "," & rd!fstOutboxTime & "," & rd!fstMobileNo & "," & rd!fstContactName & "," & rd!fstGroupCode & "," & stContent
+                    stLine = finOutboxID.ToString() & "," & dtOutbox.Date.ToString("dd/MM/yyyy") & "," & rd!fstOutboxTime & "," & CsvField(rd!fstMobileNo) & "," & CsvField(rd!fstContactName) & "," & CsvField(rd!fstGroupCode) & "," & CsvField(stContent)
                 Else
                     stLine = finOutboxID.ToString() & vbTab & dtOutbox.Date.ToString("dd/MM/yyyy") & vbTab & rd!fstOutboxTime & vbTab & rd!fstMobileNo & vbTab & rd!fstContactName & vbTab & rd!fstGroupCode & vbTab & stContent
                 End If
@@ -203,7 +215,7 @@ Partial Public Class fmMainController
                 stContent = Replace(rd!fstMessage, vbCr, " ")
                 stContent = Replace(stContent, vbLf, " ")
                 If chkCSV.Checked Then
-                    stLine = finSentID.ToString() & "," & dtSent.Date.ToString("dd/MM/yyyy") & "," & rd!fstSentTime & "," & rd!fstMobileNo & "," & rd!fstContactName & "," & rd!fstGroupCode & "," & stContent
+                    stLine = finSentID.ToString() & "," & dtSent.Date.ToString("dd/MM/yyyy") & "," & rd!fstSentTime & "," & CsvField(rd!fstMobileNo) & "," & CsvField(rd!fstContactName) & "," & CsvField(rd!fstGroupCode) & "," & CsvField(stContent)
                 Else
                     stLine = finSentID.ToString() & vbTab & dtSent.Date.ToString("dd/MM/yyyy") & vbTab & rd!fstSentTime & vbTab & rd!fstMobileNo & vbTab & rd!fstContactName & vbTab & rd!fstGroupCode & vbTab & stContent
                 End If
@@ -244,7 +256,7 @@ Partial Public Class fmMainController
                 stContent = Replace(rd!fstMessage, vbCr, " ")
                 stContent = Replace(stContent, vbLf, " ")
                 If chkCSV.Checked Then
-                    stLine = finFailedID.ToString() & "," & dtFailed.Date.ToString("dd/MM/yyyy") & "," & rd!fstOutboxTime & "," & rd!fstMobileNo & "," & rd!fstContactName & "," & rd!fstGroupCode & "," & stContent
+                    stLine = finFailedID.ToString() & "," & dtFailed.Date.ToString("dd/MM/yyyy") & "," & rd!fstOutboxTime & "," & CsvField(rd!fstMobileNo) & "," & CsvField(rd!fstContactName) & "," & CsvField(rd!fstGroupCode) & "," & CsvField(stContent)
                 Else
                     stLine = finFailedID.ToString() & vbTab & dtFailed.Date.ToString("dd/MM/yyyy") & vbTab & rd!fstOutboxTime & vbTab & rd!fstMobileNo & vbTab & rd!fstContactName & vbTab & rd!fstGroupCode & vbTab & stContent
                 End If

@@ -520,10 +520,10 @@ Partial Public Class fmMainController
         Else : iMonth = iMonth + 1
         End If
         iYear = Date.Today.Year
-        ' iMonth already holds the target month here. Target 12 (run in November) and target 1
-        ' (run in December) both use next year's 31 December. A run in May targets month 6 and
-        ' keeps this year.
-        If iMonth = 12 Or iMonth = 1 Then
+        ' iMonth already holds the target month here. Target 1 (run in December) uses next year's
+        ' 31 December; a run in November targets this year's December and, like a run in May
+        ' for month 6, keeps this year.
+        If iMonth = 1 Then
             iYear = Date.Today.Year + 1
         End If
         dtYearEnd = New Date(iYear, 12, 31)

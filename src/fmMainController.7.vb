@@ -99,6 +99,8 @@ Partial Public Class fmMainController
         WR = WReq.GetResponse
         Sr = New System.IO.StreamReader(WR.GetResponseStream)
         cURL1 = Sr.ReadLine
+        Sr.Close()
+        WR.Close()
 
         SendWebSMS = cURL1
     End Function
@@ -150,7 +152,14 @@ Partial Public Class fmMainController
                 webClient.Proxy = myProxy
             End If
         Catch excMyProxy As Exception
-            Me.Close()
+            ' Nothing is sent without the proxy the user set; the server is disabled as after a
+            ' connection error, until ENABLE TeldaRel is clicked again.
+            MsgBox(excMyProxy.Message & vbCrLf & vbCrLf & "Connection has been disabled, check your proxy setting and click ENABLE TeldaRel button again!", _
+                   MsgBoxStyle.Information, "Warning")
+            btnConnectServer.Enabled = True
+            btnDisconnectServer.Enabled = False
+            tmrSendBox.Enabled = False
+            Return ""
         End Try
 
         lnTotalChar = Len(stRealContent)
@@ -305,6 +314,7 @@ Partial Public Class fmMainController
         stSenderID = txtTeldaRelSenderID.Text
         If Len(stSenderID) > 11 Then
             MsgBox("Maximum characters for Sender id is 11 chars!", MsgBoxStyle.Critical, "Warning")
+            e.Cancel = True
         End If
 
     End Sub
@@ -474,7 +484,7 @@ Partial Public Class fmMainController
             cmd.Connection = ocn
             stSQL = "SELECT fstReserverd5 FROM tbSetup"
             cmd.CommandText = stSQL
-            stPassword = cmd.ExecuteScalar
+            stPassword = cmd.ExecuteScalar & ""
             If stPassword <> "" Then
                 If txtSenderIDpwd.Text = stPassword Then
                     txtTeldaRelSenderID.ReadOnly = False
@@ -628,7 +638,7 @@ Partial Public Class fmMainController
                     stAppointmentAt = ""
                     stMobileNo = ""
 
-                    For lnCol = 1 To excelRange.Columns.Count - 1
+                    For lnCol = 1 To excelRange.Columns.Count
                         lnCell = excelRange.Cells(lnRow, lnCol)
                         stValue = lnCell.value
                         Select Case lnCol
@@ -673,6 +683,8 @@ Partial Public Class fmMainController
                             End If
 
                             c.ExecuteNonQuery()
+                            ' One message a row: the columns after the fifth are not read.
+                            Exit For
                         End If
                     Next
                 Next
@@ -745,7 +757,7 @@ Partial Public Class fmMainController
                 c.ExecuteNonQuery()
             Catch exc As Exception
                 CreateContact = False
-                tmrSendBox.Enabled = True
+                tmrSendBox.Enabled = btnDisconnectServer.Enabled
                 MsgBox(exc.Message, MsgBoxStyle.Critical, "Warning")
             End Try
         Else

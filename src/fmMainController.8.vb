@@ -196,9 +196,11 @@ Partial Public Class fmMainController
                     End If
                 Else
                     ' An empty line leaves lgC at the start of that line, so the next segment
-                    ' begins with its line feed; the Replace calls above strip it.
+                    ' begins with its line feed; the Replace calls above strip it. With no line
+                    ' feed left, the next segment runs to the end of the text.
                     If Len(stToMobileNo) > iPoint1 Then
                         iPoint1 = InStr(iPoint1 + 1, stToMobileNo, vbLf)
+                        If iPoint1 = 0 Then iPoint1 = Len(stToMobileNo) + 1
                     Else
                         Exit Do
                     End If
@@ -469,6 +471,7 @@ Partial Public Class fmMainController
         Loop
         drGroupCode.Close()
         cmGroupCode.Dispose()
+        cnSend.Close()
         drGroupCode = Nothing
         cmGroupCode = Nothing
     End Sub
@@ -495,7 +498,7 @@ Partial Public Class fmMainController
 
         cmValMob.CommandText = "SELECT fstContactName FROM tbContactsUnsub WHERE fstMobileNo=?"
         cmValMob.Parameters.AddWithValue("@MobileNo", txtMobileNo.Text)
-        stContactName = cmValMob.ExecuteScalar
+        stContactName = cmValMob.ExecuteScalar & ""
         ' ExecuteScalar returns Nothing when no row matches, and VB compares Nothing equal to "",
         ' so an unknown number passes this test.
         If stContactName <> "" Then
@@ -513,6 +516,7 @@ Partial Public Class fmMainController
             drVal.Close()
         End If
         cmValMob.Dispose()
+        cnVal.Close()
         drVal = Nothing
         cmValMob = Nothing
     End Sub

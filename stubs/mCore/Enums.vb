@@ -22,25 +22,14 @@ Namespace mCore
         Baud921600 = 921600
     End Enum
 
-    ''' <summary>
-    ''' Data bits per character: a number, not a named enum member, so that ToString gives "8",
-    ''' the text cboDataBits lists (FindString), and the list's text converts back (CType).
-    ''' </summary>
-    Public Structure DataBits
-        Private ReadOnly _bits As Integer
-
-        Public Sub New(ByVal bits As Integer)
-            _bits = bits
-        End Sub
-
-        Public Shared Narrowing Operator CType(ByVal text As String) As DataBits
-            Return New DataBits(Integer.Parse(text))
-        End Operator
-
-        Public Overrides Function ToString() As String
-            Return _bits.ToString()
-        End Function
-    End Structure
+    ''' <summary>Data bits per character; the value is the number cboDataBits lists.</summary>
+    Public Enum DataBits As Integer
+        Four = 4
+        Five = 5
+        Six = 6
+        Seven = 7
+        Eight = 8
+    End Enum
 
     Public Enum Parity As Integer
         None = 0

@@ -43,7 +43,7 @@ Namespace mCore
         ' Serial port settings.
         Public Property Port As String = ""
         Public Property BaudRate As BaudRate = BaudRate.Baud115200
-        Public Property DataBits As DataBits = New DataBits(8)
+        Public Property DataBits As DataBits = DataBits.Eight
         Public Property Parity As Parity = Parity.None
         Public Property StopBits As StopBits = StopBits.One
         Public Property FlowControl As FlowControl = FlowControl.None

@@ -61,6 +61,11 @@ Public Class ExportImportTests
                     Assert.Equal(expected(kind), lines)
                 Next
             Next
+            ' A CSV field holding a comma goes in quotes.
+            db.Exec("UPDATE tbInbox SET fstMessage='in, box'")
+            main.cboWhat2Export.SelectedIndex = 2
+            Ui.WhileAnswering(Nothing, AddressOf main.btnExport.PerformClick)
+            Assert.Equal({"1,14/12/2026,08:00:00,620811,Carol,FAMILY,""in, box"""}, System.IO.File.ReadAllLines(file))
         Finally
             MainWindow.Close(main)
         End Try
@@ -122,12 +127,12 @@ Public Class ExportImportTests
             Constanta.cCountryCode = "62"
             Dim book = Path.Combine(folder, "apt.xlsx")
             WriteWorkbook(book, {
-                {"Appointments", "", "", "", "", ""},
-                {"Doctor", "When", "Patient", "Mobile", "Room", "Note"},
-                {"Dr Tan", "", "", "", "", ""},
-                {"", "Mon 10:00", "Alice", "0811", "Room 5", ""},
-                {"", "Mon 11:00", "Bob", "#822", "Room 6", ""},
-                {"", "Mon 12:00", "", "0833", "Room 7", ""}})
+                {"Appointments", "", "", "", "", "", ""},
+                {"Doctor", "When", "Patient", "Mobile", "Room", "Note", "Extra"},
+                {"Dr Tan", "", "", "", "", "", ""},
+                {"", "Mon 10:00", "Alice", "0811", "Room 5", "", ""},
+                {"", "Mon 11:00", "Bob", "#822", "Room 6", "", ""},
+                {"", "Mon 12:00", "", "0833", "Room 7", "", ""}})
             main.TabControl1.SelectedTab = main.tabSMSbox
             main.TabControl2.SelectedTab = main.TabPage3
             Pick(book, AddressOf main.btnImportOutbox.PerformClick)
@@ -138,6 +143,14 @@ Public Class ExportImportTests
             Assert.Equal({"APT 620811 Alice Dr Tan", "OLD 62822 Bob "}, db.Column("SELECT fstGroupCode||' '||fstMobileNo||' '||fstContactName||' '||IFNULL(fstVar1,'') FROM tbContacts ORDER BY fstMobileNo"))
             Assert.Equal({"APT 620811"}, db.Column("SELECT fstGroupCode||' '||fstMobileNo FROM tbGroupMembers"))
             Assert.Equal(2, main.dgOutbox.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+
+            ' A sheet only five columns wide: the fifth (the time) is read too.
+            book = Path.Combine(folder, "apt5.xlsx")
+            WriteWorkbook(book, {{"Doctor", "When", "Patient", "Mobile", "Room"}, {"", "", "", "", ""}, {"Dr Tan", "", "", "", ""}, {"", "Tue 09:00", "Cici", "0855", "Room 1"}})
+            Pick(book, AddressOf main.btnImportOutbox.PerformClick)
+            Assert.Equal({"Attention: Total 1 Contact(s) added to phonebook!", "Attention: Total SMS(es) Created : 1"}, Ui.Messages)
+            Assert.Equal({"620855 Dear Cici, Your appointment with Dr Tan is at Tue 09:00, Room 1, at 12 Main St"},
+                         db.Column("SELECT fstMobileNo||' '||fstMessage FROM tbOutbox WHERE fstMobileNo='620855'"))
         Finally
             Constanta.cCountryCode = ""
             MainWindow.Close(main)
@@ -190,7 +203,7 @@ Public Class ExportImportTests
             Assert.Equal({"REM"}, main.cboSMSTemplate1.Items.Cast(Of Object)().Select(Function(i) i.ToString()))
             Assert.Equal({"FAMILY", "WORK"}, main.cmbGroupCode.Items.Cast(Of Object)().Select(Function(i) i.ToString()))
 
-            main.txtToMobileNo1.Text = "620811" & vbCrLf & "620822" & vbCrLf & "620899"
+            main.txtToMobileNo1.Text = "620899" & vbCrLf & "620811" & vbLf & vbLf & "620822"
             main.cboSMSTemplate1.Text = "REM"
             main.cboFirstMeetDate.Value = #1/10/2027 9:30:00 AM#
             Ui.WhileAnswering(Nothing, AddressOf main.btnSubmit1.PerformClick)

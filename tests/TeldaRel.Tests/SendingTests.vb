@@ -100,6 +100,14 @@ Public Class SendingTests
             Assert.Equal({"Refused", "Unanswered"}, Messages("tbFailed"))
             Assert.Equal(1, File.ReadAllLines(log).Length)
             Assert.True(main.btnConnectServer.Enabled AndAlso Not main.tmrSendBox.Enabled)
+
+            ' A proxy that is no address: nothing is sent without it, and the server is disabled.
+            main.txtProxy.Text = "http://127.0.0.1:bad"
+            db.Exec("INSERT INTO tbOutbox (fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage) VALUES (?,'08:00:00','62844','Bad proxy')", Date.Today)
+            main.btnConnectServer.PerformClick()
+            RunUntil(Function() main.dgFailed.RowCount = 3)
+            Assert.Contains("Invalid port", Ui.Messages.Single())
+            Assert.True(main.btnConnectServer.Enabled AndAlso Not main.tmrSendBox.Enabled AndAlso main.Visible)
         Finally
             If Not gateway.HasExited Then gateway.Kill()
             If main IsNot Nothing Then MainWindow.Close(main)

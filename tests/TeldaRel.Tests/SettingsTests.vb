@@ -70,7 +70,7 @@ Public Class SettingsTests
     Public Sub SettingsBoxesCheckTheirInputAndTheAboutTabShowsItsTextAndManualPath()
         Dim main = MainWindow.Open(True, "")
         Try
-            db.Exec("UPDATE tbSetup SET fstReserverd5='sid'")
+            db.Exec("UPDATE tbSetup SET fstReserverd5=NULL")
             main.chkAutoResponse.Checked = True
             Assert.True(main.txtAutoResponseText.Enabled)
             main.chkAutoResponse.Checked = False
@@ -82,6 +82,8 @@ Public Class SettingsTests
                             Ui.WhileAnswering(Nothing, Sub() main.ActiveControl = main.txtPrefixNumber)
                             Return String.Join("|", Ui.Messages)
                         End Function
+            Assert.Equal("Warning: Validation failed!", leave(main.txtSenderIDpwd, "sid"))
+            db.Exec("UPDATE tbSetup SET fstReserverd5='sid'")
             Assert.Equal("Warning: Validation failed!", leave(main.txtSenderIDpwd, "nope"))
             Assert.True(main.txtTeldaRelSenderID.ReadOnly)
             Assert.Equal("", leave(main.txtSenderIDpwd, "sid"))
