@@ -284,10 +284,13 @@ Public Class fmGroups
                 ' The same old code reuses its earlier slot, so repeated edits of one group keep a
                 ' single pair.
                 If inReturn = -1 Then
-                    '-- Not found, so add in the end of row and save it. A changed code is saved
-                    '   when its row is validated, so once every slot is taken the pairs left
-                    '   hold unchanged codes and the slots are used again from the start.
-                    If inIndex = UBound(arCode, 1) Then inIndex = -1
+                    '-- Not found, so add in the end of row and save it. Every cell left takes a
+                    '   slot, edited or not, so a full table grows by a row and keeps its pairs.
+                    If inIndex = UBound(arCode, 1) Then
+                        Dim arOld(,) As String = arCode
+                        ReDim arCode(inIndex + 1, 2)
+                        Array.Copy(arOld, arCode, arOld.Length)
+                    End If
                     inIndex = inIndex + 1
                     inCurrent = inIndex
                 Else

@@ -66,6 +66,30 @@ Public Class MaintenanceFormTests
         Finally
             form.Dispose()
         End Try
+
+        ' Three renames of the one group before Exit: more than it has rename slots for.
+        form = New fmGroups()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = form.DataGridView1
+            Ui.WhileAnswering(Nothing,
+                Sub()
+                    For Each code In {"B", "C", "D"}
+                        grid.CurrentCell = grid.Rows(0).Cells(0)
+                        grid.BeginEdit(True)
+                        grid.EditingControl.Text = code
+                        grid.EndEdit()
+                    Next
+                    form.bsGroupsContacts.EndEdit()
+                    form.btnExit.PerformClick()
+                End Sub)
+            Assert.Empty(Ui.Messages)
+            Assert.Equal({"D"}, db.Column("SELECT fstGroupCode FROM tbGroups"))
+            Assert.Equal({"D"}, db.Column("SELECT fstGroupCode FROM tbGroupMembers"))
+        Finally
+            form.Dispose()
+        End Try
     End Sub
 
     <Fact>
