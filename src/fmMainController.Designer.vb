@@ -1,1172 +1,1207 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class fmMainController
     Inherits System.Windows.Forms.Form
 
-        'NOTE: The following procedure is required by the Windows Form Designer
-        'It can be modified using the Windows Form Designer.  
-        'Do not modify it using the code editor.
-        <System.Diagnostics.DebuggerStepThrough()> _
-        Private Sub InitializeComponentPart2()
-            Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(fmMainController))
-            Me.txtUnsubcode.Size = New System.Drawing.Size(53, 20)
-            Me.txtUnsubcode.TabIndex = 17
-            '
-            'Label31
-            '
-            Me.Label31.AutoSize = True
-            Me.Label31.Location = New System.Drawing.Point(178, 24)
-            Me.Label31.Name = "Label31"
-            Me.Label31.Size = New System.Drawing.Size(65, 13)
-            Me.Label31.TabIndex = 19
-            Me.Label31.Text = "Unsub code"
-            '
-            'txtAutoResponseText
-            '
-            Me.txtAutoResponseText.Enabled = False
-            Me.txtAutoResponseText.Location = New System.Drawing.Point(388, 65)
-            Me.txtAutoResponseText.Name = "txtAutoResponseText"
-            Me.txtAutoResponseText.Size = New System.Drawing.Size(349, 20)
-            Me.txtAutoResponseText.TabIndex = 22
-            '
-            'chkAutoResponse
-            '
-            Me.chkAutoResponse.AutoSize = True
-            Me.chkAutoResponse.Location = New System.Drawing.Point(6, 66)
-            Me.chkAutoResponse.Name = "chkAutoResponse"
-            Me.chkAutoResponse.Size = New System.Drawing.Size(193, 17)
-            Me.chkAutoResponse.TabIndex = 21
-            Me.chkAutoResponse.Text = "Activate Universal Auto Reply SMS"
-            Me.chkAutoResponse.UseVisualStyleBackColor = True
-            '
-            'txtPrefixNumber
-            '
-            Me.txtPrefixNumber.Location = New System.Drawing.Point(110, 19)
-            Me.txtPrefixNumber.Name = "txtPrefixNumber"
-            Me.txtPrefixNumber.Size = New System.Drawing.Size(59, 20)
-            Me.txtPrefixNumber.TabIndex = 16
-            '
-            'Label24
-            '
-            Me.Label24.AutoSize = True
-            Me.Label24.Location = New System.Drawing.Point(3, 24)
-            Me.Label24.Name = "Label24"
-            Me.Label24.Size = New System.Drawing.Size(99, 13)
-            Me.Label24.TabIndex = 0
-            Me.Label24.Text = "Local prefix number"
-            '
-            'btnExit
-            '
-            Me.btnExit.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.btnExit.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-            Me.btnExit.ImageIndex = 5
-            Me.btnExit.ImageList = Me.ImageList32x32
-            Me.btnExit.Location = New System.Drawing.Point(641, 396)
-            Me.btnExit.Name = "btnExit"
-            Me.btnExit.Size = New System.Drawing.Size(113, 109)
-            Me.btnExit.TabIndex = 14
-            Me.btnExit.Text = "Exit / Close"
-            Me.btnExit.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-            Me.btnExit.UseVisualStyleBackColor = True
-            '
-            'btnSave
-            '
-            Me.btnSave.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.btnSave.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-            Me.btnSave.ImageIndex = 4
-            Me.btnSave.ImageList = Me.ImageList32x32
-            Me.btnSave.Location = New System.Drawing.Point(439, 396)
-            Me.btnSave.Name = "btnSave"
-            Me.btnSave.Size = New System.Drawing.Size(98, 53)
-            Me.btnSave.TabIndex = 10
-            Me.btnSave.Text = "Save" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Config"
-            Me.btnSave.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-            Me.btnSave.UseVisualStyleBackColor = True
-            '
-            'btnDisconnect
-            '
-            Me.btnDisconnect.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.btnDisconnect.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-            Me.btnDisconnect.ImageIndex = 1
-            Me.btnDisconnect.ImageList = Me.ImageList32x32
-            Me.btnDisconnect.Location = New System.Drawing.Point(331, 396)
-            Me.btnDisconnect.Name = "btnDisconnect"
-            Me.btnDisconnect.Size = New System.Drawing.Size(105, 53)
-            Me.btnDisconnect.TabIndex = 9
-            Me.btnDisconnect.Text = "Disconnect" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Modem"
-            Me.btnDisconnect.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-            Me.btnDisconnect.UseVisualStyleBackColor = True
-            '
-            'btnConnect
-            '
-            Me.btnConnect.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.btnConnect.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-            Me.btnConnect.ImageIndex = 2
-            Me.btnConnect.ImageList = Me.ImageList32x32
-            Me.btnConnect.Location = New System.Drawing.Point(224, 396)
-            Me.btnConnect.Name = "btnConnect"
-            Me.btnConnect.Size = New System.Drawing.Size(105, 53)
-            Me.btnConnect.TabIndex = 8
-            Me.btnConnect.Text = "Connect" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Modem"
-            Me.btnConnect.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-            Me.btnConnect.UseVisualStyleBackColor = True
-            '
-            'GroupBox13
-            '
-            Me.GroupBox13.Controls.Add(Me.lblIMSI)
-            Me.GroupBox13.Controls.Add(Me.Label59)
-            Me.GroupBox13.Controls.Add(Me.lblOwnNum)
-            Me.GroupBox13.Controls.Add(Me.lblBattery)
-            Me.GroupBox13.Controls.Add(Me.lblIMEI)
-            Me.GroupBox13.Controls.Add(Me.lblRevision)
-            Me.GroupBox13.Controls.Add(Me.lblModel)
-            Me.GroupBox13.Controls.Add(Me.lblManufacturer)
-            Me.GroupBox13.Controls.Add(Me.Label52)
-            Me.GroupBox13.Controls.Add(Me.Label51)
-            Me.GroupBox13.Controls.Add(Me.Label50)
-            Me.GroupBox13.Controls.Add(Me.Label49)
-            Me.GroupBox13.Controls.Add(Me.Label48)
-            Me.GroupBox13.Controls.Add(Me.Label47)
-            Me.GroupBox13.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.GroupBox13.Location = New System.Drawing.Point(510, 28)
-            Me.GroupBox13.Name = "GroupBox13"
-            Me.GroupBox13.Size = New System.Drawing.Size(244, 250)
-            Me.GroupBox13.TabIndex = 5
-            Me.GroupBox13.TabStop = False
-            Me.GroupBox13.Text = "Modem Information"
-            '
-            'lblIMSI
-            '
-            Me.lblIMSI.ForeColor = System.Drawing.Color.Red
-            Me.lblIMSI.Location = New System.Drawing.Point(23, 189)
-            Me.lblIMSI.Name = "lblIMSI"
-            Me.lblIMSI.Size = New System.Drawing.Size(200, 13)
-            Me.lblIMSI.TabIndex = 14
-            Me.lblIMSI.Text = "???"
-            '
-            'Label59
-            '
-            Me.Label59.AutoSize = True
-            Me.Label59.Location = New System.Drawing.Point(23, 170)
-            Me.Label59.Name = "Label59"
-            Me.Label59.Size = New System.Drawing.Size(32, 13)
-            Me.Label59.TabIndex = 13
-            Me.Label59.Text = "IMSI:"
-            '
-            'lblOwnNum
-            '
-            Me.lblOwnNum.ForeColor = System.Drawing.Color.Red
-            Me.lblOwnNum.Location = New System.Drawing.Point(23, 223)
-            Me.lblOwnNum.Name = "lblOwnNum"
-            Me.lblOwnNum.Size = New System.Drawing.Size(210, 13)
-            Me.lblOwnNum.TabIndex = 11
-            Me.lblOwnNum.Text = "???"
-            Me.lblOwnNum.Visible = False
-            '
-            'lblBattery
-            '
-            Me.lblBattery.ForeColor = System.Drawing.Color.Red
-            Me.lblBattery.Location = New System.Drawing.Point(96, 69)
-            Me.lblBattery.Name = "lblBattery"
-            Me.lblBattery.Size = New System.Drawing.Size(110, 15)
-            Me.lblBattery.TabIndex = 10
-            Me.lblBattery.Text = "???"
-            Me.lblBattery.Visible = False
-            '
-            'lblIMEI
-            '
-            Me.lblIMEI.ForeColor = System.Drawing.Color.Red
-            Me.lblIMEI.Location = New System.Drawing.Point(23, 150)
-            Me.lblIMEI.Name = "lblIMEI"
-            Me.lblIMEI.Size = New System.Drawing.Size(200, 13)
-            Me.lblIMEI.TabIndex = 9
-            Me.lblIMEI.Text = "???"
-            '
-            'lblRevision
-            '
-            Me.lblRevision.ForeColor = System.Drawing.Color.Red
-            Me.lblRevision.Location = New System.Drawing.Point(23, 110)
-            Me.lblRevision.Name = "lblRevision"
-            Me.lblRevision.Size = New System.Drawing.Size(200, 13)
-            Me.lblRevision.TabIndex = 8
-            Me.lblRevision.Text = "???"
-            '
-            'lblModel
-            '
-            Me.lblModel.ForeColor = System.Drawing.Color.Red
-            Me.lblModel.Location = New System.Drawing.Point(23, 71)
-            Me.lblModel.Name = "lblModel"
-            Me.lblModel.Size = New System.Drawing.Size(200, 13)
-            Me.lblModel.TabIndex = 7
-            Me.lblModel.Text = "???"
-            '
-            'lblManufacturer
-            '
-            Me.lblManufacturer.ForeColor = System.Drawing.Color.Red
-            Me.lblManufacturer.Location = New System.Drawing.Point(23, 36)
-            Me.lblManufacturer.Name = "lblManufacturer"
-            Me.lblManufacturer.Size = New System.Drawing.Size(200, 13)
-            Me.lblManufacturer.TabIndex = 6
-            Me.lblManufacturer.Text = "???"
-            '
-            'Label52
-            '
-            Me.Label52.AutoSize = True
-            Me.Label52.Location = New System.Drawing.Point(22, 207)
-            Me.Label52.Name = "Label52"
-            Me.Label52.Size = New System.Drawing.Size(72, 13)
-            Me.Label52.TabIndex = 5
-            Me.Label52.Text = "Own Number:"
-            Me.Label52.Visible = False
-            '
-            'Label51
-            '
-            Me.Label51.AutoSize = True
-            Me.Label51.Location = New System.Drawing.Point(95, 52)
-            Me.Label51.Name = "Label51"
-            Me.Label51.Size = New System.Drawing.Size(72, 13)
-            Me.Label51.TabIndex = 4
-            Me.Label51.Text = "Battery Level:"
-            Me.Label51.Visible = False
-            '
-            'Label50
-            '
-            Me.Label50.AutoSize = True
-            Me.Label50.Location = New System.Drawing.Point(23, 132)
-            Me.Label50.Name = "Label50"
-            Me.Label50.Size = New System.Drawing.Size(32, 13)
-            Me.Label50.TabIndex = 3
-            Me.Label50.Text = "IMEI:"
-            '
-            'Label49
-            '
-            Me.Label49.AutoSize = True
-            Me.Label49.Location = New System.Drawing.Point(22, 91)
-            Me.Label49.Name = "Label49"
-            Me.Label49.Size = New System.Drawing.Size(96, 13)
-            Me.Label49.TabIndex = 2
-            Me.Label49.Text = "Firmware Revision:"
-            '
-            'Label48
-            '
-            Me.Label48.AutoSize = True
-            Me.Label48.Location = New System.Drawing.Point(23, 52)
-            Me.Label48.Name = "Label48"
-            Me.Label48.Size = New System.Drawing.Size(39, 13)
-            Me.Label48.TabIndex = 1
-            Me.Label48.Text = "Model:"
-            '
-            'Label47
-            '
-            Me.Label47.AutoSize = True
-            Me.Label47.Location = New System.Drawing.Point(22, 20)
-            Me.Label47.Name = "Label47"
-            Me.Label47.Size = New System.Drawing.Size(73, 13)
-            Me.Label47.TabIndex = 0
-            Me.Label47.Text = "Manufacturer:"
-            '
-            'GroupBox12
-            '
-            Me.GroupBox12.Controls.Add(Me.lblNetwork)
-            Me.GroupBox12.Controls.Add(Me.Label45)
-            Me.GroupBox12.Controls.Add(Me.prbSignal)
-            Me.GroupBox12.Controls.Add(Me.Label44)
-            Me.GroupBox12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.GroupBox12.Location = New System.Drawing.Point(10, 209)
-            Me.GroupBox12.Name = "GroupBox12"
-            Me.GroupBox12.Size = New System.Drawing.Size(351, 69)
-            Me.GroupBox12.TabIndex = 4
-            Me.GroupBox12.TabStop = False
-            Me.GroupBox12.Text = "Network Information"
-            '
-            'lblNetwork
-            '
-            Me.lblNetwork.Location = New System.Drawing.Point(92, 47)
-            Me.lblNetwork.Name = "lblNetwork"
-            Me.lblNetwork.Size = New System.Drawing.Size(250, 13)
-            Me.lblNetwork.TabIndex = 3
-            Me.lblNetwork.Text = "???"
-            '
-            'Label45
-            '
-            Me.Label45.AutoSize = True
-            Me.Label45.Location = New System.Drawing.Point(36, 47)
-            Me.Label45.Name = "Label45"
-            Me.Label45.Size = New System.Drawing.Size(50, 13)
-            Me.Label45.TabIndex = 2
-            Me.Label45.Text = "Network:"
-            '
-            'prbSignal
-            '
-            Me.prbSignal.Location = New System.Drawing.Point(92, 24)
-            Me.prbSignal.Name = "prbSignal"
-            Me.prbSignal.Size = New System.Drawing.Size(250, 13)
-            Me.prbSignal.TabIndex = 1
-            '
-            'Label44
-            '
-            Me.Label44.AutoSize = True
-            Me.Label44.Location = New System.Drawing.Point(4, 24)
-            Me.Label44.Name = "Label44"
-            Me.Label44.Size = New System.Drawing.Size(82, 13)
-            Me.Label44.TabIndex = 0
-            Me.Label44.Text = "Signal Strength:"
-            '
-            'grpOtherSettings
-            '
-            Me.grpOtherSettings.Controls.Add(Me.btnSet)
-            Me.grpOtherSettings.Controls.Add(Me.chkDisableCheckPIN)
-            Me.grpOtherSettings.Controls.Add(Me.chkIncomingCall)
-            Me.grpOtherSettings.Controls.Add(Me.Label23)
-            Me.grpOtherSettings.Controls.Add(Me.Label22)
-            Me.grpOtherSettings.Controls.Add(Me.txtTimeout)
-            Me.grpOtherSettings.Controls.Add(Me.txtSendRetry)
-            Me.grpOtherSettings.Controls.Add(Me.txtSendDelay)
-            Me.grpOtherSettings.Controls.Add(Me.txtSMSC)
-            Me.grpOtherSettings.Controls.Add(Me.txtPIN)
-            Me.grpOtherSettings.Controls.Add(Me.Label11)
-            Me.grpOtherSettings.Controls.Add(Me.Label10)
-            Me.grpOtherSettings.Controls.Add(Me.Label9)
-            Me.grpOtherSettings.Controls.Add(Me.Label8)
-            Me.grpOtherSettings.Controls.Add(Me.Label7)
-            Me.grpOtherSettings.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.grpOtherSettings.Location = New System.Drawing.Point(261, 28)
-            Me.grpOtherSettings.Name = "grpOtherSettings"
-            Me.grpOtherSettings.Size = New System.Drawing.Size(243, 177)
-            Me.grpOtherSettings.TabIndex = 3
-            Me.grpOtherSettings.TabStop = False
-            Me.grpOtherSettings.Text = "Other Settings"
-            '
-            'btnSet
-            '
-            Me.btnSet.Location = New System.Drawing.Point(180, 61)
-            Me.btnSet.Name = "btnSet"
-            Me.btnSet.Size = New System.Drawing.Size(57, 23)
-            Me.btnSet.TabIndex = 7
-            Me.btnSet.Text = "Set now"
-            Me.btnSet.UseVisualStyleBackColor = True
-            '
-            'chkDisableCheckPIN
-            '
-            Me.chkDisableCheckPIN.AutoSize = True
-            Me.chkDisableCheckPIN.Location = New System.Drawing.Point(82, 44)
-            Me.chkDisableCheckPIN.Name = "chkDisableCheckPIN"
-            Me.chkDisableCheckPIN.Size = New System.Drawing.Size(146, 17)
-            Me.chkDisableCheckPIN.TabIndex = 15
-            Me.chkDisableCheckPIN.Text = "Disable PIN status check"
-            Me.chkDisableCheckPIN.UseVisualStyleBackColor = True
-            '
-            'chkIncomingCall
-            '
-            Me.chkIncomingCall.AutoSize = True
-            Me.chkIncomingCall.Location = New System.Drawing.Point(31, 156)
-            Me.chkIncomingCall.Name = "chkIncomingCall"
-            Me.chkIncomingCall.Size = New System.Drawing.Size(178, 17)
-            Me.chkIncomingCall.TabIndex = 11
-            Me.chkIncomingCall.Text = "Display incoming call information"
-            Me.chkIncomingCall.UseVisualStyleBackColor = True
-            Me.chkIncomingCall.Visible = False
-            '
-            'Label23
-            '
-            Me.Label23.AutoSize = True
-            Me.Label23.Location = New System.Drawing.Point(130, 137)
-            Me.Label23.Name = "Label23"
-            Me.Label23.Size = New System.Drawing.Size(49, 13)
-            Me.Label23.TabIndex = 13
-            Me.Label23.Text = "Seconds"
-            '
-            'Label22
-            '
-            Me.Label22.AutoSize = True
-            Me.Label22.Location = New System.Drawing.Point(130, 87)
-            Me.Label22.Name = "Label22"
-            Me.Label22.Size = New System.Drawing.Size(49, 13)
-            Me.Label22.TabIndex = 12
-            Me.Label22.Text = "Seconds"
-            '
-            'txtTimeout
-            '
-            Me.txtTimeout.Location = New System.Drawing.Point(82, 130)
-            Me.txtTimeout.Name = "txtTimeout"
-            Me.txtTimeout.Size = New System.Drawing.Size(42, 20)
-            Me.txtTimeout.TabIndex = 10
-            '
-            'txtSendRetry
-            '
-            Me.txtSendRetry.Location = New System.Drawing.Point(82, 107)
-            Me.txtSendRetry.Name = "txtSendRetry"
-            Me.txtSendRetry.Size = New System.Drawing.Size(42, 20)
-            Me.txtSendRetry.TabIndex = 9
-            '
-            'txtSendDelay
-            '
-            Me.txtSendDelay.Location = New System.Drawing.Point(82, 84)
-            Me.txtSendDelay.Name = "txtSendDelay"
-            Me.txtSendDelay.Size = New System.Drawing.Size(42, 20)
-            Me.txtSendDelay.TabIndex = 8
-            '
-            'txtSMSC
-            '
-            Me.txtSMSC.Location = New System.Drawing.Point(82, 61)
-            Me.txtSMSC.Name = "txtSMSC"
-            Me.txtSMSC.Size = New System.Drawing.Size(97, 20)
-            Me.txtSMSC.TabIndex = 6
-            '
-            'txtPIN
-            '
-            Me.txtPIN.Location = New System.Drawing.Point(82, 22)
-            Me.txtPIN.Name = "txtPIN"
-            Me.txtPIN.Size = New System.Drawing.Size(59, 20)
-            Me.txtPIN.TabIndex = 5
-            '
-            'Label11
-            '
-            Me.Label11.AutoSize = True
-            Me.Label11.Location = New System.Drawing.Point(28, 137)
-            Me.Label11.Name = "Label11"
-            Me.Label11.Size = New System.Drawing.Size(48, 13)
-            Me.Label11.TabIndex = 4
-            Me.Label11.Text = "Timeout:"
-            '
-            'Label10
-            '
-            Me.Label10.AutoSize = True
-            Me.Label10.Location = New System.Drawing.Point(10, 110)
-            Me.Label10.Name = "Label10"
-            Me.Label10.Size = New System.Drawing.Size(63, 13)
-            Me.Label10.TabIndex = 3
-            Me.Label10.Text = "Send Retry:"
-            '
-            'Label9
-            '
-            Me.Label9.AutoSize = True
-            Me.Label9.Location = New System.Drawing.Point(8, 87)
-            Me.Label9.Name = "Label9"
-            Me.Label9.Size = New System.Drawing.Size(65, 13)
-            Me.Label9.TabIndex = 2
-            Me.Label9.Text = "Send Delay:"
-            '
-            'Label8
-            '
-            Me.Label8.AutoSize = True
-            Me.Label8.Location = New System.Drawing.Point(39, 64)
-            Me.Label8.Name = "Label8"
-            Me.Label8.Size = New System.Drawing.Size(40, 13)
-            Me.Label8.TabIndex = 1
-            Me.Label8.Text = "SMSC:"
-            '
-            'Label7
-            '
-            Me.Label7.AutoSize = True
-            Me.Label7.Location = New System.Drawing.Point(52, 25)
-            Me.Label7.Name = "Label7"
-            Me.Label7.Size = New System.Drawing.Size(28, 13)
-            Me.Label7.TabIndex = 0
-            Me.Label7.Text = "PIN:"
-            '
-            'grpPortSettings
-            '
-            Me.grpPortSettings.Controls.Add(Me.cboFlowControl)
-            Me.grpPortSettings.Controls.Add(Me.cboStopBits)
-            Me.grpPortSettings.Controls.Add(Me.cboParity)
-            Me.grpPortSettings.Controls.Add(Me.cboDataBits)
-            Me.grpPortSettings.Controls.Add(Me.cboBaudRate)
-            Me.grpPortSettings.Controls.Add(Me.cboPort)
-            Me.grpPortSettings.Controls.Add(Me.Label6)
-            Me.grpPortSettings.Controls.Add(Me.Label5)
-            Me.grpPortSettings.Controls.Add(Me.Label4)
-            Me.grpPortSettings.Controls.Add(Me.Label12)
-            Me.grpPortSettings.Controls.Add(Me.Label13)
-            Me.grpPortSettings.Controls.Add(Me.Label14)
-            Me.grpPortSettings.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.grpPortSettings.Location = New System.Drawing.Point(10, 28)
-            Me.grpPortSettings.Name = "grpPortSettings"
-            Me.grpPortSettings.Size = New System.Drawing.Size(245, 177)
-            Me.grpPortSettings.TabIndex = 2
-            Me.grpPortSettings.TabStop = False
-            Me.grpPortSettings.Text = "Serial Port Settings"
-            '
-            'cboFlowControl
-            '
-            Me.cboFlowControl.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.cboFlowControl.FormattingEnabled = True
-            Me.cboFlowControl.Location = New System.Drawing.Point(77, 149)
-            Me.cboFlowControl.Name = "cboFlowControl"
-            Me.cboFlowControl.Size = New System.Drawing.Size(121, 21)
-            Me.cboFlowControl.TabIndex = 11
-            '
-            'cboStopBits
-            '
-            Me.cboStopBits.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.cboStopBits.FormattingEnabled = True
-            Me.cboStopBits.Location = New System.Drawing.Point(77, 124)
-            Me.cboStopBits.Name = "cboStopBits"
-            Me.cboStopBits.Size = New System.Drawing.Size(121, 21)
-            Me.cboStopBits.TabIndex = 10
-            '
-            'cboParity
-            '
-            Me.cboParity.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.cboParity.FormattingEnabled = True
-            Me.cboParity.Location = New System.Drawing.Point(77, 99)
-            Me.cboParity.Name = "cboParity"
-            Me.cboParity.Size = New System.Drawing.Size(121, 21)
-            Me.cboParity.TabIndex = 9
-            '
-            'cboDataBits
-            '
-            Me.cboDataBits.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.cboDataBits.FormattingEnabled = True
-            Me.cboDataBits.Location = New System.Drawing.Point(77, 74)
-            Me.cboDataBits.Name = "cboDataBits"
-            Me.cboDataBits.Size = New System.Drawing.Size(121, 21)
-            Me.cboDataBits.TabIndex = 8
-            '
-            'cboBaudRate
-            '
-            Me.cboBaudRate.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.cboBaudRate.FormattingEnabled = True
-            Me.cboBaudRate.Location = New System.Drawing.Point(77, 49)
-            Me.cboBaudRate.Name = "cboBaudRate"
-            Me.cboBaudRate.Size = New System.Drawing.Size(121, 21)
-            Me.cboBaudRate.TabIndex = 7
-            '
-            'cboPort
-            '
-            Me.cboPort.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.cboPort.FormattingEnabled = True
-            Me.cboPort.Location = New System.Drawing.Point(77, 24)
-            Me.cboPort.MaxDropDownItems = 16
-            Me.cboPort.Name = "cboPort"
-            Me.cboPort.Size = New System.Drawing.Size(121, 21)
-            Me.cboPort.TabIndex = 6
-            '
-            'Label6
-            '
-            Me.Label6.AutoSize = True
-            Me.Label6.Location = New System.Drawing.Point(3, 152)
-            Me.Label6.Name = "Label6"
-            Me.Label6.Size = New System.Drawing.Size(68, 13)
-            Me.Label6.TabIndex = 5
-            Me.Label6.Text = "Flow Control:"
-            '
-            'Label5
-            '
-            Me.Label5.AutoSize = True
-            Me.Label5.Location = New System.Drawing.Point(22, 127)
-            Me.Label5.Name = "Label5"
-            Me.Label5.Size = New System.Drawing.Size(52, 13)
-            Me.Label5.TabIndex = 4
-            Me.Label5.Text = "Stop Bits:"
-            '
-            'Label4
-            '
-            Me.Label4.AutoSize = True
-            Me.Label4.Location = New System.Drawing.Point(41, 102)
-            Me.Label4.Name = "Label4"
-            Me.Label4.Size = New System.Drawing.Size(36, 13)
-            Me.Label4.TabIndex = 3
-            Me.Label4.Text = "Parity:"
-            '
-            'Label12
-            '
-            Me.Label12.AutoSize = True
-            Me.Label12.Location = New System.Drawing.Point(21, 78)
-            Me.Label12.Name = "Label12"
-            Me.Label12.Size = New System.Drawing.Size(53, 13)
-            Me.Label12.TabIndex = 2
-            Me.Label12.Text = "Data Bits:"
-            '
-            'Label13
-            '
-            Me.Label13.AutoSize = True
-            Me.Label13.Location = New System.Drawing.Point(13, 52)
-            Me.Label13.Name = "Label13"
-            Me.Label13.Size = New System.Drawing.Size(61, 13)
-            Me.Label13.TabIndex = 1
-            Me.Label13.Text = "Baud Rate:"
-            '
-            'Label14
-            '
-            Me.Label14.AutoSize = True
-            Me.Label14.Location = New System.Drawing.Point(50, 29)
-            Me.Label14.Name = "Label14"
-            Me.Label14.Size = New System.Drawing.Size(29, 13)
-            Me.Label14.TabIndex = 0
-            Me.Label14.Text = "Port:"
-            '
-            'MenuStrip1
-            '
-            Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GroupsAndContactsToolStripMenuItem, Me.VariablesAndAutoreplyToolStripMenuItem})
-            Me.MenuStrip1.Location = New System.Drawing.Point(3, 3)
-            Me.MenuStrip1.Name = "MenuStrip1"
-            Me.MenuStrip1.Size = New System.Drawing.Size(760, 24)
-            Me.MenuStrip1.TabIndex = 0
-            Me.MenuStrip1.Text = "MenuStrip1"
-            '
-            'GroupsAndContactsToolStripMenuItem
-            '
-            Me.GroupsAndContactsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GroupsToolStripMenuItem, Me.ContactsToolStripMenuItem, Me.UnsubscribedContactsToolStripMenuItem})
-            Me.GroupsAndContactsToolStripMenuItem.Name = "GroupsAndContactsToolStripMenuItem"
-            Me.GroupsAndContactsToolStripMenuItem.Size = New System.Drawing.Size(130, 20)
-            Me.GroupsAndContactsToolStripMenuItem.Text = "Groups and Contacts"
-            '
-            'GroupsToolStripMenuItem
-            '
-            Me.GroupsToolStripMenuItem.Name = "GroupsToolStripMenuItem"
-            Me.GroupsToolStripMenuItem.Size = New System.Drawing.Size(196, 22)
-            Me.GroupsToolStripMenuItem.Text = "Groups"
-            '
-            'ContactsToolStripMenuItem
-            '
-            Me.ContactsToolStripMenuItem.Name = "ContactsToolStripMenuItem"
-            Me.ContactsToolStripMenuItem.Size = New System.Drawing.Size(196, 22)
-            Me.ContactsToolStripMenuItem.Text = "Contacts"
-            '
-            'UnsubscribedContactsToolStripMenuItem
-            '
-            Me.UnsubscribedContactsToolStripMenuItem.Name = "UnsubscribedContactsToolStripMenuItem"
-            Me.UnsubscribedContactsToolStripMenuItem.Size = New System.Drawing.Size(196, 22)
-            Me.UnsubscribedContactsToolStripMenuItem.Text = "Unsubscribed Contacts"
-            '
-            'VariablesAndAutoreplyToolStripMenuItem
-            '
-            Me.VariablesAndAutoreplyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GeneralAutoreplyToolStripMenuItem, Me.SMSTemplateToolStripMenuItem, Me.AutoRegistrationCodeToolStripMenuItem})
-            Me.VariablesAndAutoreplyToolStripMenuItem.Name = "VariablesAndAutoreplyToolStripMenuItem"
-            Me.VariablesAndAutoreplyToolStripMenuItem.Size = New System.Drawing.Size(144, 20)
-            Me.VariablesAndAutoreplyToolStripMenuItem.Text = "Variables and Autoreply"
-            '
-            'GeneralAutoreplyToolStripMenuItem
-            '
-            Me.GeneralAutoreplyToolStripMenuItem.Name = "GeneralAutoreplyToolStripMenuItem"
-            Me.GeneralAutoreplyToolStripMenuItem.Size = New System.Drawing.Size(197, 22)
-            Me.GeneralAutoreplyToolStripMenuItem.Text = "Specific Autoreply"
-            '
-            'SMSTemplateToolStripMenuItem
-            '
-            Me.SMSTemplateToolStripMenuItem.Name = "SMSTemplateToolStripMenuItem"
-            Me.SMSTemplateToolStripMenuItem.Size = New System.Drawing.Size(197, 22)
-            Me.SMSTemplateToolStripMenuItem.Text = "SMS Template"
-            '
-            'AutoRegistrationCodeToolStripMenuItem
-            '
-            Me.AutoRegistrationCodeToolStripMenuItem.Name = "AutoRegistrationCodeToolStripMenuItem"
-            Me.AutoRegistrationCodeToolStripMenuItem.Size = New System.Drawing.Size(197, 22)
-            Me.AutoRegistrationCodeToolStripMenuItem.Text = "Auto Registration Code"
-            '
-            'tabSMSbox
-            '
-            Me.tabSMSbox.Controls.Add(Me.txtSMSContent)
-            Me.tabSMSbox.Controls.Add(Me.TabControl2)
-            Me.tabSMSbox.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.tabSMSbox.ImageIndex = 1
-            Me.tabSMSbox.Location = New System.Drawing.Point(4, 58)
-            Me.tabSMSbox.Name = "tabSMSbox"
-            Me.tabSMSbox.Size = New System.Drawing.Size(766, 572)
-            Me.tabSMSbox.TabIndex = 2
-            Me.tabSMSbox.Text = "SMS Box"
-            Me.tabSMSbox.UseVisualStyleBackColor = True
-            '
-            'txtSMSContent
-            '
-            Me.txtSMSContent.ContextMenuStrip = Me.menuCopyPaste
-            Me.txtSMSContent.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.txtSMSContent.Location = New System.Drawing.Point(2, 519)
-            Me.txtSMSContent.Name = "txtSMSContent"
-            Me.txtSMSContent.Size = New System.Drawing.Size(756, 50)
-            Me.txtSMSContent.TabIndex = 2
-            Me.txtSMSContent.Text = ""
-            Me.txtSMSContent.Visible = False
-            '
-            'menuCopyPaste
-            '
-            Me.menuCopyPaste.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menuCopy, Me.menuPaste, Me.menuCut})
-            Me.menuCopyPaste.Name = "menuCopyPaste"
-            Me.menuCopyPaste.Size = New System.Drawing.Size(161, 70)
-            '
-            'menuCopy
-            '
-            Me.menuCopy.Name = "menuCopy"
-            Me.menuCopy.Size = New System.Drawing.Size(160, 22)
-            Me.menuCopy.Text = "Copy ( Ctrl + C )"
-            '
-            'menuPaste
-            '
-            Me.menuPaste.Name = "menuPaste"
-            Me.menuPaste.Size = New System.Drawing.Size(160, 22)
-            Me.menuPaste.Text = "Paste ( Ctrl + V )"
-            '
-            'menuCut
-            '
-            Me.menuCut.Name = "menuCut"
-            Me.menuCut.Size = New System.Drawing.Size(160, 22)
-            Me.menuCut.Text = "Cut ( Ctrl + X )"
-            '
-            'TabControl2
-            '
-            Me.TabControl2.Controls.Add(Me.TabPage1)
-            Me.TabControl2.Controls.Add(Me.TabPage2)
-            Me.TabControl2.Controls.Add(Me.TabPage3)
-            Me.TabControl2.Controls.Add(Me.TabPage4)
-            Me.TabControl2.Controls.Add(Me.TabPage5)
-            Me.TabControl2.Controls.Add(Me.TabPage6)
-            Me.TabControl2.Controls.Add(Me.TabPage9)
-            Me.TabControl2.Font = New System.Drawing.Font("Arial Narrow", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.TabControl2.Location = New System.Drawing.Point(3, 3)
-            Me.TabControl2.Name = "TabControl2"
-            Me.TabControl2.SelectedIndex = 0
-            Me.TabControl2.Size = New System.Drawing.Size(767, 500)
-            Me.TabControl2.TabIndex = 0
-            '
-            'TabPage1
-            '
-            Me.TabPage1.Controls.Add(Me.btnExportFinalList)
-            Me.TabPage1.Controls.Add(Me.cboEncoding)
-            Me.TabPage1.Controls.Add(Me.lblGrossCount)
-            Me.TabPage1.Controls.Add(Me.pBarFinaList)
-            Me.TabPage1.Controls.Add(Me.chkCheckUnsub)
-            Me.TabPage1.Controls.Add(Me.Label16)
-            Me.TabPage1.Controls.Add(Me.lblFinalCount)
-            Me.TabPage1.Controls.Add(Me.oBar)
-            Me.TabPage1.Controls.Add(Me.chkAlert)
-            Me.TabPage1.Controls.Add(Me.cboContactVar)
-            Me.TabPage1.Controls.Add(Me.Label30)
-            Me.TabPage1.Controls.Add(Me.chkClearScreen)
-            Me.TabPage1.Controls.Add(Me.cboSMStemplate)
-            Me.TabPage1.Controls.Add(Me.Label29)
-            Me.TabPage1.Controls.Add(Me.Label19)
-            Me.TabPage1.Controls.Add(Me.btnClearFinal)
-            Me.TabPage1.Controls.Add(Me.btnToFinal)
-            Me.TabPage1.Controls.Add(Me.lstBoxFinal)
-            Me.TabPage1.Controls.Add(Me.btnClearGroup)
-            Me.TabPage1.Controls.Add(Me.btnClearMobileNo)
-            Me.TabPage1.Controls.Add(Me.groupboxRepeatingJob)
-            Me.TabPage1.Controls.Add(Me.groupboxDateTime)
-            Me.TabPage1.Controls.Add(Me.chkSchedule)
-            Me.TabPage1.Controls.Add(Me.lblTextInfo)
-            Me.TabPage1.Controls.Add(Me.lstBox)
-            Me.TabPage1.Controls.Add(Me.btnSend)
-            Me.TabPage1.Controls.Add(Me.btnGroupList)
-            Me.TabPage1.Controls.Add(Me.txtContents)
-            Me.TabPage1.Controls.Add(Me.Label3)
-            Me.TabPage1.Controls.Add(Me.btnContactList)
-            Me.TabPage1.Controls.Add(Me.Label2)
-            Me.TabPage1.Controls.Add(Me.txtToMobileNo)
-            Me.TabPage1.Controls.Add(Me.Label1)
-            Me.TabPage1.Location = New System.Drawing.Point(4, 29)
-            Me.TabPage1.Name = "TabPage1"
-            Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
-            Me.TabPage1.Size = New System.Drawing.Size(759, 467)
-            Me.TabPage1.TabIndex = 0
-            Me.TabPage1.Text = "Create SMS"
-            Me.TabPage1.UseVisualStyleBackColor = True
-            '
-            'btnExportFinalList
-            '
-            Me.btnExportFinalList.Location = New System.Drawing.Point(606, 418)
-            Me.btnExportFinalList.Name = "btnExportFinalList"
-            Me.btnExportFinalList.Size = New System.Drawing.Size(130, 27)
-            Me.btnExportFinalList.TabIndex = 57
-            Me.btnExportFinalList.Text = "Export Final List"
-            Me.btnExportFinalList.UseVisualStyleBackColor = True
-            '
-            'cboEncoding
-            '
-            Me.cboEncoding.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.cboEncoding.Enabled = False
-            Me.cboEncoding.FormattingEnabled = True
-            Me.cboEncoding.Location = New System.Drawing.Point(389, 95)
-            Me.cboEncoding.Name = "cboEncoding"
-            Me.cboEncoding.Size = New System.Drawing.Size(271, 28)
-            Me.cboEncoding.TabIndex = 56
-            '
-            'lblGrossCount
-            '
-            Me.lblGrossCount.AutoSize = True
-            Me.lblGrossCount.Font = New System.Drawing.Font("Arial Narrow", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.lblGrossCount.ForeColor = System.Drawing.Color.Red
-            Me.lblGrossCount.Location = New System.Drawing.Point(289, 256)
-            Me.lblGrossCount.Name = "lblGrossCount"
-            Me.lblGrossCount.Size = New System.Drawing.Size(38, 16)
-            Me.lblGrossCount.TabIndex = 55
-            Me.lblGrossCount.Text = "...rows"
-            '
-            'pBarFinaList
-            '
-            Me.pBarFinaList.Location = New System.Drawing.Point(511, 146)
-            Me.pBarFinaList.Name = "pBarFinaList"
-            Me.pBarFinaList.Size = New System.Drawing.Size(225, 20)
-            Me.pBarFinaList.TabIndex = 54
-            '
-            'chkCheckUnsub
-            '
-            Me.chkCheckUnsub.AutoSize = True
-            Me.chkCheckUnsub.Location = New System.Drawing.Point(511, 126)
-            Me.chkCheckUnsub.Name = "chkCheckUnsub"
-            Me.chkCheckUnsub.Size = New System.Drawing.Size(191, 24)
-            Me.chkCheckUnsub.TabIndex = 53
-            Me.chkCheckUnsub.Text = "Check againts UNSUB LIST"
-            Me.chkCheckUnsub.UseVisualStyleBackColor = True
-            '
-            'Label16
-            '
-            Me.Label16.AutoSize = True
-            Me.Label16.Location = New System.Drawing.Point(313, 98)
-            Me.Label16.Name = "Label16"
-            Me.Label16.Size = New System.Drawing.Size(70, 20)
-            Me.Label16.TabIndex = 6
-            Me.Label16.Text = "Encoding:"
-            '
-            'lblFinalCount
-            '
-            Me.lblFinalCount.AutoSize = True
-            Me.lblFinalCount.Font = New System.Drawing.Font("Arial Narrow", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.lblFinalCount.ForeColor = System.Drawing.Color.Red
-            Me.lblFinalCount.Location = New System.Drawing.Point(507, 251)
-            Me.lblFinalCount.Name = "lblFinalCount"
-            Me.lblFinalCount.Size = New System.Drawing.Size(38, 16)
-            Me.lblFinalCount.TabIndex = 52
-            Me.lblFinalCount.Text = "...rows"
-            '
-            'oBar
-            '
-            Me.oBar.Location = New System.Drawing.Point(134, 433)
-            Me.oBar.Name = "oBar"
-            Me.oBar.Size = New System.Drawing.Size(386, 13)
-            Me.oBar.TabIndex = 27
-            '
-            'chkAlert
-            '
-            Me.chkAlert.AutoSize = True
-            Me.chkAlert.Location = New System.Drawing.Point(134, 93)
-            Me.chkAlert.Name = "chkAlert"
-            Me.chkAlert.Size = New System.Drawing.Size(115, 24)
-            Me.chkAlert.TabIndex = 12
-            Me.chkAlert.Text = "Alert Message"
-            Me.chkAlert.UseVisualStyleBackColor = True
-            '
-            'cboContactVar
-            '
-            Me.cboContactVar.FormattingEnabled = True
-            Me.cboContactVar.Location = New System.Drawing.Point(467, 283)
-            Me.cboContactVar.Name = "cboContactVar"
-            Me.cboContactVar.Size = New System.Drawing.Size(132, 28)
-            Me.cboContactVar.TabIndex = 6
-            '
-            'Label30
-            '
-            Me.Label30.AutoSize = True
-            Me.Label30.Location = New System.Drawing.Point(345, 284)
-            Me.Label30.Name = "Label30"
-            Me.Label30.Size = New System.Drawing.Size(116, 20)
-            Me.Label30.TabIndex = 26
-            Me.Label30.Text = "Contact's Variable"
-            '
-            'chkClearScreen
-            '
-            Me.chkClearScreen.AutoSize = True
-            Me.chkClearScreen.Location = New System.Drawing.Point(434, 395)
-            Me.chkClearScreen.Name = "chkClearScreen"
-            Me.chkClearScreen.Size = New System.Drawing.Size(167, 24)
-            Me.chkClearScreen.TabIndex = 24
-            Me.chkClearScreen.Text = "Clear screen after send"
-            Me.chkClearScreen.UseVisualStyleBackColor = True
-            '
-            'cboSMStemplate
-            '
-            Me.cboSMStemplate.FormattingEnabled = True
-            Me.cboSMStemplate.Location = New System.Drawing.Point(134, 281)
-            Me.cboSMStemplate.Name = "cboSMStemplate"
-            Me.cboSMStemplate.Size = New System.Drawing.Size(205, 28)
-            Me.cboSMStemplate.TabIndex = 5
-            '
-            'Label29
-            '
-            Me.Label29.AutoSize = True
-            Me.Label29.Location = New System.Drawing.Point(9, 283)
-            Me.Label29.Name = "Label29"
-            Me.Label29.Size = New System.Drawing.Size(97, 20)
-            Me.Label29.TabIndex = 23
-            Me.Label29.Text = "SMS Template"
-            '
-            'Label19
-            '
-            Me.Label19.AutoSize = True
-            Me.Label19.Location = New System.Drawing.Point(511, 168)
-            Me.Label19.Name = "Label19"
-            Me.Label19.Size = New System.Drawing.Size(80, 20)
-            Me.Label19.TabIndex = 21
-            Me.Label19.Text = "To Final List"
-            '
-            'btnClearFinal
-            '
-            Me.btnClearFinal.Image = CType(resources.GetObject("btnClearFinal.Image"), System.Drawing.Image)
-            Me.btnClearFinal.Location = New System.Drawing.Point(559, 198)
-            Me.btnClearFinal.Name = "btnClearFinal"
-            Me.btnClearFinal.Size = New System.Drawing.Size(42, 42)
-            Me.btnClearFinal.TabIndex = 12
-            Me.btnClearFinal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-            Me.btnClearFinal.UseVisualStyleBackColor = True
-            '
-            'btnToFinal
-            '
-            Me.btnToFinal.Image = CType(resources.GetObject("btnToFinal.Image"), System.Drawing.Image)
-            Me.btnToFinal.Location = New System.Drawing.Point(515, 198)
-            Me.btnToFinal.Name = "btnToFinal"
-            Me.btnToFinal.Size = New System.Drawing.Size(42, 42)
-            Me.btnToFinal.TabIndex = 11
-            Me.btnToFinal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-            Me.btnToFinal.UseVisualStyleBackColor = True
-            '
-            'lstBoxFinal
-            '
-            Me.lstBoxFinal.FormattingEnabled = True
-            Me.lstBoxFinal.ItemHeight = 20
-            Me.lstBoxFinal.Location = New System.Drawing.Point(606, 168)
-            Me.lstBoxFinal.Name = "lstBoxFinal"
-            Me.lstBoxFinal.Size = New System.Drawing.Size(130, 244)
-            Me.lstBoxFinal.TabIndex = 4
-            '
-            'btnClearGroup
-            '
-            Me.btnClearGroup.Image = CType(resources.GetObject("btnClearGroup.Image"), System.Drawing.Image)
-            Me.btnClearGroup.Location = New System.Drawing.Point(341, 164)
-            Me.btnClearGroup.Name = "btnClearGroup"
-            Me.btnClearGroup.Size = New System.Drawing.Size(42, 42)
-            Me.btnClearGroup.TabIndex = 10
-            Me.btnClearGroup.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-            Me.btnClearGroup.UseVisualStyleBackColor = True
-            '
-            'btnClearMobileNo
-            '
-            Me.btnClearMobileNo.Image = CType(resources.GetObject("btnClearMobileNo.Image"), System.Drawing.Image)
-            Me.btnClearMobileNo.Location = New System.Drawing.Point(54, 164)
-            Me.btnClearMobileNo.Name = "btnClearMobileNo"
-            Me.btnClearMobileNo.Size = New System.Drawing.Size(42, 42)
-            Me.btnClearMobileNo.TabIndex = 8
-            Me.btnClearMobileNo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-            Me.btnClearMobileNo.UseVisualStyleBackColor = True
-            '
-            'groupboxRepeatingJob
-            '
-            Me.groupboxRepeatingJob.Controls.Add(Me.Label18)
-            Me.groupboxRepeatingJob.Controls.Add(Me.cboRepeatingStartDateTime)
-            Me.groupboxRepeatingJob.Controls.Add(Me.txtRepeatingTimes)
-            Me.groupboxRepeatingJob.Controls.Add(Me.cboRepeatingJob)
-            Me.groupboxRepeatingJob.Location = New System.Drawing.Point(426, 3)
-            Me.groupboxRepeatingJob.Name = "groupboxRepeatingJob"
-            Me.groupboxRepeatingJob.Size = New System.Drawing.Size(238, 89)
-            Me.groupboxRepeatingJob.TabIndex = 17
-            Me.groupboxRepeatingJob.TabStop = False
-            Me.groupboxRepeatingJob.Text = "Repeating Job"
-            '
-            'Label18
-            '
-            Me.Label18.AutoSize = True
-            Me.Label18.Location = New System.Drawing.Point(185, 22)
-            Me.Label18.Name = "Label18"
-            Me.Label18.Size = New System.Drawing.Size(49, 20)
-            Me.Label18.TabIndex = 4
-            Me.Label18.Text = "time(s)"
-            '
-            'cboRepeatingStartDateTime
-            '
-            Me.cboRepeatingStartDateTime.CustomFormat = "dddd  dd'/'MM'/'yyyy HH':'mm':'ss'"
-            Me.cboRepeatingStartDateTime.Enabled = False
-            Me.cboRepeatingStartDateTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-            Me.cboRepeatingStartDateTime.Location = New System.Drawing.Point(6, 56)
-            Me.cboRepeatingStartDateTime.Name = "cboRepeatingStartDateTime"
-            Me.cboRepeatingStartDateTime.Size = New System.Drawing.Size(228, 26)
-            Me.cboRepeatingStartDateTime.TabIndex = 3
-            '
-            'txtRepeatingTimes
-            '
-            Me.txtRepeatingTimes.Enabled = False
-            Me.txtRepeatingTimes.Location = New System.Drawing.Point(133, 22)
-            Me.txtRepeatingTimes.Name = "txtRepeatingTimes"
-            Me.txtRepeatingTimes.Size = New System.Drawing.Size(48, 26)
-            Me.txtRepeatingTimes.TabIndex = 2
-            '
-            'cboRepeatingJob
-            '
-            Me.cboRepeatingJob.FormattingEnabled = True
-            Me.cboRepeatingJob.Location = New System.Drawing.Point(6, 22)
-            Me.cboRepeatingJob.Name = "cboRepeatingJob"
-            Me.cboRepeatingJob.Size = New System.Drawing.Size(121, 28)
-            Me.cboRepeatingJob.TabIndex = 1
-            '
-            'groupboxDateTime
-            '
-            Me.groupboxDateTime.Controls.Add(Me.cboCustomSendDate)
-            Me.groupboxDateTime.Controls.Add(Me.cboTime2Send)
-            Me.groupboxDateTime.Controls.Add(Me.cboDay2Send)
-            Me.groupboxDateTime.Controls.Add(Me.GroupBox1)
-            Me.groupboxDateTime.Location = New System.Drawing.Point(134, 3)
-            Me.groupboxDateTime.Name = "groupboxDateTime"
-            Me.groupboxDateTime.Size = New System.Drawing.Size(286, 89)
-            Me.groupboxDateTime.TabIndex = 16
-            Me.groupboxDateTime.TabStop = False
-            Me.groupboxDateTime.Text = "Date and Time"
-            '
-            'cboCustomSendDate
-            '
-            Me.cboCustomSendDate.CustomFormat = "dddd  dd'/'MM'/'yyyy HH':'mm':'ss'"
-            Me.cboCustomSendDate.Enabled = False
-            Me.cboCustomSendDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-            Me.cboCustomSendDate.Location = New System.Drawing.Point(6, 56)
-            Me.cboCustomSendDate.Name = "cboCustomSendDate"
-            Me.cboCustomSendDate.Size = New System.Drawing.Size(274, 26)
-            Me.cboCustomSendDate.TabIndex = 2
-            '
-            'cboTime2Send
-            '
-            Me.cboTime2Send.FormattingEnabled = True
-            Me.cboTime2Send.Location = New System.Drawing.Point(177, 22)
-            Me.cboTime2Send.Name = "cboTime2Send"
-            Me.cboTime2Send.Size = New System.Drawing.Size(103, 28)
-            Me.cboTime2Send.TabIndex = 1
-            '
-            'cboDay2Send
-            '
-            Me.cboDay2Send.FormattingEnabled = True
-            Me.cboDay2Send.Location = New System.Drawing.Point(6, 22)
-            Me.cboDay2Send.Name = "cboDay2Send"
-            Me.cboDay2Send.Size = New System.Drawing.Size(165, 28)
-            Me.cboDay2Send.TabIndex = 0
-            '
-            'GroupBox1
-            '
-            Me.GroupBox1.Controls.Add(Me.txtValidity)
-            Me.GroupBox1.Controls.Add(Me.cboValidity)
-            Me.GroupBox1.Controls.Add(Me.Label17)
-            Me.GroupBox1.Controls.Add(Me.cboLongMsg)
-            Me.GroupBox1.Controls.Add(Me.Label15)
-            Me.GroupBox1.Location = New System.Drawing.Point(255, 22)
-            Me.GroupBox1.Name = "GroupBox1"
-            Me.GroupBox1.Size = New System.Drawing.Size(323, 77)
-            Me.GroupBox1.TabIndex = 13
-            Me.GroupBox1.TabStop = False
-            Me.GroupBox1.Text = "Sending Options"
-            Me.GroupBox1.Visible = False
-            '
-            'txtValidity
-            '
-            Me.txtValidity.Location = New System.Drawing.Point(315, 41)
-            Me.txtValidity.Multiline = True
-            Me.txtValidity.Name = "txtValidity"
-            Me.txtValidity.Size = New System.Drawing.Size(40, 28)
-            Me.txtValidity.TabIndex = 11
-            Me.txtValidity.Visible = False
-            '
-            'cboValidity
-            '
-            Me.cboValidity.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.cboValidity.FormattingEnabled = True
-            Me.cboValidity.Location = New System.Drawing.Point(354, 41)
-            Me.cboValidity.Name = "cboValidity"
-            Me.cboValidity.Size = New System.Drawing.Size(54, 28)
-            Me.cboValidity.TabIndex = 10
-            Me.cboValidity.Visible = False
-            '
-            'Label17
-            '
-            Me.Label17.AutoSize = True
-            Me.Label17.Location = New System.Drawing.Point(311, 18)
-            Me.Label17.Name = "Label17"
-            Me.Label17.Size = New System.Drawing.Size(100, 20)
-            Me.Label17.TabIndex = 9
-            Me.Label17.Text = "Validity Period:"
-            Me.Label17.Visible = False
-            '
-            'cboLongMsg
-            '
-            Me.cboLongMsg.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.cboLongMsg.FormattingEnabled = True
-            Me.cboLongMsg.Location = New System.Drawing.Point(10, 41)
-            Me.cboLongMsg.Name = "cboLongMsg"
-            Me.cboLongMsg.Size = New System.Drawing.Size(145, 28)
-            Me.cboLongMsg.TabIndex = 5
-            '
-            'Label15
-            '
-            Me.Label15.AutoSize = True
-            Me.Label15.Location = New System.Drawing.Point(6, 18)
-            Me.Label15.Name = "Label15"
-            Me.Label15.Size = New System.Drawing.Size(110, 20)
-            Me.Label15.TabIndex = 4
-            Me.Label15.Text = "Long Messages:"
-            '
-            'chkSchedule
-            '
-            Me.chkSchedule.AutoSize = True
-            Me.chkSchedule.Location = New System.Drawing.Point(10, 6)
-            Me.chkSchedule.Name = "chkSchedule"
-            Me.chkSchedule.Size = New System.Drawing.Size(93, 24)
-            Me.chkSchedule.TabIndex = 15
-            Me.chkSchedule.Text = "Scheduled"
-            Me.chkSchedule.UseVisualStyleBackColor = True
-            '
-            'lblTextInfo
-            '
-            Me.lblTextInfo.AutoSize = True
-            Me.lblTextInfo.ForeColor = System.Drawing.SystemColors.Desktop
-            Me.lblTextInfo.Location = New System.Drawing.Point(135, 394)
-            Me.lblTextInfo.Name = "lblTextInfo"
-            Me.lblTextInfo.Size = New System.Drawing.Size(0, 20)
-            Me.lblTextInfo.TabIndex = 14
-            '
-            'lstBox
-            '
-            Me.lstBox.FormattingEnabled = True
-            Me.lstBox.ItemHeight = 20
-            Me.lstBox.Location = New System.Drawing.Point(389, 128)
-            Me.lstBox.Name = "lstBox"
-            Me.lstBox.Size = New System.Drawing.Size(116, 144)
-            Me.lstBox.TabIndex = 3
-            '
-            'btnSend
-            '
-            Me.btnSend.Location = New System.Drawing.Point(526, 419)
-            Me.btnSend.Name = "btnSend"
-            Me.btnSend.Size = New System.Drawing.Size(74, 27)
-            Me.btnSend.TabIndex = 9
-            Me.btnSend.Text = "Send"
-            Me.btnSend.UseVisualStyleBackColor = True
-            '
-            'btnGroupList
-            '
-            Me.btnGroupList.Image = CType(resources.GetObject("btnGroupList.Image"), System.Drawing.Image)
-            Me.btnGroupList.Location = New System.Drawing.Point(297, 164)
-            Me.btnGroupList.Name = "btnGroupList"
-            Me.btnGroupList.Size = New System.Drawing.Size(42, 42)
-            Me.btnGroupList.TabIndex = 9
-            Me.btnGroupList.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-            Me.btnGroupList.UseVisualStyleBackColor = True
-            '
-            'txtContents
-            '
-            Me.txtContents.ContextMenuStrip = Me.menuCopyPaste
-            Me.txtContents.Font = New System.Drawing.Font("Arial Unicode MS", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-            Me.txtContents.Location = New System.Drawing.Point(134, 315)
-            Me.txtContents.MaxLength = 918
-            Me.txtContents.Name = "txtContents"
-            Me.txtContents.Size = New System.Drawing.Size(466, 74)
-            Me.txtContents.TabIndex = 7
-            Me.txtContents.Text = ""
-            '
-            'Label3
-            '
-            Me.Label3.AutoSize = True
-            Me.Label3.Location = New System.Drawing.Point(9, 315)
-            Me.Label3.Name = "Label3"
-            Me.Label3.Size = New System.Drawing.Size(94, 20)
-            Me.Label3.TabIndex = 6
-            Me.Label3.Text = "SMS Contents"
-            '
-            'btnContactList
-            '
-            Me.btnContactList.Image = CType(resources.GetObject("btnContactList.Image"), System.Drawing.Image)
-            Me.btnContactList.Location = New System.Drawing.Point(10, 164)
-            Me.btnContactList.Name = "btnContactList"
-        End Sub
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(fmMainController))
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.tabMaintenance = New System.Windows.Forms.TabPage()
+        Me.VariablesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.InternalContactsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ImageList32x32 = New System.Windows.Forms.ImageList(Me.components)
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.cboServer = New System.Windows.Forms.ComboBox()
+        Me.Label83 = New System.Windows.Forms.Label()
+        Me.txtTeldaRelUserID = New System.Windows.Forms.TextBox()
+        Me.Label39 = New System.Windows.Forms.Label()
+        Me.txtTeldaRelpassword = New System.Windows.Forms.TextBox()
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.txtTeldaRelSenderID = New System.Windows.Forms.TextBox()
+        Me.Label41 = New System.Windows.Forms.Label()
+        Me.txtSenderIDpwd = New System.Windows.Forms.TextBox()
+        Me.Label42 = New System.Windows.Forms.Label()
+        Me.txtProxy = New System.Windows.Forms.TextBox()
+        Me.Label53 = New System.Windows.Forms.Label()
+        Me.txtNetUserName = New System.Windows.Forms.TextBox()
+        Me.Label46 = New System.Windows.Forms.Label()
+        Me.txtNetPassword = New System.Windows.Forms.TextBox()
+        Me.Label43 = New System.Windows.Forms.Label()
+        Me.Label84 = New System.Windows.Forms.Label()
+        Me.btnConnectServer = New System.Windows.Forms.Button()
+        Me.btnDisconnectServer = New System.Windows.Forms.Button()
+        Me.GroupBox21 = New System.Windows.Forms.GroupBox()
+        Me.txtUSSDCommand = New System.Windows.Forms.TextBox()
+        Me.cmdUSSD = New System.Windows.Forms.Button()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.Label81 = New System.Windows.Forms.Label()
+        Me.txtUnsubReplyText = New System.Windows.Forms.TextBox()
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.txtPassword = New System.Windows.Forms.TextBox()
+        Me.Label82 = New System.Windows.Forms.Label()
+        Me.txtAutoPauseTime = New System.Windows.Forms.TextBox()
+        Me.Label80 = New System.Windows.Forms.Label()
+        Me.txtBirthdaySMSText = New System.Windows.Forms.TextBox()
+        Me.txtBirthdaySMStime = New System.Windows.Forms.TextBox()
+        Me.btnTodayBD = New System.Windows.Forms.Button()
+        Me.btnThisMonthBD = New System.Windows.Forms.Button()
+        Me.btnNextMonthBD = New System.Windows.Forms.Button()
+        Me.txtUnsubcode = New System.Windows.Forms.TextBox()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.txtAutoResponseText = New System.Windows.Forms.TextBox()
+        Me.chkAutoResponse = New System.Windows.Forms.CheckBox()
+        Me.txtPrefixNumber = New System.Windows.Forms.TextBox()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.btnExit = New System.Windows.Forms.Button()
+        Me.btnSave = New System.Windows.Forms.Button()
+        Me.btnDisconnect = New System.Windows.Forms.Button()
+        Me.btnConnect = New System.Windows.Forms.Button()
+        Me.GroupBox13 = New System.Windows.Forms.GroupBox()
+        Me.lblIMSI = New System.Windows.Forms.Label()
+        Me.Label59 = New System.Windows.Forms.Label()
+        Me.lblOwnNum = New System.Windows.Forms.Label()
+        Me.lblBattery = New System.Windows.Forms.Label()
+        Me.lblIMEI = New System.Windows.Forms.Label()
+        Me.lblRevision = New System.Windows.Forms.Label()
+        Me.lblModel = New System.Windows.Forms.Label()
+        Me.lblManufacturer = New System.Windows.Forms.Label()
+        Me.Label52 = New System.Windows.Forms.Label()
+        Me.Label51 = New System.Windows.Forms.Label()
+        Me.Label50 = New System.Windows.Forms.Label()
+        Me.Label49 = New System.Windows.Forms.Label()
+        Me.Label48 = New System.Windows.Forms.Label()
+        Me.Label47 = New System.Windows.Forms.Label()
+        Me.GroupBox12 = New System.Windows.Forms.GroupBox()
+        Me.lblNetwork = New System.Windows.Forms.Label()
+        Me.Label45 = New System.Windows.Forms.Label()
+        Me.prbSignal = New System.Windows.Forms.ProgressBar()
+        Me.Label44 = New System.Windows.Forms.Label()
+        Me.grpOtherSettings = New System.Windows.Forms.GroupBox()
+        Me.btnSet = New System.Windows.Forms.Button()
+        Me.chkDisableCheckPIN = New System.Windows.Forms.CheckBox()
+        Me.chkIncomingCall = New System.Windows.Forms.CheckBox()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.txtTimeout = New System.Windows.Forms.TextBox()
+        Me.txtSendRetry = New System.Windows.Forms.TextBox()
+        Me.txtSendDelay = New System.Windows.Forms.TextBox()
+        Me.txtSMSC = New System.Windows.Forms.TextBox()
+        Me.txtPIN = New System.Windows.Forms.TextBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.grpPortSettings = New System.Windows.Forms.GroupBox()
+        Me.cboFlowControl = New System.Windows.Forms.ComboBox()
+        Me.cboStopBits = New System.Windows.Forms.ComboBox()
+        Me.cboParity = New System.Windows.Forms.ComboBox()
+        Me.cboDataBits = New System.Windows.Forms.ComboBox()
+        Me.cboBaudRate = New System.Windows.Forms.ComboBox()
+        Me.cboPort = New System.Windows.Forms.ComboBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.GroupsAndContactsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.VariablesAndAutoreplyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GroupsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContactsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UnsubscribedContactsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GeneralAutoreplyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SMSTemplateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AutoRegistrationCodeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tabSMSbox = New System.Windows.Forms.TabPage()
+        Me.txtSMSContent = New System.Windows.Forms.RichTextBox()
+        Me.TabControl2 = New System.Windows.Forms.TabControl()
+        Me.menuCopyPaste = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.menuCopy = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuPaste = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuCut = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.TabPage3 = New System.Windows.Forms.TabPage()
+        Me.TabPage4 = New System.Windows.Forms.TabPage()
+        Me.TabPage5 = New System.Windows.Forms.TabPage()
+        Me.TabPage6 = New System.Windows.Forms.TabPage()
+        Me.TabPage9 = New System.Windows.Forms.TabPage()
+        Me.btnExportFinalList = New System.Windows.Forms.Button()
+        Me.cboEncoding = New System.Windows.Forms.ComboBox()
+        Me.lblGrossCount = New System.Windows.Forms.Label()
+        Me.pBarFinaList = New System.Windows.Forms.ProgressBar()
+        Me.chkCheckUnsub = New System.Windows.Forms.CheckBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.lblFinalCount = New System.Windows.Forms.Label()
+        Me.oBar = New System.Windows.Forms.ProgressBar()
+        Me.chkAlert = New System.Windows.Forms.CheckBox()
+        Me.cboContactVar = New System.Windows.Forms.ComboBox()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.chkClearScreen = New System.Windows.Forms.CheckBox()
+        Me.cboSMStemplate = New System.Windows.Forms.ComboBox()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.btnClearFinal = New System.Windows.Forms.Button()
+        Me.btnToFinal = New System.Windows.Forms.Button()
+        Me.lstBoxFinal = New System.Windows.Forms.ListBox()
+        Me.btnClearGroup = New System.Windows.Forms.Button()
+        Me.btnClearMobileNo = New System.Windows.Forms.Button()
+        Me.groupboxRepeatingJob = New System.Windows.Forms.GroupBox()
+        Me.groupboxDateTime = New System.Windows.Forms.GroupBox()
+        Me.chkSchedule = New System.Windows.Forms.CheckBox()
+        Me.lblTextInfo = New System.Windows.Forms.Label()
+        Me.lstBox = New System.Windows.Forms.ListBox()
+        Me.btnSend = New System.Windows.Forms.Button()
+        Me.btnGroupList = New System.Windows.Forms.Button()
+        Me.txtContents = New System.Windows.Forms.RichTextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.btnContactList = New System.Windows.Forms.Button()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtToMobileNo = New System.Windows.Forms.RichTextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.cboRepeatingStartDateTime = New System.Windows.Forms.DateTimePicker()
+        Me.txtRepeatingTimes = New System.Windows.Forms.TextBox()
+        Me.cboRepeatingJob = New System.Windows.Forms.ComboBox()
+        Me.cboCustomSendDate = New System.Windows.Forms.DateTimePicker()
+        Me.cboTime2Send = New System.Windows.Forms.ComboBox()
+        Me.cboDay2Send = New System.Windows.Forms.ComboBox()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.txtValidity = New System.Windows.Forms.TextBox()
+        Me.cboValidity = New System.Windows.Forms.ComboBox()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.cboLongMsg = New System.Windows.Forms.ComboBox()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.BindingNavigatorInbox = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.dgInbox = New System.Windows.Forms.DataGridView()
+        Me.BindingNavigatorAddNewItem = New System.Windows.Forms.ToolStripButton()
+        Me.BindingSourceInbox = New System.Windows.Forms.BindingSource(Me.components)
+        Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
+        Me.BindingNavigatorDeleteItem = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMoveFirstItem = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMovePreviousItem = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorSeparator = New System.Windows.Forms.ToolStripSeparator()
+        Me.BindingNavigatorPositionItem = New System.Windows.Forms.ToolStripTextBox()
+        Me.BindingNavigatorSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.BindingNavigatorMoveNextItem = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripInbox = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripLabel5 = New System.Windows.Forms.ToolStripLabel()
+        Me.txtSearchInbox = New System.Windows.Forms.ToolStripTextBox()
+        Me.DsSMSbox = New TeldaRel.dsSMSbox()
+        Me.FinInboxIDDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FdtInboxDateDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstInboxTimeDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMobileNoDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstContactNameDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstGroupCodeDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMessageDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FblReadDataGridViewCheckBoxColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.FinConcatInIDDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.SMSinbox = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.menuReplyInbox = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuReplyWithContent = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuForwardInbox = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuDeleteInbox = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuDeleteAllInbox = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuAddtoContactInbox = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ManualUnsubToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyMobileNumberToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.pbarImportOutbox = New System.Windows.Forms.ProgressBar()
+        Me.btnImportOutbox = New System.Windows.Forms.Button()
+        Me.btnPause = New System.Windows.Forms.Button()
+        Me.chkPauseOutbox = New System.Windows.Forms.CheckBox()
+        Me.BindingNavigatorOutbox = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.dgOutbox = New System.Windows.Forms.DataGridView()
+        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingSourceOutbox = New System.Windows.Forms.BindingSource(Me.components)
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton4 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripTextBox1 = New System.Windows.Forms.ToolStripTextBox()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton5 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton6 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripOutbox = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripLabel6 = New System.Windows.Forms.ToolStripLabel()
+        Me.txtSearchOutbox = New System.Windows.Forms.ToolStripTextBox()
+        Me.FinOutboxIDDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FdtOutboxDateDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstOutboxTimeDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMobileNoDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstContactNameDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstGroupCodeDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMessageDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FinStatusDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FinMessageIDDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FblReadDataGridViewCheckBoxColumn1 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.FstOutboxRefDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstStatusDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.smsOutbox = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnuOutboxDelete = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuOutboxDeleteAll = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyMobileNumberToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BindingNavigatorSent = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.dgSent = New System.Windows.Forms.DataGridView()
+        Me.ToolStripButton7 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingSourceSent = New System.Windows.Forms.BindingSource(Me.components)
+        Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripButton8 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton9 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton10 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripTextBox2 = New System.Windows.Forms.ToolStripTextBox()
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton11 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton12 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSent = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripLabel7 = New System.Windows.Forms.ToolStripLabel()
+        Me.txtSearchSent = New System.Windows.Forms.ToolStripTextBox()
+        Me.FinSentIDDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FdtSentDateDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstSentTimeDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMobileNoDataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstContactNameDataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstGroupCodeDataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMessageDataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.smsSent = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnuSentResend = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSentForward = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSentDelete = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSentDeleteAll = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSentAddContact = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyMobileNumberToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BindingNavigatorFailed = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.dgFailed = New System.Windows.Forms.DataGridView()
+        Me.ToolStripButton13 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingSourceFailed = New System.Windows.Forms.BindingSource(Me.components)
+        Me.ToolStripLabel3 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripButton14 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton15 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton16 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripTextBox3 = New System.Windows.Forms.ToolStripTextBox()
+        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton17 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton18 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripFailed = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripLabel8 = New System.Windows.Forms.ToolStripLabel()
+        Me.txtSearchFailed = New System.Windows.Forms.ToolStripTextBox()
+        Me.FinOutboxIDDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FdtOutboxDateDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstOutboxTimeDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMobileNoDataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstContactNameDataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstGroupCodeDataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMessageDataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.fblRetry = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FblReadDataGridViewCheckBoxColumn2 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.FstExceptionMsgDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.SMSFailed = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.menuFailedResend = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuFailedResendAll = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuFailedForward = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuFailedDelete = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuFailedDeleteAll = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuFailedAddContact = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyMobileNumberToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BindingNavigatorSCD = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.dgScheduled = New System.Windows.Forms.DataGridView()
+        Me.ToolStripButton19 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingSourceScheduled = New System.Windows.Forms.BindingSource(Me.components)
+        Me.ToolStripLabel4 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripButton20 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton21 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton22 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripTextBox4 = New System.Windows.Forms.ToolStripTextBox()
+        Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton23 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton24 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator12 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripScd = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripLabel9 = New System.Windows.Forms.ToolStripLabel()
+        Me.txtSearchScheduled = New System.Windows.Forms.ToolStripTextBox()
+        Me.ToolStripButton26 = New System.Windows.Forms.ToolStripButton()
+        Me.finOutboxSCDid = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FdtOutboxScdDateDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstOutboxScdTimeDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstGroupCodeDataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMobileNoDataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstContactNameDataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.FstMessageDataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.SMSScheduled = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.menuScheduledReschedule = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuScheduledDelete = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuScheduledDeleteAll = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DeleteAllExpiredJobsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DeleteAllExpiredJobsForTodayOnlyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SendOutAllTodaysScheduleincludeExpiredJobsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SendOutAllTodaysScheduleExcludeTodaysExpiredToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SendOutAllTodaysExpiredScheduleOnlyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SendOutAllTomorrowsScheduleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SendOutAllThisMonthsScheduleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SendOutAllExpiredJobsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyMobileNumberToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.txtContactName = New System.Windows.Forms.TextBox()
+        Me.Label79 = New System.Windows.Forms.Label()
+        Me.txtContents2 = New System.Windows.Forms.RichTextBox()
+        Me.lstBoxFinal2 = New System.Windows.Forms.ListBox()
+        Me.btnAddContact = New System.Windows.Forms.Button()
+        Me.cmbGroupCode = New System.Windows.Forms.CheckedListBox()
+        Me.Label77 = New System.Windows.Forms.Label()
+        Me.txtMobileNo = New System.Windows.Forms.TextBox()
+        Me.Label78 = New System.Windows.Forms.Label()
+        Me.Label76 = New System.Windows.Forms.Label()
+        Me.btnSubmit2 = New System.Windows.Forms.Button()
+        Me.cbo2ndReminder2 = New System.Windows.Forms.ComboBox()
+        Me.Label71 = New System.Windows.Forms.Label()
+        Me.cbo1stReminder2 = New System.Windows.Forms.ComboBox()
+        Me.Label72 = New System.Windows.Forms.Label()
+        Me.cboSMSTemplate2 = New System.Windows.Forms.ComboBox()
+        Me.Label73 = New System.Windows.Forms.Label()
+        Me.Label74 = New System.Windows.Forms.Label()
+        Me.cboRenewalDate = New System.Windows.Forms.DateTimePicker()
+        Me.btnReset2 = New System.Windows.Forms.Button()
+        Me.btnSearch2 = New System.Windows.Forms.Button()
+        Me.txtToMobileNo2 = New System.Windows.Forms.RichTextBox()
+        Me.Label75 = New System.Windows.Forms.Label()
+        Me.btnSubmit1 = New System.Windows.Forms.Button()
+        Me.Label63 = New System.Windows.Forms.Label()
+        Me.Label62 = New System.Windows.Forms.Label()
+        Me.cbo2ndReminder1 = New System.Windows.Forms.ComboBox()
+        Me.Label61 = New System.Windows.Forms.Label()
+        Me.cbo1stReminder1 = New System.Windows.Forms.ComboBox()
+        Me.Label60 = New System.Windows.Forms.Label()
+        Me.cboSMSTemplate1 = New System.Windows.Forms.ComboBox()
+        Me.Label58 = New System.Windows.Forms.Label()
+        Me.Label57 = New System.Windows.Forms.Label()
+        Me.cboFirstMeetDate = New System.Windows.Forms.DateTimePicker()
+        Me.btnReset1 = New System.Windows.Forms.Button()
+        Me.btnSearch1 = New System.Windows.Forms.Button()
+        Me.txtToMobileNo1 = New System.Windows.Forms.RichTextBox()
+        Me.Label56 = New System.Windows.Forms.Label()
+        Me.tabExim = New System.Windows.Forms.TabPage()
+        Me.TabControl3 = New System.Windows.Forms.TabControl()
+        Me.TabPage7 = New System.Windows.Forms.TabPage()
+        Me.TabPage8 = New System.Windows.Forms.TabPage()
+        Me.pBarContacts = New System.Windows.Forms.ProgressBar()
+        Me.Label54 = New System.Windows.Forms.Label()
+        Me.chkCSV = New System.Windows.Forms.CheckBox()
+        Me.btnExport = New System.Windows.Forms.Button()
+        Me.btnFolderList = New System.Windows.Forms.Button()
+        Me.txtCSVFolder = New System.Windows.Forms.TextBox()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.cboWhat2Export = New System.Windows.Forms.ComboBox()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.Label55 = New System.Windows.Forms.Label()
+        Me.pBar = New System.Windows.Forms.ProgressBar()
+        Me.Label38 = New System.Windows.Forms.Label()
+        Me.Label37 = New System.Windows.Forms.Label()
+        Me.Label35 = New System.Windows.Forms.Label()
+        Me.Label34 = New System.Windows.Forms.Label()
+        Me.Label36 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.txtCSVFile = New System.Windows.Forms.TextBox()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.btmOpenFile = New System.Windows.Forms.Button()
+        Me.tabAbout = New System.Windows.Forms.TabPage()
+        Me.btnManual = New System.Windows.Forms.Button()
+        Me.txtRealSN = New System.Windows.Forms.TextBox()
+        Me.btnReg = New System.Windows.Forms.Button()
+        Me.txtSerialNumber = New System.Windows.Forms.TextBox()
+        Me.lblReg = New System.Windows.Forms.Label()
+        Me.txtAbout = New System.Windows.Forms.RichTextBox()
+        Me.ImageList = New System.Windows.Forms.ImageList(Me.components)
+        Me.tmrSMSBox = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrSendBox = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrSchedule = New System.Windows.Forms.Timer(Me.components)
+        Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog()
+        Me.tmrReadInbox = New System.Windows.Forms.Timer(Me.components)
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.Button5 = New System.Windows.Forms.Button()
+        Me.ComboBox4 = New System.Windows.Forms.ComboBox()
+        Me.Label64 = New System.Windows.Forms.Label()
+        Me.ComboBox5 = New System.Windows.Forms.ComboBox()
+        Me.Label65 = New System.Windows.Forms.Label()
+        Me.ComboBox6 = New System.Windows.Forms.ComboBox()
+        Me.Label66 = New System.Windows.Forms.Label()
+        Me.Label67 = New System.Windows.Forms.Label()
+        Me.DateTimePicker2 = New System.Windows.Forms.DateTimePicker()
+        Me.Button6 = New System.Windows.Forms.Button()
+        Me.Button7 = New System.Windows.Forms.Button()
+        Me.RichTextBox2 = New System.Windows.Forms.RichTextBox()
+        Me.Label68 = New System.Windows.Forms.Label()
+        Me.Label69 = New System.Windows.Forms.Label()
+        Me.Label70 = New System.Windows.Forms.Label()
+        Me.QInboxTableAdapter = New TeldaRel.dsSMSboxTableAdapters.qInboxTableAdapter()
+        Me.QOutboxTableAdapter = New TeldaRel.dsSMSboxTableAdapters.qOutboxTableAdapter()
+        Me.QSentTableAdapter = New TeldaRel.dsSMSboxTableAdapters.qSentTableAdapter()
+        Me.QFailedTableAdapter = New TeldaRel.dsSMSboxTableAdapters.qFailedTableAdapter()
+        Me.QOutboxSCDTableAdapter = New TeldaRel.dsSMSboxTableAdapters.qOutboxSCDTableAdapter()
+        Me.SaveFileDialog = New System.Windows.Forms.SaveFileDialog()
+        Me.TabControl1.SuspendLayout()
+        Me.tabMaintenance.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.GroupBox21.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox13.SuspendLayout()
+        Me.GroupBox12.SuspendLayout()
+        Me.grpOtherSettings.SuspendLayout()
+        Me.grpPortSettings.SuspendLayout()
+        Me.MenuStrip1.SuspendLayout()
+        Me.tabSMSbox.SuspendLayout()
+        Me.menuCopyPaste.SuspendLayout()
+        Me.TabControl2.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        Me.groupboxRepeatingJob.SuspendLayout()
+        Me.groupboxDateTime.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.TabPage2.SuspendLayout()
+        CType(Me.BindingNavigatorInbox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BindingNavigatorInbox.SuspendLayout()
+        CType(Me.BindingSourceInbox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DsSMSbox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgInbox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SMSinbox.SuspendLayout()
+        Me.TabPage3.SuspendLayout()
+        CType(Me.BindingNavigatorOutbox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BindingNavigatorOutbox.SuspendLayout()
+        CType(Me.BindingSourceOutbox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgOutbox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.smsOutbox.SuspendLayout()
+        Me.TabPage4.SuspendLayout()
+        CType(Me.BindingNavigatorSent, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BindingNavigatorSent.SuspendLayout()
+        CType(Me.BindingSourceSent, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgSent, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.smsSent.SuspendLayout()
+        Me.TabPage5.SuspendLayout()
+        CType(Me.BindingNavigatorFailed, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BindingNavigatorFailed.SuspendLayout()
+        CType(Me.BindingSourceFailed, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgFailed, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SMSFailed.SuspendLayout()
+        Me.TabPage6.SuspendLayout()
+        CType(Me.BindingNavigatorSCD, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BindingNavigatorSCD.SuspendLayout()
+        CType(Me.BindingSourceScheduled, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgScheduled, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SMSScheduled.SuspendLayout()
+        Me.TabPage9.SuspendLayout()
+        Me.tabExim.SuspendLayout()
+        Me.TabControl3.SuspendLayout()
+        Me.TabPage7.SuspendLayout()
+        Me.TabPage8.SuspendLayout()
+        Me.tabAbout.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Controls.Add(Me.tabMaintenance)
+        Me.TabControl1.Controls.Add(Me.tabSMSbox)
+        Me.TabControl1.Controls.Add(Me.tabExim)
+        Me.TabControl1.Controls.Add(Me.tabAbout)
+        Me.TabControl1.Font = New System.Drawing.Font("Arial Narrow", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TabControl1.ImageList = Me.ImageList
+        Me.TabControl1.Location = New System.Drawing.Point(4, 5)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(774, 634)
+        Me.TabControl1.TabIndex = 0
+        '
+        'tabMaintenance
+        '
+        Me.tabMaintenance.Controls.Add(Me.GroupBox3)
+        Me.tabMaintenance.Controls.Add(Me.GroupBox21)
+        Me.tabMaintenance.Controls.Add(Me.GroupBox2)
+        Me.tabMaintenance.Controls.Add(Me.btnExit)
+        Me.tabMaintenance.Controls.Add(Me.btnSave)
+        Me.tabMaintenance.Controls.Add(Me.btnDisconnect)
+        Me.tabMaintenance.Controls.Add(Me.btnConnect)
+        Me.tabMaintenance.Controls.Add(Me.GroupBox13)
+        Me.tabMaintenance.Controls.Add(Me.GroupBox12)
+        Me.tabMaintenance.Controls.Add(Me.grpOtherSettings)
+        Me.tabMaintenance.Controls.Add(Me.grpPortSettings)
+        Me.tabMaintenance.Controls.Add(Me.MenuStrip1)
+        Me.tabMaintenance.ImageIndex = 0
+        Me.tabMaintenance.Location = New System.Drawing.Point(4, 58)
+        Me.tabMaintenance.Name = "tabMaintenance"
+        Me.tabMaintenance.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabMaintenance.Size = New System.Drawing.Size(766, 572)
+        Me.tabMaintenance.TabIndex = 1
+        Me.tabMaintenance.Text = "Settings"
+        Me.tabMaintenance.UseVisualStyleBackColor = True
+        '
+        'InternalContactsToolStripMenuItem
+        '
+        Me.InternalContactsToolStripMenuItem.Name = "InternalContactsToolStripMenuItem"
+        Me.InternalContactsToolStripMenuItem.Size = New System.Drawing.Size(196, 22)
+        Me.InternalContactsToolStripMenuItem.Text = "Internal Contacts"
+        '
+        'VariablesToolStripMenuItem
+        '
+        Me.VariablesToolStripMenuItem.Name = "VariablesToolStripMenuItem"
+        Me.VariablesToolStripMenuItem.Size = New System.Drawing.Size(197, 22)
+        Me.VariablesToolStripMenuItem.Text = "Variables"
+        '
+        'ImageList32x32
+        '
+        Me.ImageList32x32.ImageStream = CType(resources.GetObject("ImageList32x32.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList32x32.TransparentColor = System.Drawing.Color.Transparent
+        Me.ImageList32x32.Images.SetKeyName(0, "configure.png")
+        Me.ImageList32x32.Images.SetKeyName(1, "disconnect.png")
+        Me.ImageList32x32.Images.SetKeyName(2, "connect.png")
+        Me.ImageList32x32.Images.SetKeyName(3, "help.png")
+        Me.ImageList32x32.Images.SetKeyName(4, "filesave.png")
+        Me.ImageList32x32.Images.SetKeyName(5, "exit.png")
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.btnDisconnectServer)
+        Me.GroupBox3.Controls.Add(Me.btnConnectServer)
+        Me.GroupBox3.Controls.Add(Me.Label84)
+        Me.GroupBox3.Controls.Add(Me.txtNetPassword)
+        Me.GroupBox3.Controls.Add(Me.Label43)
+        Me.GroupBox3.Controls.Add(Me.txtNetUserName)
+        Me.GroupBox3.Controls.Add(Me.Label46)
+        Me.GroupBox3.Controls.Add(Me.txtProxy)
+        Me.GroupBox3.Controls.Add(Me.Label53)
+        Me.GroupBox3.Controls.Add(Me.txtSenderIDpwd)
+        Me.GroupBox3.Controls.Add(Me.Label42)
+        Me.GroupBox3.Controls.Add(Me.txtTeldaRelSenderID)
+        Me.GroupBox3.Controls.Add(Me.Label41)
+        Me.GroupBox3.Controls.Add(Me.txtTeldaRelpassword)
+        Me.GroupBox3.Controls.Add(Me.Label40)
+        Me.GroupBox3.Controls.Add(Me.txtTeldaRelUserID)
+        Me.GroupBox3.Controls.Add(Me.Label39)
+        Me.GroupBox3.Controls.Add(Me.cboServer)
+        Me.GroupBox3.Controls.Add(Me.Label83)
+        Me.GroupBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox3.Location = New System.Drawing.Point(10, 452)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(625, 116)
+        Me.GroupBox3.TabIndex = 11
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = "TeldaRel SMS Gateway and Proxy"
+        '
+        'btnDisconnectServer
+        '
+        Me.btnDisconnectServer.Enabled = False
+        Me.btnDisconnectServer.Location = New System.Drawing.Point(460, 87)
+        Me.btnDisconnectServer.Name = "btnDisconnectServer"
+        Me.btnDisconnectServer.Size = New System.Drawing.Size(155, 23)
+        Me.btnDisconnectServer.TabIndex = 9
+        Me.btnDisconnectServer.Text = "DISABLE TeldaRel"
+        Me.btnDisconnectServer.UseVisualStyleBackColor = True
+        '
+        'btnConnectServer
+        '
+        Me.btnConnectServer.Location = New System.Drawing.Point(300, 87)
+        Me.btnConnectServer.Name = "btnConnectServer"
+        Me.btnConnectServer.Size = New System.Drawing.Size(155, 23)
+        Me.btnConnectServer.TabIndex = 8
+        Me.btnConnectServer.Text = "ENABLE TeldaRel"
+        Me.btnConnectServer.UseVisualStyleBackColor = True
+        '
+        'Label84
+        '
+        Me.Label84.AutoSize = True
+        Me.Label84.Location = New System.Drawing.Point(6, 92)
+        Me.Label84.Name = "Label84"
+        Me.Label84.Size = New System.Drawing.Size(212, 13)
+        Me.Label84.TabIndex = 18
+        Me.Label84.Text = "Proxy: http://host:port (empty = direct)"
+        '
+        'txtNetPassword
+        '
+        Me.txtNetPassword.Location = New System.Drawing.Point(505, 64)
+        Me.txtNetPassword.Name = "txtNetPassword"
+        Me.txtNetPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtNetPassword.Size = New System.Drawing.Size(110, 20)
+        Me.txtNetPassword.TabIndex = 7
+        '
+        'Label43
+        '
+        Me.Label43.AutoSize = True
+        Me.Label43.Location = New System.Drawing.Point(420, 67)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(79, 13)
+        Me.Label43.TabIndex = 17
+        Me.Label43.Text = "Proxy password"
+        '
+        'txtNetUserName
+        '
+        Me.txtNetUserName.Location = New System.Drawing.Point(300, 64)
+        Me.txtNetUserName.Name = "txtNetUserName"
+        Me.txtNetUserName.Size = New System.Drawing.Size(110, 20)
+        Me.txtNetUserName.TabIndex = 6
+        '
+        'Label46
+        '
+        Me.Label46.AutoSize = True
+        Me.Label46.Location = New System.Drawing.Point(212, 67)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Size = New System.Drawing.Size(57, 13)
+        Me.Label46.TabIndex = 16
+        Me.Label46.Text = "Proxy user"
+        '
+        'txtProxy
+        '
+        Me.txtProxy.Location = New System.Drawing.Point(92, 64)
+        Me.txtProxy.Name = "txtProxy"
+        Me.txtProxy.Size = New System.Drawing.Size(110, 20)
+        Me.txtProxy.TabIndex = 5
+        '
+        'Label53
+        '
+        Me.Label53.AutoSize = True
+        Me.Label53.Location = New System.Drawing.Point(6, 67)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Size = New System.Drawing.Size(33, 13)
+        Me.Label53.TabIndex = 15
+        Me.Label53.Text = "Proxy"
+        '
+        'txtSenderIDpwd
+        '
+        Me.txtSenderIDpwd.Location = New System.Drawing.Point(300, 40)
+        Me.txtSenderIDpwd.Name = "txtSenderIDpwd"
+        Me.txtSenderIDpwd.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtSenderIDpwd.Size = New System.Drawing.Size(110, 20)
+        Me.txtSenderIDpwd.TabIndex = 4
+        '
+        'Label42
+        '
+        Me.Label42.AutoSize = True
+        Me.Label42.Location = New System.Drawing.Point(212, 43)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(75, 13)
+        Me.Label42.TabIndex = 14
+        Me.Label42.Text = "Sender ID pwd"
+        '
+        'txtTeldaRelSenderID
+        '
+        Me.txtTeldaRelSenderID.Location = New System.Drawing.Point(92, 40)
+        Me.txtTeldaRelSenderID.Name = "txtTeldaRelSenderID"
+        Me.txtTeldaRelSenderID.Size = New System.Drawing.Size(110, 20)
+        Me.txtTeldaRelSenderID.TabIndex = 3
+        '
+        'Label41
+        '
+        Me.Label41.AutoSize = True
+        Me.Label41.Location = New System.Drawing.Point(6, 43)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(55, 13)
+        Me.Label41.TabIndex = 13
+        Me.Label41.Text = "Sender ID"
+        '
+        'txtTeldaRelpassword
+        '
+        Me.txtTeldaRelpassword.Location = New System.Drawing.Point(505, 16)
+        Me.txtTeldaRelpassword.Name = "txtTeldaRelpassword"
+        Me.txtTeldaRelpassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtTeldaRelpassword.Size = New System.Drawing.Size(110, 20)
+        Me.txtTeldaRelpassword.TabIndex = 2
+        '
+        'Label40
+        '
+        Me.Label40.AutoSize = True
+        Me.Label40.Location = New System.Drawing.Point(420, 19)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(53, 13)
+        Me.Label40.TabIndex = 12
+        Me.Label40.Text = "Password"
+        '
+        'txtTeldaRelUserID
+        '
+        Me.txtTeldaRelUserID.Location = New System.Drawing.Point(300, 16)
+        Me.txtTeldaRelUserID.Name = "txtTeldaRelUserID"
+        Me.txtTeldaRelUserID.Size = New System.Drawing.Size(110, 20)
+        Me.txtTeldaRelUserID.TabIndex = 1
+        '
+        'Label39
+        '
+        Me.Label39.AutoSize = True
+        Me.Label39.Location = New System.Drawing.Point(212, 19)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(43, 13)
+        Me.Label39.TabIndex = 11
+        Me.Label39.Text = "User ID"
+        '
+        'cboServer
+        '
+        Me.cboServer.FormattingEnabled = True
+        Me.cboServer.Items.AddRange(New Object() {"Server #1", "Server #2", "Server #3", "Server #4"})
+        Me.cboServer.Location = New System.Drawing.Point(92, 16)
+        Me.cboServer.Name = "cboServer"
+        Me.cboServer.Size = New System.Drawing.Size(110, 21)
+        Me.cboServer.TabIndex = 0
+        '
+        'Label83
+        '
+        Me.Label83.AutoSize = True
+        Me.Label83.Location = New System.Drawing.Point(6, 19)
+        Me.Label83.Name = "Label83"
+        Me.Label83.Size = New System.Drawing.Size(38, 13)
+        Me.Label83.TabIndex = 10
+        Me.Label83.Text = "Server"
+        '
+        'GroupBox21
+        '
+        Me.GroupBox21.Controls.Add(Me.cmdUSSD)
+        Me.GroupBox21.Controls.Add(Me.txtUSSDCommand)
+        Me.GroupBox21.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox21.Location = New System.Drawing.Point(367, 209)
+        Me.GroupBox21.Name = "GroupBox21"
+        Me.GroupBox21.Size = New System.Drawing.Size(137, 69)
+        Me.GroupBox21.TabIndex = 6
+        Me.GroupBox21.TabStop = False
+        Me.GroupBox21.Text = "USSD"
+        '
+        'cmdUSSD
+        '
+        Me.cmdUSSD.Location = New System.Drawing.Point(6, 42)
+        Me.cmdUSSD.Name = "cmdUSSD"
+        Me.cmdUSSD.Size = New System.Drawing.Size(75, 23)
+        Me.cmdUSSD.TabIndex = 1
+        Me.cmdUSSD.Text = "Send"
+        Me.cmdUSSD.UseVisualStyleBackColor = True
+        '
+        'txtUSSDCommand
+        '
+        Me.txtUSSDCommand.Location = New System.Drawing.Point(6, 19)
+        Me.txtUSSDCommand.Name = "txtUSSDCommand"
+        Me.txtUSSDCommand.Size = New System.Drawing.Size(125, 20)
+        Me.txtUSSDCommand.TabIndex = 0
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.btnNextMonthBD)
+        Me.GroupBox2.Controls.Add(Me.btnThisMonthBD)
+        Me.GroupBox2.Controls.Add(Me.btnTodayBD)
+        Me.GroupBox2.Controls.Add(Me.txtBirthdaySMStime)
+        Me.GroupBox2.Controls.Add(Me.txtBirthdaySMSText)
+        Me.GroupBox2.Controls.Add(Me.Label80)
+        Me.GroupBox2.Controls.Add(Me.txtAutoPauseTime)
+        Me.GroupBox2.Controls.Add(Me.Label82)
+        Me.GroupBox2.Controls.Add(Me.txtPassword)
+        Me.GroupBox2.Controls.Add(Me.Label28)
+        Me.GroupBox2.Controls.Add(Me.txtUnsubReplyText)
+        Me.GroupBox2.Controls.Add(Me.Label81)
+        Me.GroupBox2.Controls.Add(Me.txtUnsubcode)
+        Me.GroupBox2.Controls.Add(Me.Label31)
+        Me.GroupBox2.Controls.Add(Me.txtAutoResponseText)
+        Me.GroupBox2.Controls.Add(Me.chkAutoResponse)
+        Me.GroupBox2.Controls.Add(Me.txtPrefixNumber)
+        Me.GroupBox2.Controls.Add(Me.Label24)
+        Me.GroupBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox2.Location = New System.Drawing.Point(10, 280)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(746, 114)
+        Me.GroupBox2.TabIndex = 7
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "General Settings"
+        '
+        'btnNextMonthBD
+        '
+        Me.btnNextMonthBD.Location = New System.Drawing.Point(635, 87)
+        Me.btnNextMonthBD.Name = "btnNextMonthBD"
+        Me.btnNextMonthBD.Size = New System.Drawing.Size(102, 23)
+        Me.btnNextMonthBD.TabIndex = 29
+        Me.btnNextMonthBD.Text = "Next month"
+        Me.btnNextMonthBD.UseVisualStyleBackColor = True
+        '
+        'btnThisMonthBD
+        '
+        Me.btnThisMonthBD.Location = New System.Drawing.Point(526, 87)
+        Me.btnThisMonthBD.Name = "btnThisMonthBD"
+        Me.btnThisMonthBD.Size = New System.Drawing.Size(103, 23)
+        Me.btnThisMonthBD.TabIndex = 28
+        Me.btnThisMonthBD.Text = "This month"
+        Me.btnThisMonthBD.UseVisualStyleBackColor = True
+        '
+        'btnTodayBD
+        '
+        Me.btnTodayBD.Location = New System.Drawing.Point(420, 87)
+        Me.btnTodayBD.Name = "btnTodayBD"
+        Me.btnTodayBD.Size = New System.Drawing.Size(100, 23)
+        Me.btnTodayBD.TabIndex = 27
+        Me.btnTodayBD.Text = "Today"
+        Me.btnTodayBD.UseVisualStyleBackColor = True
+        '
+        'txtBirthdaySMStime
+        '
+        Me.txtBirthdaySMStime.Location = New System.Drawing.Point(356, 89)
+        Me.txtBirthdaySMStime.Name = "txtBirthdaySMStime"
+        Me.txtBirthdaySMStime.Size = New System.Drawing.Size(55, 20)
+        Me.txtBirthdaySMStime.TabIndex = 24
+        Me.txtBirthdaySMStime.Text = "12:00:00"
+        '
+        'txtBirthdaySMSText
+        '
+        Me.txtBirthdaySMSText.Location = New System.Drawing.Point(110, 89)
+        Me.txtBirthdaySMSText.Name = "txtBirthdaySMSText"
+        Me.txtBirthdaySMSText.Size = New System.Drawing.Size(240, 20)
+        Me.txtBirthdaySMSText.TabIndex = 23
+        '
+        'Label80
+        '
+        Me.Label80.AutoSize = True
+        Me.Label80.Location = New System.Drawing.Point(3, 92)
+        Me.Label80.Name = "Label80"
+        Me.Label80.Size = New System.Drawing.Size(69, 13)
+        Me.Label80.TabIndex = 33
+        Me.Label80.Text = "Birthday SMS"
+        '
+        'txtAutoPauseTime
+        '
+        Me.txtAutoPauseTime.Location = New System.Drawing.Point(500, 42)
+        Me.txtAutoPauseTime.Name = "txtAutoPauseTime"
+        Me.txtAutoPauseTime.Size = New System.Drawing.Size(40, 20)
+        Me.txtAutoPauseTime.TabIndex = 20
+        Me.txtAutoPauseTime.Text = "--"
+        '
+        'Label82
+        '
+        Me.Label82.AutoSize = True
+        Me.Label82.Location = New System.Drawing.Point(252, 45)
+        Me.Label82.Name = "Label82"
+        Me.Label82.Size = New System.Drawing.Size(212, 13)
+        Me.Label82.TabIndex = 32
+        Me.Label82.Text = "Auto pause outbox at hour (0-23, -- = off)"
+        '
+        'txtPassword
+        '
+        Me.txtPassword.Location = New System.Drawing.Point(110, 42)
+        Me.txtPassword.Name = "txtPassword"
+        Me.txtPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtPassword.Size = New System.Drawing.Size(133, 20)
+        Me.txtPassword.TabIndex = 19
+        '
+        'Label28
+        '
+        Me.Label28.AutoSize = True
+        Me.Label28.Location = New System.Drawing.Point(3, 45)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(79, 13)
+        Me.Label28.TabIndex = 31
+        Me.Label28.Text = "Login password"
+        '
+        'txtUnsubReplyText
+        '
+        Me.txtUnsubReplyText.Location = New System.Drawing.Point(388, 19)
+        Me.txtUnsubReplyText.Name = "txtUnsubReplyText"
+        Me.txtUnsubReplyText.Size = New System.Drawing.Size(349, 20)
+        Me.txtUnsubReplyText.TabIndex = 18
+        '
+        'Label81
+        '
+        Me.Label81.AutoSize = True
+        Me.Label81.Location = New System.Drawing.Point(310, 24)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(61, 13)
+        Me.Label81.TabIndex = 30
+        Me.Label81.Text = "Unsub reply"
+        '
+        'txtUnsubcode
+        '
+        Me.txtUnsubcode.Location = New System.Drawing.Point(249, 19)
+        Me.txtUnsubcode.Name = "txtUnsubcode"
+        Me.InitializeModemAndCreateSms()
+        '
+        'GroupsAndContactsToolStripMenuItem, VariablesAndAutoreplyToolStripMenuItem: these items follow those added in InitializeModemAndCreateSms
+        '
+        Me.GroupsAndContactsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InternalContactsToolStripMenuItem})
+        Me.VariablesAndAutoreplyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VariablesToolStripMenuItem})
+        Me.InitializeSmsBoxes()
+        Me.InitializeScheduleAndExport()
+        Me.InitializeAboutAndForm()
+
+    End Sub
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tabMaintenance As System.Windows.Forms.TabPage
+    Friend WithEvents VariablesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InternalContactsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageList32x32 As System.Windows.Forms.ImageList
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnDisconnect As System.Windows.Forms.Button
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblIMSI As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents lblOwnNum As System.Windows.Forms.Label
+    Friend WithEvents lblBattery As System.Windows.Forms.Label
+    Friend WithEvents lblIMEI As System.Windows.Forms.Label
+    Friend WithEvents lblRevision As System.Windows.Forms.Label
+    Friend WithEvents lblModel As System.Windows.Forms.Label
+    Friend WithEvents lblManufacturer As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNetwork As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents prbSignal As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents grpOtherSettings As System.Windows.Forms.GroupBox
+    Friend WithEvents chkDisableCheckPIN As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIncomingCall As System.Windows.Forms.CheckBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents grpPortSettings As System.Windows.Forms.GroupBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents GroupsAndContactsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VariablesAndAutoreplyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContactsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnsubscribedContactsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GeneralAutoreplyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SMSTemplateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tabSMSbox As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents cboSMStemplate As System.Windows.Forms.ComboBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents btnClearFinal As System.Windows.Forms.Button
+    Friend WithEvents btnToFinal As System.Windows.Forms.Button
+    Friend WithEvents btnClearGroup As System.Windows.Forms.Button
+    Friend WithEvents btnClearMobileNo As System.Windows.Forms.Button
+    Friend WithEvents groupboxRepeatingJob As System.Windows.Forms.GroupBox
+    Friend WithEvents groupboxDateTime As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTextInfo As System.Windows.Forms.Label
+    Friend WithEvents lstBox As System.Windows.Forms.ListBox
+    Friend WithEvents btnSend As System.Windows.Forms.Button
+    Friend WithEvents btnGroupList As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents btnContactList As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtValidity As System.Windows.Forms.TextBox
+    Friend WithEvents cboValidity As System.Windows.Forms.ComboBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents BindingNavigatorInbox As System.Windows.Forms.BindingNavigator
+    Friend WithEvents dgInbox As System.Windows.Forms.DataGridView
+    Friend WithEvents BindingNavigatorAddNewItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingSourceInbox As System.Windows.Forms.BindingSource
+    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BindingNavigatorDeleteItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMoveFirstItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMovePreviousItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BindingNavigatorPositionItem As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents BindingNavigatorSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BindingNavigatorMoveNextItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripInbox As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents FinInboxIDDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FdtInboxDateDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstInboxTimeDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMobileNoDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstContactNameDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstGroupCodeDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMessageDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FblReadDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents FinConcatInIDDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SMSinbox As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents menuReplyInbox As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuReplyWithContent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuForwardInbox As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuDeleteInbox As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuDeleteAllInbox As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuAddtoContactInbox As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BindingNavigatorOutbox As System.Windows.Forms.BindingNavigator
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingSourceOutbox As System.Windows.Forms.BindingSource
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripOutbox As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents FinOutboxIDDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FdtOutboxDateDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstOutboxTimeDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMobileNoDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstContactNameDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstGroupCodeDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMessageDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FinStatusDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FinMessageIDDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FblReadDataGridViewCheckBoxColumn1 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents FstOutboxRefDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstStatusDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents smsOutbox As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuOutboxDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOutboxDeleteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BindingNavigatorSent As System.Windows.Forms.BindingNavigator
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingSourceSent As System.Windows.Forms.BindingSource
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripTextBox2 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton12 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSent As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents FinSentIDDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FdtSentDateDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstSentTimeDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMobileNoDataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstContactNameDataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstGroupCodeDataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMessageDataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents smsSent As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuSentResend As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSentForward As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSentDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSentDeleteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSentAddContact As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BindingNavigatorFailed As System.Windows.Forms.BindingNavigator
+    Friend WithEvents ToolStripButton13 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingSourceFailed As System.Windows.Forms.BindingSource
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripButton14 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton15 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton16 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripTextBox3 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton17 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton18 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripFailed As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents FinOutboxIDDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FdtOutboxDateDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstOutboxTimeDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMobileNoDataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstContactNameDataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstGroupCodeDataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMessageDataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FblReadDataGridViewCheckBoxColumn2 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents FstExceptionMsgDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SMSFailed As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents menuFailedResend As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuFailedResendAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuFailedForward As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuFailedDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuFailedDeleteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuFailedAddContact As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BindingNavigatorSCD As System.Windows.Forms.BindingNavigator
+    Friend WithEvents ToolStripButton19 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingSourceScheduled As System.Windows.Forms.BindingSource
+    Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripButton20 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton21 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton22 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripTextBox4 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton23 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton24 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripScd As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents FdtOutboxScdDateDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstOutboxScdTimeDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstGroupCodeDataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMobileNoDataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstContactNameDataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FstMessageDataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SMSScheduled As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents menuScheduledReschedule As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuScheduledDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuScheduledDeleteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tabExim As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl3 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents btnExport As System.Windows.Forms.Button
+    Friend WithEvents btnFolderList As System.Windows.Forms.Button
+    Friend WithEvents txtCSVFolder As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents cboWhat2Export As System.Windows.Forms.ComboBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents txtCSVFile As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents btmOpenFile As System.Windows.Forms.Button
+    Friend WithEvents tabAbout As System.Windows.Forms.TabPage
+    Friend WithEvents lblReg As System.Windows.Forms.Label
+    Friend WithEvents txtAbout As System.Windows.Forms.RichTextBox
+    Friend WithEvents ImageList As System.Windows.Forms.ImageList
+    Friend WithEvents tmrSMSBox As System.Windows.Forms.Timer
+    Friend WithEvents tmrSchedule As System.Windows.Forms.Timer
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents QInboxTableAdapter As TeldaRel.dsSMSboxTableAdapters.qInboxTableAdapter
+    Friend WithEvents QSentTableAdapter As TeldaRel.dsSMSboxTableAdapters.qSentTableAdapter
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
 End Class

@@ -1,5 +1,5 @@
 ' Stand-in for the TeldaRel HTTP SMS gateway (the sms.php servers that SendTeldaRel and SendWebSMS
-' in fmMainController.7.vb call; they can't be had here). A console program listening on
+' in fmMainController.Gateway.vb call; they can't be had here). A console program listening on
 ' 127.0.0.1 at the port given on its command line. It answers
 '   GET .../sms.php?id=&pw=&dnr=&snr=&msg=[&split=][&flash=]
 ' asked directly or through it as an HTTP proxy (absolute URI in the request line), checks that

@@ -1,7 +1,7 @@
 ' Stand-in for the mCore GSM modem library: the enumerations TeldaRel uses. The numbers are the
-' ones the main form's combo boxes map to (fmMainController.2.vb): baud rate and data bits are the
-' numbers shown in the lists, parity, flow control, long message and encoding are the list
-' positions, stop bits are the list position plus one.
+' ones the main form's combo boxes map to (fmMainController.LoadAndModem.vb): baud rate and data
+' bits are the numbers shown in the lists, parity, flow control, long message and encoding are
+' the list positions, stop bits are the list position plus one.
 
 Namespace mCore
 

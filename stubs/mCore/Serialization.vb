@@ -1,4 +1,4 @@
-' Stand-in for the mCore GSM modem library: namespace mCore.Serialization. fmMainController.2.vb
+' Stand-in for the mCore GSM modem library: namespace mCore.Serialization. fmMainController.LoadAndModem.vb
 ' imports it but uses nothing from it; this one type only makes the namespace exist.
 
 Namespace mCore.Serialization

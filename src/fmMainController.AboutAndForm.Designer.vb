@@ -5,7 +5,7 @@ Partial Class fmMainController
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeAboutAndForm()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(fmMainController))
         Me.tabAbout.Size = New System.Drawing.Size(766, 572)
         Me.tabAbout.TabIndex = 4
