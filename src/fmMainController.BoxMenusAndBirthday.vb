@@ -59,7 +59,7 @@ Partial Public Class fmMainController
         If dgFailed.CurrentRow.Cells(3).Value <> "" Then
             Dim stMobile As String
             Dim stContent As String
-            Dim ilate, t As Long
+            Dim lEncoding, t As Long
             Dim lCount As Long
             Dim d As Date
             Dim stCurrentTime As String = ""
@@ -86,11 +86,11 @@ Partial Public Class fmMainController
                     stMobile = dgFailed.Rows(t).Cells(3).Value
                     stContent = dgFailed.Rows(t).Cells(6).Value
                     If isUnicode(stContent) = True Then
-                        ilate = 2
-                        stEncodingSMS = ilate.ToString
+                        lEncoding = 2
+                        stEncodingSMS = lEncoding.ToString
                     Else
-                        ilate = 0
-                        stEncodingSMS = ilate.ToString
+                        lEncoding = 0
+                        stEncodingSMS = lEncoding.ToString
                     End If
                     ' Jet reads date literals between # as month/day/year, hence FormatDateMDY.
                     ' OleDb binds ? parameters by position, not by name, so the mobile number must
@@ -162,13 +162,13 @@ Partial Public Class fmMainController
         If MsgBox("Delete this record?", MsgBoxStyle.OkOnly + MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "Attention") = MsgBoxResult.Yes Then
             Dim lCount As Integer = dgFailed.Rows.Count
             Dim ocmd2 As System.Data.OleDb.OleDbCommand
-            Dim lPending As Integer = 0
+            Dim lRow As Integer = 0
             ocmd2 = New System.Data.OleDb.OleDbCommand
             If ocn.State = ConnectionState.Closed Then ocn.Open()
             ocmd2.Connection = ocn
-            For lPending = 0 To lCount - 1
-                If dgFailed.Rows(lPending).Selected = True Then
-                    ocmd2.CommandText = "DELETE FROM tbFailed WHERE finOutboxID=" & dgFailed.Rows(lPending).Cells(0).Value.ToString
+            For lRow = 0 To lCount - 1
+                If dgFailed.Rows(lRow).Selected = True Then
+                    ocmd2.CommandText = "DELETE FROM tbFailed WHERE finOutboxID=" & dgFailed.Rows(lRow).Cells(0).Value.ToString
                     ocmd2.ExecuteNonQuery()
                 End If
             Next
@@ -237,13 +237,13 @@ Partial Public Class fmMainController
         If MsgBox("Delete this record?", MsgBoxStyle.OkOnly + MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "Attention") = MsgBoxResult.Yes Then
             Dim lCount As Integer = dgScheduled.Rows.Count
             Dim ocmd2 As System.Data.OleDb.OleDbCommand
-            Dim lPending As Integer = 0
+            Dim lRow As Integer = 0
             ocmd2 = New System.Data.OleDb.OleDbCommand
             If ocn.State = ConnectionState.Closed Then ocn.Open()
             ocmd2.Connection = ocn
-            For lPending = 0 To lCount - 1
-                If dgScheduled.Rows(lPending).Selected = True Then
-                    ocmd2.CommandText = "DELETE FROM tbOutboxSCD WHERE finOutboxSCDid=" & dgScheduled.Rows(lPending).Cells(0).Value.ToString
+            For lRow = 0 To lCount - 1
+                If dgScheduled.Rows(lRow).Selected = True Then
+                    ocmd2.CommandText = "DELETE FROM tbOutboxSCD WHERE finOutboxSCDid=" & dgScheduled.Rows(lRow).Cells(0).Value.ToString
                     ocmd2.ExecuteNonQuery()
                 End If
             Next
@@ -577,7 +577,7 @@ Partial Public Class fmMainController
         End If
         Dim stMobile As String
         Dim stContent As String
-        Dim ilate, t As Long
+        Dim lEncoding, t As Long
         Dim lCount As Long
         Dim d As Date
         Dim stCurrentTime As String = ""
@@ -601,11 +601,11 @@ Partial Public Class fmMainController
             stMobile = dgFailed.Rows(t).Cells(3).Value
             stContent = dgFailed.Rows(t).Cells(6).Value
             If isUnicode(stContent) = True Then
-                ilate = 2
-                stEncodingSMS = ilate.ToString
+                lEncoding = 2
+                stEncodingSMS = lEncoding.ToString
             Else
-                ilate = 0
-                stEncodingSMS = ilate.ToString
+                lEncoding = 0
+                stEncodingSMS = lEncoding.ToString
             End If
             ocmd2.CommandText = "INSERT INTO tbOutbox(fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,fbyLongSMS,fbyEncodingSMS,fblAlertSMS) VALUES(#" & FormatDateMDY(d) & "#,'" & stCurrentTime & "',?,?,3," & stEncodingSMS & ",false)"
             ocmd2.Parameters.Clear()

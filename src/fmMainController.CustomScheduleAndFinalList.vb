@@ -431,10 +431,10 @@ Partial Public Class fmMainController
     ''' Same as GetContents1Send but reads cboSMSTemplate2; both write to txtContents2.
     ''' </summary>
     Private Sub GetContents2Send()
-        Dim cmGetContents1 As OleDbCommand
+        Dim cmGetContents2 As OleDbCommand
 
         'Get message contents to resend
-        cmGetContents1 = New OleDbCommand
+        cmGetContents2 = New OleDbCommand
         'Set the value to empty first
         txtContents2.Text = ""
 
@@ -443,14 +443,14 @@ Partial Public Class fmMainController
         End If
 
         If cboSMSTemplate2.Text <> "" Then
-            cmGetContents1.Connection = ocn
-            cmGetContents1.CommandText = "SELECT fstTemplateContent FROM tbTemplates WHERE fstTemplateCode=?"
-            cmGetContents1.Parameters.AddWithValue("@TemplateCode", cboSMSTemplate2.Text)
-            txtContents2.Text = cmGetContents1.ExecuteScalar
+            cmGetContents2.Connection = ocn
+            cmGetContents2.CommandText = "SELECT fstTemplateContent FROM tbTemplates WHERE fstTemplateCode=?"
+            cmGetContents2.Parameters.AddWithValue("@TemplateCode", cboSMSTemplate2.Text)
+            txtContents2.Text = cmGetContents2.ExecuteScalar
         End If
 
-        cmGetContents1.Dispose()
-        cmGetContents1 = Nothing
+        cmGetContents2.Dispose()
+        cmGetContents2 = Nothing
     End Sub
 
     ''' <summary>

@@ -644,7 +644,7 @@ Partial Public Class fmMainController
                 Dim stTime As String = ""
                 Dim stDestination As String = ""
                 Dim stMessage As String = ""
-                Dim bylongSMS As String = ""
+                Dim stEncodingSMS As String = ""
                 rc = dgSent.Rows.Count
                 i = 0
                 Dim ocmd As New OleDbCommand
@@ -663,17 +663,17 @@ Partial Public Class fmMainController
                         Dim fbyEncodingSMS As Byte
                         If isUnicode(stMessage) Then
                             fbyEncodingSMS = 2
-                            bylongSMS = fbyEncodingSMS.ToString()
+                            stEncodingSMS = fbyEncodingSMS.ToString()
                         Else
                             fbyEncodingSMS = 0
-                            bylongSMS = fbyEncodingSMS.ToString()
+                            stEncodingSMS = fbyEncodingSMS.ToString()
                         End If
 
                         ' Placeholders are positional in OLE DB, so the four parameters must be
                         ' added in the order date, time, mobile number, message; their names are
-                        ' ignored. fbyLongSMS is always 3, and bylongSMS fills the fbyEncodingSMS
+                        ' ignored. fbyLongSMS is always 3, and stEncodingSMS fills the fbyEncodingSMS
                         ' slot with the encoding value (2 or 0).
-                        ocmd.CommandText = "INSERT INTO tbOutbox(fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,fbyLongSMS,fbyEncodingSMS,fblAlertSMS) VALUES(?,?,?,?,3," & bylongSMS & ",false)"
+                        ocmd.CommandText = "INSERT INTO tbOutbox(fdtOutboxDate,fstOutboxTime,fstMobileNo,fstMessage,fbyLongSMS,fbyEncodingSMS,fblAlertSMS) VALUES(?,?,?,?,3," & stEncodingSMS & ",false)"
                         ' Clearing on every selected row keeps exactly four parameters bound;
                         ' without it the second insert would carry eight.
                         ocmd.Parameters.Clear()

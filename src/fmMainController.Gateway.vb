@@ -14,9 +14,7 @@ Partial Public Class fmMainController
     Inherits System.Windows.Forms.Form
 
     Private Sub btnTodayBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTodayBD.Click
-        Dim stResult As MsgBoxResult
-        stResult = MsgBox("Send all TODAY birthday?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
-        If stResult = MsgBoxResult.Yes Then
+        If MsgBox("Send all TODAY birthday?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             SendTodayBirthdaySMS()
         End If
     End Sub
@@ -56,7 +54,7 @@ Partial Public Class fmMainController
         Dim lnMsgCount As Long
         Dim WR As System.Net.WebResponse
         Dim Sr As System.IO.StreamReader
-        Dim cURL1 As String
+        Dim sRes As String
         Dim cURL As String
         Dim WReq As System.Net.WebRequest
 
@@ -98,11 +96,11 @@ Partial Public Class fmMainController
         WReq.Timeout = 10000
         WR = WReq.GetResponse
         Sr = New System.IO.StreamReader(WR.GetResponseStream)
-        cURL1 = Sr.ReadLine
+        sRes = Sr.ReadLine
         Sr.Close()
         WR.Close()
 
-        SendWebSMS = cURL1
+        SendWebSMS = sRes
     End Function
     Private Function SendTeldaRel(ByVal stID As String, ByVal stPwd As String, ByVal stSenderID As String, _
                                    ByVal stMobileNo As String, ByVal stContent As String, _
@@ -362,11 +360,11 @@ Partial Public Class fmMainController
         Dim lnPos As Byte = 0
         Dim objStreamReader As System.IO.StreamReader
         Dim stPath As String
-        Dim stTmpPort As String = ""
+        Dim stTmpServer As String = ""
 
         stPath = ""
         GetServer = ""
-        stTmpPort = ""
+        stTmpServer = ""
 
         Try
             objStreamReader = File.OpenText(Application.StartupPath & "\server.ini")
@@ -375,14 +373,14 @@ Partial Public Class fmMainController
                 If Strings.Left(UCase(stData), 6) = "SERVER" Then
                     lnPos = InStr(stData, "=")
                     If lnPos > 0 Then
-                        stTmpPort = Strings.Right(stData, Len(stData) - lnPos)
+                        stTmpServer = Strings.Right(stData, Len(stData) - lnPos)
                     End If
                 End If
             End While
 
 
             objStreamReader.Close()
-            GetServer = stTmpPort
+            GetServer = stTmpServer
         Catch excServer As Exception
             MsgBox(excServer.Message, MsgBoxStyle.Critical, "WARNING")
         End Try
@@ -585,7 +583,7 @@ Partial Public Class fmMainController
         Dim stMsg As String = ""
         Dim stTodayDate As String = ""
         Dim stNowTime As String = ""
-        Dim lnCell As Object
+        Dim objCell As Object
         Dim lnCountMsg As Long = 0
         Dim lnCountNo As Long = 0
         Dim lnCountRows As Long = 0
@@ -639,8 +637,8 @@ Partial Public Class fmMainController
                     stMobileNo = ""
 
                     For lnCol = 1 To excelRange.Columns.Count
-                        lnCell = excelRange.Cells(lnRow, lnCol)
-                        stValue = lnCell.value
+                        objCell = excelRange.Cells(lnRow, lnCol)
+                        stValue = objCell.value
                         Select Case lnCol
                             Case 1
                                 If stValue <> "" Then
@@ -778,8 +776,8 @@ Partial Public Class fmMainController
         End Try
     End Sub
     Private Sub btnSearch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch1.Click
-        Dim tabPage As New fmContactList("2")
-        tabPage.Show()
+        Dim frm As New fmContactList("2")
+        frm.Show()
     End Sub
 
     Private Sub btnReset1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset1.Click
@@ -795,8 +793,8 @@ Partial Public Class fmMainController
     End Sub
 
     Private Sub btnSearch2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch2.Click
-        Dim tabPage As New fmContactList("3")
-        tabPage.Show()
+        Dim frm As New fmContactList("3")
+        frm.Show()
     End Sub
 
     Private Sub tabSMSbox_Click(sender As System.Object, e As System.EventArgs) Handles tabSMSbox.Click

@@ -551,7 +551,7 @@ Partial Public Class fmMainController
 
     Private Sub RefreshDataModem()
 
-        Dim a As Integer
+        Dim inBattery As Integer
 
         Dim sNetwork As String = ""
         Dim sTemp As String = ""
@@ -652,15 +652,15 @@ Partial Public Class fmMainController
 
         'battery level
         Try
-            a = objSMS.BatteryLevel
+            inBattery = objSMS.BatteryLevel
         Catch gx As GeneralException
             MsgBox(gx.Message, MsgBoxStyle.Critical, stAppName)
         End Try
 
-        ' If BatteryLevel throws, a keeps its initial 0 and is shown as "0%". Only a negative
-        ' value reads as "Unknown".
-        If a >= 0 Then
-            Me.lblBattery.Text = a.ToString + "%"
+        ' If BatteryLevel throws, inBattery keeps its initial 0 and is shown as "0%". Only a
+        ' negative value reads as "Unknown".
+        If inBattery >= 0 Then
+            Me.lblBattery.Text = inBattery.ToString + "%"
         Else
             Me.lblBattery.Text = "Unknown"
 

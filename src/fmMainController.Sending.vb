@@ -315,12 +315,12 @@ Partial Public Class fmMainController
         Dim myCmd, myCmd2 As OleDbCommand
         Dim reader As OleDbDataReader
         Dim stMessage As String = ""
-        Dim stMsgError As Byte
+        Dim lnPos As Byte
         If Me.chkPauseOutbox.Checked = False Then
             myCmd = New OleDbCommand
             myCmd2 = New OleDbCommand
             blRetry = False
-            stMsgError = 0
+            lnPos = 0
             ' This uses the shared class-level connection, reopened when it is closed or broken.
             If ocn.State = ConnectionState.Closed Or ocn.State = ConnectionState.Broken Then
                 ocn.Open()
@@ -382,9 +382,9 @@ Partial Public Class fmMainController
                         ' The text before the first comma becomes the message ID. For example,
                         ' "123,..." gives 123, and a reply with no comma stores 0. The value is
                         ' placed unquoted in the SQL, so it has to be numeric.
-                        stMsgError = InStr(stMessage, ",")
-                        If stMsgError > 0 Then
-                            stMessage = Microsoft.VisualBasic.Left(stMessage, stMsgError - 1)
+                        lnPos = InStr(stMessage, ",")
+                        If lnPos > 0 Then
+                            stMessage = Microsoft.VisualBasic.Left(stMessage, lnPos - 1)
                         Else
                             stMessage = 0
                         End If
@@ -469,19 +469,19 @@ Partial Public Class fmMainController
     ''' The "%" character itself is not encoded.
     ''' </summary>
     Private Function formatContentSMS(ByVal stContent As String) As String
-        Dim stTomtomContent As String = ""
-        stTomtomContent = Replace(stContent, "#", "%23")
-        stTomtomContent = Replace(stTomtomContent, "&", "%26")
-        stTomtomContent = Replace(stTomtomContent, "'", "%27")
-        stTomtomContent = Replace(stTomtomContent, "(", "%28")
-        stTomtomContent = Replace(stTomtomContent, ")", "%29")
-        stTomtomContent = Replace(stTomtomContent, "*", "%2A")
-        stTomtomContent = Replace(stTomtomContent, "+", "%2B")
-        stTomtomContent = Replace(stTomtomContent, ",", "%2C")
-        stTomtomContent = Replace(stTomtomContent, "@", "%40")
-        stTomtomContent = Replace(stTomtomContent, "`", "%60")
+        Dim stEscapedContent As String = ""
+        stEscapedContent = Replace(stContent, "#", "%23")
+        stEscapedContent = Replace(stEscapedContent, "&", "%26")
+        stEscapedContent = Replace(stEscapedContent, "'", "%27")
+        stEscapedContent = Replace(stEscapedContent, "(", "%28")
+        stEscapedContent = Replace(stEscapedContent, ")", "%29")
+        stEscapedContent = Replace(stEscapedContent, "*", "%2A")
+        stEscapedContent = Replace(stEscapedContent, "+", "%2B")
+        stEscapedContent = Replace(stEscapedContent, ",", "%2C")
+        stEscapedContent = Replace(stEscapedContent, "@", "%40")
+        stEscapedContent = Replace(stEscapedContent, "`", "%60")
 
-        Return stTomtomContent
+        Return stEscapedContent
     End Function
 
 
