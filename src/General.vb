@@ -105,16 +105,12 @@ Public Class General
             Dim cn As New ADODB.Connection
             Dim newPath As String
 
-            Dim strError As String = ""
-
             ' Setting the Connection
             newPath = Constanta.cDataPath
 
             cn.ConnectionString = Constanta.cConStr
             cn.Open()
 
-            objADOXCat = New ADOX.Catalog
-            objADOTable = New ADOX.Table
             objADOXCat.ActiveConnection = cn
 
 

@@ -399,13 +399,13 @@ Public Class QuabelixFormat
         Dim str2 As String = ""
         Dim i As Integer = 0
         Dim stHex As String
-        Dim jp As Integer
+        Dim iSwap As Integer
 
         For i = 0 To bytes.Length - 1
             If (i Mod 2 = 0) Then
-                jp = bytes(i)
+                iSwap = bytes(i)
                 bytes(i) = bytes(i + 1)
-                bytes(i + 1) = jp
+                bytes(i + 1) = iSwap
             End If
         Next
 

@@ -24,10 +24,8 @@ Public Class fmGroupMembers
         Dim con As New OleDb.OleDbConnection
         Dim cmd As New OleDb.OleDbCommand
         Dim cmd1 As New OleDb.OleDbCommand
-        Dim cmd2 As New OleDb.OleDbCommand
         Dim rd As OleDbDataReader
 
-        Dim stTemp As New Object
         Dim stSelectName As String = ""
 
         con.ConnectionString = stConStr
@@ -36,7 +34,6 @@ Public Class fmGroupMembers
         cmd1.Connection = con
         ' The temp table is emptied on every load, so each opening rebuilds it from the database
         ' and any unsaved ticks from an earlier opening are lost.
-        cmd2.Connection = con
         'delete all data in the group temp table
         cmd1.CommandText = "DELETE FROM trGroupMembersTemp"
         cmd1.ExecuteNonQuery()

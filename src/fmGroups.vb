@@ -37,7 +37,7 @@ Public Class fmGroups
         Next inI
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub fmGroups_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono's grid needs this before the first Fill (GridOnMono).
         FixBoundGrid(Me.DataGridView1, Me.bsGroupsContacts)
         Call CreateArray()

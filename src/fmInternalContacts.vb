@@ -40,7 +40,7 @@ Public Class fmInternalContacts
         txtMobileNo.Text = ""
         txtID.Focus()
     End Sub
-    Private Sub fmContacts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub fmInternalContacts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'if form load do this event
         cnSet(cn)
         ' The adapter keeps its own connection, built from cConStr plus a database password; it is
@@ -240,7 +240,7 @@ Public Class fmInternalContacts
     ''' <summary>
     ''' Runs FillByCode with the whole text on every keystroke, replacing the grid rows.
     ''' </summary>
-    Private Sub txtSearchMobile_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearchID.TextChanged
+    Private Sub txtSearchID_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearchID.TextChanged
         'search contact by ID
         Dim stCriteria As String
         stCriteria = txtSearchID.Text
@@ -384,12 +384,9 @@ Public Class fmInternalContacts
 
     Private Sub txtMobileNo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtMobileNo.Validating
         'make sure valid mobile no
-        Dim stTemp As String
-        stTemp = ""
         ' Leaving the field replaces the text with the result of GetValidMobileNo. isValidForm
         ' then checks the length of that result.
-        stTemp = GetValidMobileNo(txtMobileNo.Text)
-        txtMobileNo.Text = stTemp
+        txtMobileNo.Text = GetValidMobileNo(txtMobileNo.Text)
     End Sub
 
     Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick

@@ -34,11 +34,11 @@ Public Class fmLoginSystem
         fmMainController.Close()
     End Sub
 
-    Private Sub fmLogin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub fmLoginSystem_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         txtPassword.Focus()
     End Sub
 
-    Private Sub fmLogin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub fmLoginSystem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         txtPassword.Focus()
     End Sub
 End Class

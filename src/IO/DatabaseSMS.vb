@@ -14,7 +14,6 @@ Namespace IO
         ''' </summary>
         Public Function Connect() As OleDbConnection
             Try
-                _MyOleDb = New OleDbConnection
                 _MyOleDb = kon.getAccess()
                 Return _MyOleDb
             Catch ex As Exception
