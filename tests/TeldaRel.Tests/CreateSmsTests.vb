@@ -88,9 +88,9 @@ Public Class CreateSmsTests
                 Sub(f)
                     If f Is main OrElse answered Then Return
                     answered = True
-                    Dim fields = GetType(FileDialog)
-                    CType(fields.GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main.SaveFileDialog), ComboBox).Text = exported
-                    CType(fields.GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main.SaveFileDialog), Button).PerformClick()
+                    Dim dialogType = GetType(FileDialog)
+                    CType(dialogType.GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main.SaveFileDialog), ComboBox).Text = exported
+                    CType(dialogType.GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main.SaveFileDialog), Button).PerformClick()
                 End Sub,
                 AddressOf main.btnExportFinalList.PerformClick)
             Assert.True(answered)
